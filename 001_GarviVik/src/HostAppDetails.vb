@@ -1,0 +1,17 @@
+Option Explicit On 
+
+
+Public Class HostAppDetails
+
+    Public BuildNumber As String
+    Public LiveUpdateKey As String
+    Public ProductHistoryUrl As String
+    Public ProxyAddress As String
+    Public ProxyPort As Int32
+    Public ProxyUsername As String
+    Public ProxyPassword As String
+    Public ProxyDomain As String
+    Public ExecutablePath As String
+
+
+End Class

@@ -1,0 +1,2 @@
+Partial Class ExportErrors
+End Class

@@ -1,0 +1,57 @@
+Partial Class JobWizard
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LstCsvDelimChar As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel9 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtCsvSaveIn As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel10 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtExcelSaveIn As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents TxtCsvQualifier As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel12 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ChkCsvForceQualifier As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraLabel13 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents OptCsvEscapeMode As Infragistics.Win.UltraWinEditors.UltraOptionSet
+    Friend WithEvents TxtWordPath As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents ChkOpenDocsWord As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraLabel19 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTextEditor13 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel18 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTextEditor12 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel17 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTextEditor11 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel16 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTextEditor10 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel15 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTextEditor9 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel20 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraComboEditor2 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraCheckEditor5 As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents LstDbConnections As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraButton3 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents LstDbTables As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents WizardFTP As NorvatorUI.Wizard.WizardPage
+    Friend WithEvents Header11 As NorvatorUI.Wizard.Header
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents UltraCheckEditor1 As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraCheckEditor2 As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraCheckEditor6 As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents TxtCSVPreview As System.Windows.Forms.RichTextBox
+    Friend WithEvents UltraGroupBox3 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraLabel29 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraComboEditor1 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraCheckEditor7 As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents BsGridSageTables As System.Windows.Forms.BindingSource
+    Friend WithEvents BsTableMapping As System.Windows.Forms.BindingSource
+    Friend WithEvents BsDbTables As System.Windows.Forms.BindingSource
+    Friend WithEvents BtnMoveDownDB As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents BtnMoveUpDB As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraGroupBox4 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraCheckEditor8 As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents HttpNTLM As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraGroupBox5 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraLabel22 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ChkSeparateFilesExcel As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents ErrorProvider1 As System.Windows.Forms.ErrorProvider
+End Class

@@ -1,0 +1,28 @@
+Imports System.Security.Cryptography
+Imports System.Text
+
+Public Class WxlCrypto
+    Private des As New TripleDESCryptoServiceProvider
+    Private hashmd5 As New MD5CryptoServiceProvider
+
+    Public Function DeCrypt(ByVal SourceStr As String, ByVal PrivateKey As String) As String
+        des.Key = hashmd5.ComputeHash(ASCIIEncoding.ASCII.GetBytes(PrivateKey))
+        des.Mode = CipherMode.ECB
+
+
+        Dim pwdDecryptor As ICryptoTransform = des.CreateDecryptor
+        Dim pwdInputBytes() As Byte = Convert.FromBase64String(SourceStr)
+        Return Encoding.ASCII.GetString(pwdDecryptor.TransformFinalBlock(pwdInputBytes, 0, pwdInputBytes.Length))
+
+    End Function
+    Public Function EnCrypt(ByVal SourceStr As String, ByVal PrivateKey As String) As String
+        des.Key = hashmd5.ComputeHash(ASCIIEncoding.ASCII.GetBytes(PrivateKey))
+        des.Mode = CipherMode.ECB
+
+        Dim pwdEncryptor As ICryptoTransform = des.CreateEncryptor
+        Dim utfEncoder As New ASCIIEncoding
+        Dim pwdInputBytes() As Byte = ASCIIEncoding.ASCII.GetBytes(SourceStr)
+        Return Convert.ToBase64String(pwdEncryptor.TransformFinalBlock(pwdInputBytes, 0, pwdInputBytes.Length))
+    End Function
+
+End Class
