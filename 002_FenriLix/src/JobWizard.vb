@@ -100,7 +100,7 @@ Public Class JobWizard
             ' Update Only skips the defaults pages. The other rules need the Sage lists for the
             ' new-product defaults.
             Select Case CType(UltraComboEditor1.Value, AddUpdateRule)
-                Case AddUpdateRule.Both, AddUpdateRule.AddOnly
+                Case AddUpdateRule.AddAndUpdate, AddUpdateRule.AddOnly
                     Dim SageConnectionInfo As FenriLix.DataDataSet.SageConnectionsRow = SharedCode.GetSageConnectionInfo(CStr(LstSageConnections.Value))
 
                     ' The lists are cached per data path, and a missing NominalRecord table is

@@ -197,6 +197,154 @@ Namespace My
             End Set
         End Property
 
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("Product Importer")> _
+        Public ReadOnly Property AppTitle() As String
+            Get
+                Return CType(Me("AppTitle"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("NorvaTor")> _
+        Public ReadOnly Property AppCompany() As String
+            Get
+                Return CType(Me("AppCompany"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), Global.System.Configuration.DefaultSettingValueAttribute("http://www.service-host.example/LiveUpdate.asmx")> _
+        Public ReadOnly Property ProductImporter_LiveUpdateServer_LiveUpdate() As String
+            Get
+                Return CType(Me("ProductImporter_LiveUpdateServer_LiveUpdate"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), Global.System.Configuration.DefaultSettingValueAttribute("http://www.service-host.example/SubscriptionService.asmx")> _
+        Public ReadOnly Property ProductImporter_SubscriptionService_SubscriptionService() As String
+            Get
+                Return CType(Me("ProductImporter_SubscriptionService_SubscriptionService"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("http://www.files-host.example/")> _
+        Public Property UpdateSite() As String
+            Get
+                Return CType(Me("UpdateSite"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("UpdateSite") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("PI")> _
+        Public Property LiveUpdateKey() As String
+            Get
+                Return CType(Me("LiveUpdateKey"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("LiveUpdateKey") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("http://www.product-home.example/importer/ReleaseHistory.html")> _
+        Public Property ProductHistoryUrl() As String
+            Get
+                Return CType(Me("ProductHistoryUrl"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("ProductHistoryUrl") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("False")> _
+        Public Property CheckForUpdatesOnStartUp() As Boolean
+            Get
+                Return CType(Me("CheckForUpdatesOnStartUp"), Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me("CheckForUpdatesOnStartUp") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("False")> _
+        Public Property UseProxy() As Boolean
+            Get
+                Return CType(Me("UseProxy"), Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me("UseProxy") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")> _
+        Public Property ProxyAddress() As String
+            Get
+                Return CType(Me("ProxyAddress"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("ProxyAddress") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("8080")> _
+        Public Property ProxyPort() As String
+            Get
+                Return CType(Me("ProxyPort"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("ProxyPort") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")> _
+        Public Property ProxyUserName() As String
+            Get
+                Return CType(Me("ProxyUserName"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("ProxyUserName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")> _
+        Public Property ProxyPassword() As String
+            Get
+                Return CType(Me("ProxyPassword"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("ProxyPassword") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")> _
+        Public Property ProxyDomain() As String
+            Get
+                Return CType(Me("ProxyDomain"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("ProxyDomain") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")> _
+        Public Property HistoryLogsPath() As String
+            Get
+                Return CType(Me("HistoryLogsPath"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("HistoryLogsPath") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("30")> _
+        Public Property SubscriptionReminderDays() As Integer
+            Get
+                Return CType(Me("SubscriptionReminderDays"), Integer)
+            End Get
+            Set(ByVal value As Integer)
+                Me("SubscriptionReminderDays") = value
+            End Set
+        End Property
+
     End Class
 
 End Namespace
