@@ -531,6 +531,7 @@ Namespace Infragistics.Win.UltraWinEditors
 
         ''' <summary>Rebuilds the items from the bound list (each item's value from ValueMember, text from DisplayMember).</summary>
         Private Sub LoadDataSource()
+            If Initializing Then Return
             BoundList = Nothing
             If _DataSource Is Nothing Then
                 If FromDataSource Then
@@ -627,6 +628,11 @@ Namespace Infragistics.Win.UltraWinEditors
         Protected Overrides Sub OnBackColorChanged(e As EventArgs)
             MyBase.OnBackColorChanged(e)
             Combo.BackColor = BackColor
+        End Sub
+
+        Public Overrides Sub EndInit()
+            MyBase.EndInit()
+            If _DataSource IsNot Nothing Then LoadDataSource()
         End Sub
     End Class
 

@@ -151,7 +151,7 @@ Namespace Infragistics.Win.UltraWinTabControl
         Public Sub New()
             _Tabs = New UltraTabsCollection(Me)
             Strip.Dock = DockStyle.Top
-            Strip.Height = Strip.ItemSize.Height + 4
+            Strip.Height = Strip.Font.Height + 12
             Strip.TabStop = False
             Controls.Add(Strip)
         End Sub
