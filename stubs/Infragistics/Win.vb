@@ -283,9 +283,6 @@ Namespace Infragistics.Win
             Return Item
         End Function
 
-        Public Function Add(dataValue As Object) As ValueListItem
-            Return Add(dataValue, Nothing)
-        End Function
 
         Public Function Add(item As ValueListItem) As ValueListItem
             Items.Add(item)
