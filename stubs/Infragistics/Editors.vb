@@ -768,10 +768,8 @@ Namespace Infragistics.Win.UltraWinEditors
     Public Class UltraDateTimeEditor
         Inherits EditorHostBase
 
-        Private WithEvents Picker As New DateTimePicker()
+        Private ReadOnly Picker As New DateTimePicker()
         Private _MaskInput As String
-
-        Public Event ValueChanged As EventHandler
 
         Public Sub New()
             Picker.Dock = DockStyle.Fill
@@ -794,16 +792,6 @@ Namespace Infragistics.Win.UltraWinEditors
             End Set
         End Property
 
-        Public Property Value As Object
-            Get
-                Return Picker.Value
-            End Get
-            Set(value As Object)
-                If value Is Nothing OrElse TypeOf value Is DBNull Then Return
-                DateTime = CDate(value)
-            End Set
-        End Property
-
         Public Property MaskInput As String
             Get
                 Return _MaskInput
@@ -821,9 +809,6 @@ Namespace Infragistics.Win.UltraWinEditors
         Public Property SpinButtonDisplayStyle As ButtonDisplayStyle
         Public Property SpinWrap As Boolean
 
-        Private Sub Picker_ValueChanged(sender As Object, e As EventArgs) Handles Picker.ValueChanged
-            RaiseEvent ValueChanged(Me, EventArgs.Empty)
-        End Sub
     End Class
 
     ''' <summary>A radio button per item; CheckedIndex and Value (the checked item's DataValue) are linked.</summary>
@@ -898,13 +883,6 @@ Namespace Infragistics.Win.UltraWinEditors
             Set(value As Object)
                 CheckedIndex = _Items.IndexOfValue(value)
             End Set
-        End Property
-
-        Public ReadOnly Property CheckedItem As ValueListItem
-            Get
-                If _CheckedIndex < 0 OrElse _CheckedIndex >= _Items.Count Then Return Nothing
-                Return _Items(_CheckedIndex)
-            End Get
         End Property
 
         Private Sub Items_Changed(sender As Object, e As EventArgs) Handles _Items.Changed

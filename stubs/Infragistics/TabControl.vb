@@ -69,13 +69,6 @@ Namespace Infragistics.Win.UltraWinTabControl
                 If Owner IsNot Nothing Then Owner.RefreshTabs()
             End Set
         End Property
-
-        Public ReadOnly Property Index As Integer
-            Get
-                If Owner Is Nothing Then Return -1
-                Return Owner.Tabs.IndexOf(Me)
-            End Get
-        End Property
     End Class
 
     Public Class UltraTabsCollection
@@ -86,12 +79,6 @@ Namespace Infragistics.Win.UltraWinTabControl
 
         Friend Sub New(owner As UltraTabControl)
             Me.Owner = owner
-        End Sub
-
-        Public Sub Add(tab As UltraTab)
-            tab.Owner = Owner
-            Tabs.Add(tab)
-            Owner.RefreshTabs()
         End Sub
 
         Public Sub AddRange(tabs As UltraTab())
