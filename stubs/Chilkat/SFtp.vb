@@ -68,6 +68,7 @@ Namespace Chilkat
                 Return True
             Catch ex As Exception
                 ErrorText = ex.Message
+                If Client IsNot Nothing Then Client.Dispose()
                 Client = Nothing
                 Return False
             End Try
