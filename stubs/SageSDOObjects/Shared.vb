@@ -132,7 +132,7 @@ Namespace SageSDOObjects
         ''' Makes the demo company in an existing Demodata\Accdata folder that holds none yet: runs
         ''' COMPANY.SQL into a new SQLite file, copies VERSION.TXT and writes a blank image into
         ''' IMAGES for each stock web image. The file is built under a temporary name and then moved
-        ''' into place, so no program opens a half-made company.
+        ''' into place, so no program or thread opens a half-made company.
         ''' </summary>
         Private Shared Sub MakeDemoData(ByVal Folder As String)
             If Not IsDemoFolder(Folder) OrElse Not Directory.Exists(Folder) Then Return
@@ -141,46 +141,52 @@ Namespace SageSDOObjects
             Dim Template As String = Path.Combine(Path.GetDirectoryName(GetType([Shared]).Assembly.Location), "SageDemoData")
             If Not File.Exists(Path.Combine(Template, "COMPANY.SQL")) Then Return
 
-            Dim TempFile As String = DataFile & "." & Process.GetCurrentProcess().Id & ".tmp"
-            File.Delete(TempFile)
-            Using Company As New OdbcConnection(ConnectionString(TempFile, True, 30))
-                Company.Open()
-                ' The driver runs one statement per command inside a transaction. In the script each
-                ' statement ends with ";" at the end of a line, and "--" starts a comment line.
-                Using Transaction As OdbcTransaction = Company.BeginTransaction()
-                    Dim Statement As New Text.StringBuilder()
-                    For Each Line As String In File.ReadAllLines(Path.Combine(Template, "COMPANY.SQL"))
-                        If Line.TrimStart().StartsWith("--") Then Continue For
-                        Statement.AppendLine(Line)
-                        If Line.TrimEnd().EndsWith(";") Then
-                            Using Command As New OdbcCommand(Statement.ToString(), Company, Transaction)
-                                Command.ExecuteNonQuery()
+            SyncLock MakingDemoData
+                If File.Exists(DataFile) Then Return
+                Dim TempFile As String = DataFile & "." & Guid.NewGuid().ToString("N") & ".tmp"
+                Try
+                    Using Company As New OdbcConnection(ConnectionString(TempFile, True, 30))
+                        Company.Open()
+                        ' The driver runs one statement per command inside a transaction. In the
+                        ' script each statement ends with ";" at the end of a line, and "--" starts
+                        ' a comment line.
+                        Using Transaction As OdbcTransaction = Company.BeginTransaction()
+                            Dim Statement As New Text.StringBuilder()
+                            For Each Line As String In File.ReadAllLines(Path.Combine(Template, "COMPANY.SQL"))
+                                If Line.TrimStart().StartsWith("--") Then Continue For
+                                Statement.AppendLine(Line)
+                                If Line.TrimEnd().EndsWith(";") Then
+                                    Using Command As New OdbcCommand(Statement.ToString(), Company, Transaction)
+                                        Command.ExecuteNonQuery()
+                                    End Using
+                                    Statement.Clear()
+                                End If
+                            Next
+                            Transaction.Commit()
+                        End Using
+
+                        Dim ImagesFolder As String = Path.Combine(Folder, "IMAGES")
+                        Directory.CreateDirectory(ImagesFolder)
+                        Using Command As New OdbcCommand("SELECT DISTINCT WEB_IMAGE_FILE FROM STOCK WHERE WEB_IMAGE_FILE <> '' AND WEB_IMAGE_FILE NOT LIKE '%(none)%'", Company)
+                            Using Reader As OdbcDataReader = Command.ExecuteReader()
+                                While Reader.Read()
+                                    WriteBlankImage(Path.Combine(ImagesFolder, Reader.GetString(0)))
+                                End While
                             End Using
-                            Statement.Clear()
-                        End If
-                    Next
-                    Transaction.Commit()
-                End Using
-
-                Dim ImagesFolder As String = Path.Combine(Folder, "IMAGES")
-                Directory.CreateDirectory(ImagesFolder)
-                Using Command As New OdbcCommand("SELECT DISTINCT WEB_IMAGE_FILE FROM STOCK WHERE WEB_IMAGE_FILE <> '' AND WEB_IMAGE_FILE NOT LIKE '%(none)%'", Company)
-                    Using Reader As OdbcDataReader = Command.ExecuteReader()
-                        While Reader.Read()
-                            WriteBlankImage(Path.Combine(ImagesFolder, Reader.GetString(0)))
-                        End While
+                        End Using
                     End Using
-                End Using
-            End Using
 
-            File.Copy(Path.Combine(Template, VersionFileName), Path.Combine(Folder, VersionFileName), True)
-            Try
-                File.Move(TempFile, DataFile)
-            Catch ex As IOException
-                ' Another program made the demo company at the same moment; its copy stays.
-                File.Delete(TempFile)
-            End Try
+                    File.Copy(Path.Combine(Template, VersionFileName), Path.Combine(Folder, VersionFileName), True)
+                    File.Move(TempFile, DataFile)
+                Catch ex As IOException When File.Exists(DataFile)
+                    ' Another program made the demo company at the same moment; its copy stays.
+                Finally
+                    If File.Exists(TempFile) Then File.Delete(TempFile)
+                End Try
+            End SyncLock
         End Sub
+
+        Private Shared ReadOnly MakingDemoData As New Object()
 
         Private Shared Sub WriteBlankImage(ByVal ImageFile As String)
             If File.Exists(ImageFile) Then Return
