@@ -65,7 +65,7 @@ Namespace Infragistics.Win.UltraWinGrid
             AddHandler View.CurrentCellChanged, AddressOf View_CurrentCellChanged
             AddHandler View.SelectionChanged, AddressOf View_SelectionChanged
             AddHandler View.CellMouseClick, AddressOf View_CellMouseClick
-            AddHandler View.CellDoubleClick, AddressOf View_CellDoubleClick
+            AddHandler View.CellContentClick, AddressOf View_CellContentClick
             AddHandler View.ColumnHeaderMouseClick, AddressOf View_ColumnHeaderMouseClick
             AddHandler View.KeyDown, AddressOf View_KeyDown
             AddHandler View.MouseDown, Sub(s, e) OnMouseDown(e)
@@ -605,9 +605,13 @@ Namespace Infragistics.Win.UltraWinGrid
         Private Sub View_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs)
             EditingCell = If(View.CurrentCell Is Nothing, Nothing, ModelCell(View.CurrentCell.RowIndex, View.CurrentCell.ColumnIndex))
             If EditBox IsNot e.Control Then
-                If EditBox IsNot Nothing Then RemoveHandler EditBox.TextChanged, AddressOf EditBox_TextChanged
+                If EditBox IsNot Nothing Then
+                    RemoveHandler EditBox.TextChanged, AddressOf EditBox_TextChanged
+                    RemoveHandler EditBox.MouseDown, AddressOf EditBox_MouseDown
+                End If
                 EditBox = e.Control
                 AddHandler EditBox.TextChanged, AddressOf EditBox_TextChanged
+                AddHandler EditBox.MouseDown, AddressOf EditBox_MouseDown
             End If
         End Sub
 
@@ -617,15 +621,40 @@ Namespace Infragistics.Win.UltraWinGrid
             RaiseEvent CellChange(Me, New CellEventArgs(EditingCell))
         End Sub
 
+        Private Sub EditBox_MouseDown(sender As Object, e As MouseEventArgs)
+            If e.Button = MouseButtons.Left Then NoteMouseDown(EditingCell)
+        End Sub
+
         Private Sub View_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs)
             If PendingCell IsNot Nothing AndAlso Not PendingFromList Then ClearPending()
             EditingCell = Nothing
         End Sub
 
         Private Sub View_CurrentCellDirtyStateChanged(sender As Object, e As EventArgs)
-            If Syncing > 0 OrElse Not View.IsCurrentCellDirty OrElse Not TypeOf View.CurrentCell Is DataGridViewCheckBoxCell Then Return
+            If Syncing > 0 OrElse Not View.IsCurrentCellDirty Then Return
+            CheckToggled()
+        End Sub
+
+        Private Sub View_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+            If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso TypeOf View(e.ColumnIndex, e.RowIndex) Is DataGridViewCheckBoxCell Then
+                BeginInvoke(New MethodInvoker(AddressOf CheckToggled))
+            End If
+        End Sub
+
+        ''' <summary>A check box cell was clicked: CellChange (Text is the new state), then the value is stored.</summary>
+        Private Sub CheckToggled()
+            If View.CurrentCell Is Nothing OrElse Not TypeOf View.CurrentCell Is DataGridViewCheckBoxCell Then Return
             Dim Cell = ModelCell(View.CurrentCell.RowIndex, View.CurrentCell.ColumnIndex)
             If Cell Is Nothing Then Return
+            Dim Edited As Boolean
+            Try
+                Edited = Convert.ToBoolean(View.CurrentCell.EditedFormattedValue)
+            Catch ex As Exception
+                Return
+            End Try
+            Dim Old = Cell.Value
+            If Old IsNot Nothing AndAlso Not TypeOf Old Is DBNull AndAlso Convert.ToBoolean(Old) = Edited Then Return
+            If (Old Is Nothing OrElse TypeOf Old Is DBNull) AndAlso Not Edited Then Return
             If Not CanEdit(Cell) Then
                 View.CancelEdit()
                 Return
@@ -640,11 +669,9 @@ Namespace Infragistics.Win.UltraWinGrid
                 CommitPendingList()
                 Return
             End If
-            Dim V = Convert.ToBoolean(View.CurrentCell.EditedFormattedValue)
-            SetPending(Cell, V.ToString(), Nothing, False)
+            SetPending(Cell, Edited.ToString(), Edited, True)
             RaiseEvent CellChange(Me, New CellEventArgs(Cell))
-            If View.IsCurrentCellDirty Then View.CommitEdit(DataGridViewDataErrorContexts.Commit)
-            If PendingCell Is Cell Then ClearPending()
+            CommitPendingList()
         End Sub
 
         Private Sub View_CellValueNeeded(sender As Object, e As DataGridViewCellValueEventArgs)
@@ -776,10 +803,19 @@ Namespace Infragistics.Win.UltraWinGrid
             If CanEdit(cell) Then View.BeginEdit(cell.Row.Band.CellClickAction() = CellClickAction.EditAndSelectText)
         End Sub
 
-        Private Sub View_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs)
-            Dim Cell = ModelCell(e.RowIndex, e.ColumnIndex)
-            If Cell Is Nothing OrElse Cell.Row.IsTemplate Then Return
-            RaiseEvent DoubleClickCell(Me, New DoubleClickCellEventArgs(Cell))
+        Private LastDownCell As UltraGridCell
+        Private LastDownTime As Date
+
+        ''' <summary>A left mouse-down on a cell (on the view or on its editor); the second on the same cell in time is a double click.</summary>
+        Friend Sub NoteMouseDown(cell As UltraGridCell)
+            Dim Now = Date.Now
+            If cell IsNot Nothing AndAlso cell Is LastDownCell AndAlso (Now - LastDownTime).TotalMilliseconds <= SystemInformation.DoubleClickTime Then
+                LastDownCell = Nothing
+                If Not cell.Row.IsTemplate AndAlso Not cell.Row.IsFilterRow Then RaiseEvent DoubleClickCell(Me, New DoubleClickCellEventArgs(cell))
+                Return
+            End If
+            LastDownCell = cell
+            LastDownTime = Now
         End Sub
 
         Private Sub View_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs)
@@ -982,12 +1018,20 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            ClickTaken = False
             If Owner.CreationFilter IsNot Nothing Then
                 Dim Element = Owner.BuildElements().ElementFromPoint(e.Location)
                 While Element IsNot Nothing
-                    If Element.OnClick(e) Then Return
+                    If Element.OnClick(e) Then
+                        ClickTaken = True
+                        Return
+                    End If
                     Element = Element.Parent
                 End While
+            End If
+            If e.Button = MouseButtons.Left Then
+                Dim Hit = HitTest(e.X, e.Y)
+                Owner.NoteMouseDown(If(Hit.Type = DataGridViewHitTestType.Cell, Owner.ModelCell(Hit.RowIndex, Hit.ColumnIndex), Nothing))
             End If
             Owner.UserActing += 1
             Try
@@ -997,7 +1041,19 @@ Namespace Infragistics.Win.UltraWinGrid
             End Try
         End Sub
 
+        ''' <summary>True after a mouse-down that an element of the creation filter took: the view ignores that click.</summary>
+        Private ClickTaken As Boolean
+
+        Protected Overrides Sub OnClick(e As EventArgs)
+            If Not ClickTaken Then MyBase.OnClick(e)
+        End Sub
+
+        Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
+            If Not ClickTaken Then MyBase.OnMouseClick(e)
+        End Sub
+
         Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
+            If ClickTaken Then Return
             Owner.UserActing += 1
             Try
                 MyBase.OnMouseUp(e)
