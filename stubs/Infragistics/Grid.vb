@@ -1235,6 +1235,11 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
 
+        ''' <summary>Forgets the child rows (after the grid binds afresh).</summary>
+        Friend Sub ResetChildBands()
+            _ChildBands = Nothing
+        End Sub
+
         Friend Function GetCell(column As UltraGridColumn) As UltraGridCell
             Dim Cell As UltraGridCell = Nothing
             If Not CellObjects.TryGetValue(column, Cell) Then
@@ -1911,9 +1916,14 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim List = ResolveList()
             Dim Bands = _Layout.BandList.Items
             Bands.Clear()
+            Dim OldBand = If(_Rows Is Nothing, Nothing, _Rows.Band)
             If List Is Nothing Then
                 Bands.AddRange(_Layout.DesignerBands)
-                _Rows = New RowsCollection(Me, RootBand(), Nothing)
+                If _Rows Is Nothing Then _Rows = New RowsCollection(Me, RootBand(), Nothing)
+                _Rows.Band = RootBand()
+                _Rows.List = Nothing
+                _Rows.Reconcile(True)
+                _Rows.TemplateAddRow = Nothing
                 OnBound()
                 Return
             End If
@@ -1924,6 +1934,8 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim Roots = _Layout.DesignerBands.FindAll(Function(b) b.ParentIndex < 0)
                 If Roots.Count = 1 AndAlso String.IsNullOrEmpty(ListName) Then Root = Roots(0)
             End If
+            ' Binding again to a list of the same name keeps the band (and the settings made on its columns).
+            If Root Is Nothing AndAlso OldBand IsNot Nothing AndAlso Not _Layout.DesignerBands.Contains(OldBand) AndAlso OldBand.Key = ListName Then Root = OldBand
             If Root Is Nothing Then
                 Root = New UltraGridBand(ListName, -1)
                 Root.Override.Owner = _Layout
@@ -1933,8 +1945,14 @@ Namespace Infragistics.Win.UltraWinGrid
             Root.ListProperty = Nothing
             Bands.Add(Root)
             BuildColumns(Root, ListBindingHelper.GetListItemProperties(List), New List(Of PropertyDescriptor))
-            _Rows = New RowsCollection(Me, Root, Nothing)
+            ' The rows collection is kept, so rows of items still in the list stay the same objects.
+            If _Rows Is Nothing Then _Rows = New RowsCollection(Me, Root, Nothing)
+            If _Rows.Band IsNot Root Then _Rows.TemplateAddRow = Nothing
+            _Rows.Band = Root
             _Rows.List = List
+            For Each r In _Rows.Items
+                r.ResetChildBands()
+            Next
             RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(_Layout))
             _Rows.Reconcile(True)
             SortRows(_Rows)
@@ -2067,9 +2085,10 @@ Namespace Infragistics.Win.UltraWinGrid
                 Select Case e.ListChangedType
                     Case ListChangedType.PropertyDescriptorAdded, ListChangedType.PropertyDescriptorChanged, ListChangedType.PropertyDescriptorDeleted
                         If RowSet Is _Rows Then
-                            _Layout.BandList.Items.RemoveAll(Function(b) b IsNot RowSet.Band)
-                            BuildColumns(RowSet.Band, ListBindingHelper.GetListItemProperties(RowSet.List), New List(Of PropertyDescriptor))
-                            OnLayoutChanged()
+                            ' New columns (or a new source behind a BindingSource): bind afresh, keeping the rows.
+                            BindPending = True
+                            EnsureBound()
+                            Return
                         End If
                     Case ListChangedType.ItemChanged
                         If async Then

@@ -20,6 +20,8 @@ Namespace Infragistics.Win.UltraWinGrid
         Private PendingAddRow As UltraGridRow
         Private AddingNew As Boolean
         Private Syncing As Integer
+        Private Pushing As Boolean
+        Private RebuildQueued As Boolean
         ''' <summary>More than 0 while the view handles the user's mouse or keys (its selection changes are then the user's).</summary>
         Friend UserActing As Integer
         Private LayoutDirty As Boolean = True
@@ -243,6 +245,17 @@ Namespace Infragistics.Win.UltraWinGrid
         ''' <summary>Sets the view's rows: filter row, add-row at the top, fixed rows, the other visible rows, add-row at the bottom.</summary>
         Private Sub RebuildRows()
             If AddingNew Then Return
+            If Pushing Then
+                ' The view is storing an edit: it must not lose rows under it; rebuilt once it is done.
+                If Not RebuildQueued AndAlso IsHandleCreated Then
+                    RebuildQueued = True
+                    BeginInvoke(New MethodInvoker(Sub()
+                                                      RebuildQueued = False
+                                                      RebuildRows()
+                                                  End Sub))
+                End If
+                Return
+            End If
             Dim Root = Rows
             Dim Band = Root.Band
             DisplayRows.Clear()
@@ -336,7 +349,7 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Friend Function ModelRow(rowIndex As Integer) As UltraGridRow
-            If rowIndex < 0 OrElse rowIndex >= DisplayRows.Count Then Return Nothing
+            If rowIndex < 0 OrElse rowIndex >= DisplayRows.Count OrElse DisplayRows(rowIndex).Removed Then Return Nothing
             Return DisplayRows(rowIndex)
         End Function
 
@@ -699,6 +712,15 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Private Sub View_CellValuePushed(sender As Object, e As DataGridViewCellValueEventArgs)
+            Pushing = True
+            Try
+                PushValue(e)
+            Finally
+                Pushing = False
+            End Try
+        End Sub
+
+        Private Sub PushValue(e As DataGridViewCellValueEventArgs)
             Dim Row = ModelRow(e.RowIndex)
             If Row Is Nothing OrElse e.ColumnIndex >= DisplayColumns.Count Then Return
             Dim Col = DisplayColumns(e.ColumnIndex)
