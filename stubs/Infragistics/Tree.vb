@@ -493,7 +493,7 @@ Namespace Infragistics.Win.UltraWinTree
             AddHandler View.AfterLabelEdit, AddressOf View_AfterLabelEdit
             AddHandler View.AfterExpand, Sub(s, e) RequestRefresh()
             AddHandler View.AfterCollapse, Sub(s, e) RequestRefresh()
-            AddHandler View.MouseDown, Sub(s, e) OnMouseDown(e)
+            AddHandler View.MouseDown, AddressOf View_MouseDown
             AddHandler View.MouseUp, Sub(s, e) OnMouseUp(e)
             AddHandler View.MouseMove, Sub(s, e) OnMouseMove(e)
             AddHandler View.DoubleClick, Sub(s, e) OnDoubleClick(e)
@@ -669,6 +669,15 @@ Namespace Infragistics.Win.UltraWinTree
         End Function
 
 #Region "Events of the view"
+        Private Sub View_MouseDown(sender As Object, e As MouseEventArgs)
+            ' A left press selects the node under it at once (so a drag started from it moves that node).
+            If e.Button = MouseButtons.Left Then
+                Dim N = View.GetNodeAt(e.X, e.Y)
+                If N IsNot Nothing AndAlso View.SelectedNode IsNot N Then View.SelectedNode = N
+            End If
+            OnMouseDown(e)
+        End Sub
+
         Private Sub View_AfterSelect(sender As Object, e As TreeViewEventArgs)
             If Not EventsOn OrElse e.Node Is Nothing Then Return
             RaiseEvent AfterSelect(Me, New SelectEventArgs(SelectedNodes))
