@@ -35,7 +35,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Private EditingCell As UltraGridCell
         Private EditBox As Control
         Private _CreationFilter As IUIElementCreationFilter
-        Private ReadOnly BoldFonts As New Dictionary(Of Font, Font)
+        Private ReadOnly Fonts As New Dictionary(Of String, Font)
 
         Public Event AfterCellListCloseUp As EventHandler(Of CellEventArgs)
         Public Event AfterCellUpdate As EventHandler(Of CellEventArgs)
@@ -914,10 +914,13 @@ Namespace Infragistics.Win.UltraWinGrid
             End Select
             If a.FontData.Bold = DefaultableBoolean.True OrElse a.FontData.SizeInPoints > 0 Then
                 Dim Basis = If(style.Font, View.Font)
+                Dim Size = If(a.FontData.SizeInPoints > 0, a.FontData.SizeInPoints, Basis.SizeInPoints)
+                Dim Look = If(a.FontData.Bold = DefaultableBoolean.True, FontStyle.Bold, Basis.Style)
+                Dim Key = Basis.FontFamily.Name & "|" & Size & "|" & CInt(Look)
                 Dim F As Font = Nothing
-                If Not BoldFonts.TryGetValue(Basis, F) Then
-                    F = New Font(Basis.FontFamily, If(a.FontData.SizeInPoints > 0, a.FontData.SizeInPoints, Basis.SizeInPoints), If(a.FontData.Bold = DefaultableBoolean.True, FontStyle.Bold, Basis.Style))
-                    BoldFonts(Basis) = F
+                If Not Fonts.TryGetValue(Key, F) Then
+                    F = New Font(Basis.FontFamily, Size, Look)
+                    Fonts(Key) = F
                 End If
                 style.Font = F
             End If
@@ -1164,7 +1167,7 @@ Namespace Infragistics.Win.UltraWinGrid
                     End Using
                     TextRenderer.DrawText(graphics, CInt(Part * 100) & "%", cellStyle.Font, Inner, cellStyle.ForeColor, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
                 Case Else
-                    Dim HasButton = Kind = UltraGrid.CellKind.DropDown OrElse Kind = UltraGrid.CellKind.DropDownList OrElse Kind = UltraGrid.CellKind.EditButton
+                    Dim HasButton = (Kind = UltraGrid.CellKind.DropDown OrElse Kind = UltraGrid.CellKind.DropDownList) AndAlso Cell.EffectiveActivation = Activation.AllowEdit OrElse Kind = UltraGrid.CellKind.EditButton
                     If Img Is Nothing AndAlso Not HasButton Then
                         MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, cellState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts)
                         Return
