@@ -194,7 +194,7 @@ Imports System.IO
         End If
 
         Dim f As New CheckForUpdates(HostApp)
-        f.Init()
+        f.CheckForLiveUpdates()
 
         f.ShowDialog(Me)
 

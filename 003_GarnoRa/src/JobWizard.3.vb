@@ -257,7 +257,7 @@ Partial Public Class JobWizard
             ' is deleted when the add-in has no table of that name.
             If (From Items As DataTable In DataExportDataSet.Tables
                 Select Items
-                Where Items.TableName = CurrentMapping.Schema.TableName).Count = 0 Then
+                Where Items.TableName = CurrentMapping.Schema.NameOdbc).Count = 0 Then
                 ' table does not exist, delete the TableMapRecord
                 CurrentMapping.Mapped.Delete()
             End If
@@ -268,7 +268,7 @@ Partial Public Class JobWizard
             ' Add-in tables with no Sage table of the same name are skipped, so they get no
             ' mappings.
             Dim CurrentMappedTable = (From M In SageSchema.SageTables
-                            Where M.TableName = CurrentExtTable.TableName).FirstOrDefault
+                            Where M.NameOdbc = CurrentExtTable.TableName).FirstOrDefault
 
             If CurrentMappedTable IsNot Nothing Then
                 ' Hey it is mapped, now make sure it has been correctly put up in the normalise table
@@ -288,7 +288,7 @@ Partial Public Class JobWizard
                 For Each CurrentExtField As DataColumn In CurrentExtTable.Columns
                     Dim CurrentMappedSageColumn = (From M In SageSchema.SageFields
                             Where M.TableID = CurrentMappedTable.TableID AndAlso
-                                M.FieldName = CurrentExtField.ColumnName).FirstOrDefault
+                                M.NameOdbc = CurrentExtField.ColumnName).FirstOrDefault
 
                     ' Add-in columns named like a Sage field of this table become field mappings.
                     ' Every other column becomes a custom field.
@@ -327,10 +327,10 @@ Partial Public Class JobWizard
         For Each CurrentExtRelationship As DataRelation In DataExportDataSet.Relations
             ' Take the first table pair that have the same name as a sage table pair
             Dim SageParentTable = (From M In SageSchema.SageTables
-                    Where M.TableName = CurrentExtRelationship.ParentTable.TableName).FirstOrDefault
+                    Where M.NameOdbc = CurrentExtRelationship.ParentTable.TableName).FirstOrDefault
 
             Dim SageChildTable = (From M In SageSchema.SageTables
-                    Where M.TableName = CurrentExtRelationship.ChildTable.TableName).FirstOrDefault
+                    Where M.NameOdbc = CurrentExtRelationship.ChildTable.TableName).FirstOrDefault
 
             If SageParentTable IsNot Nothing AndAlso
                     SageChildTable IsNot Nothing Then

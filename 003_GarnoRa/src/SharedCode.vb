@@ -21,6 +21,7 @@ Imports GarnoRa.Exporters
 Module SharedCode
 
     Public ActiveJob As DataDataSet.JobsRow
+    Public Applicense As New SharedLicense
     Public ServerExpires As String = ""
 
     Public AppDataSet As New DataDataSet

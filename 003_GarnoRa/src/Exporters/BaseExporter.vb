@@ -1527,7 +1527,7 @@ CancelPending:
             Dim DataSetCount As Integer = 3
 
             If Job.SOIDataSource = SOIDataSource.Invoices Then
-                If Job.SOIInvoicePaidFilter <> SOIInvoicePaidFilter.All Then
+                If Job.SOIInvoicePaidFilter <> SOIInvoicePaidFilter.Both Then
                     DataSetCount += 1
                     ' AUDIT_HEADER rows are loaded only to decide paid status per account and
                     ' invoice number. The table is removed from SageData before export.
@@ -1810,7 +1810,7 @@ CancelPending:
 
 
                     If Job.SOIDataSource = SOIDataSource.Invoices Then
-                        If Job.SOIInvoicePaidFilter <> SOIInvoicePaidFilter.All Then
+                        If Job.SOIInvoicePaidFilter <> SOIInvoicePaidFilter.Both Then
 
                             ' Paid drops orders that have any audit line for the same ACCOUNT_REF
                             ' and INV_REF still flagged N. UnPaid drops orders that have none.
@@ -2239,7 +2239,7 @@ CancelPending2:
             If ExportTable.ExportAlias <> "" Then
                 sagetableName = ExportTable.ExportAlias
             Else
-                Dim sageTableSchema = SageSchema.SageTables.Select("TableID=" & ExportTable.TableID)(0)
+                Dim sageTableSchema As SageSchema.SageTablesRow = SageSchema.SageTables.Select("TableID=" & ExportTable.TableID)(0)
                 sagetableName = sageTableSchema.NameOdbc
             End If
             FileNameExpression = System.Text.RegularExpressions.Regex.Replace(FileNameExpression, "{table}", sagetableName, Text.RegularExpressions.RegexOptions.IgnoreCase)
