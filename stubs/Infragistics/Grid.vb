@@ -2346,88 +2346,12 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property DropDownWidth As Integer
     End Class
 
-    ''' <summary>A combo box over bound rows: shows DisplayMember, Value is the ValueMember of the chosen row.
-    ''' Grid columns may use it as their editor (its rows are then the cells' list).</summary>
+    ''' <summary>A list of bound rows used as a grid column's editor (its rows are the cells' list): DisplayMember is
+    ''' shown, ValueMember stored. The callers keep it hidden.</summary>
     Public Class UltraCombo
         Inherits UltraDropDownBase
 
-        Private ReadOnly Box As New ComboBox()
-        Private Filling As Boolean
-        Private _Value As Object
-
-        Public Event ValueChanged As EventHandler
-
-        Public Sub New()
-            Box.Dock = DockStyle.Fill
-            Box.DropDownStyle = ComboBoxStyle.DropDownList
-            Controls.Add(Box)
-            AddHandler Box.SelectedIndexChanged, AddressOf Box_SelectedIndexChanged
-        End Sub
-
         Public Property CharacterCasing As CharacterCasing
-
-        Public Property Value As Object
-            Get
-                Return _Value
-            End Get
-            Set(value As Object)
-                If ValueListItem.ValuesEqual(_Value, value) Then Return
-                _Value = value
-                ShowValue()
-                RaiseEvent ValueChanged(Me, EventArgs.Empty)
-            End Set
-        End Property
-
-        Public Overrides Property Text As String
-            Get
-                Return Box.Text
-            End Get
-            Set(value As String)
-                Dim V = GetValue(value)
-                If V IsNot Nothing Then Me.Value = V
-            End Set
-        End Property
-
-        Friend Overrides Sub OnBound()
-            FillBox()
-        End Sub
-
-        Friend Overrides Sub OnRowsChanged(rows As RowsCollection)
-            FillBox()
-        End Sub
-
-        Private Sub FillBox()
-            Filling = True
-            Try
-                Box.Items.Clear()
-                For Each Item In GetValueListItems()
-                    Box.Items.Add(Item)
-                Next
-            Finally
-                Filling = False
-            End Try
-            ShowValue()
-        End Sub
-
-        Private Sub ShowValue()
-            Filling = True
-            Try
-                Box.SelectedIndex = -1
-                For i = 0 To Box.Items.Count - 1
-                    If CType(Box.Items(i), ValueListItem).HasValue(_Value) Then
-                        Box.SelectedIndex = i
-                        Exit For
-                    End If
-                Next
-            Finally
-                Filling = False
-            End Try
-        End Sub
-
-        Private Sub Box_SelectedIndexChanged(sender As Object, e As EventArgs)
-            If Filling OrElse Box.SelectedItem Is Nothing Then Return
-            Value = CType(Box.SelectedItem, ValueListItem).DataValue
-        End Sub
     End Class
 #End Region
 
