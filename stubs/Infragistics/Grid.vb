@@ -1790,9 +1790,13 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Event InitializeLayout As EventHandler(Of InitializeLayoutEventArgs)
         Public Event InitializeRow As EventHandler(Of InitializeRowEventArgs)
 
+        Private ReadOnly UIThread As Threading.Thread = Threading.Thread.CurrentThread
+        Private ReadOnly UIContext As Threading.SynchronizationContext
+
         Protected Sub New()
             _Layout = New UltraGridLayout(Me)
             _Selected = New Selected(Me)
+            UIContext = Threading.SynchronizationContext.Current
         End Sub
 
         Public ReadOnly Property DisplayLayout As UltraGridLayout
@@ -2066,9 +2070,9 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Private Sub List_ListChanged(sender As Object, e As ListChangedEventArgs)
-            If IsHandleCreated AndAlso InvokeRequired Then
+            If Threading.Thread.CurrentThread IsNot UIThread AndAlso UIContext IsNot Nothing Then
                 ' Changes made on another thread are taken in on the UI thread, without waiting.
-                BeginInvoke(New Action(Of Object, ListChangedEventArgs)(AddressOf OnListChangedAsync), sender, e)
+                UIContext.Post(Sub() OnListChangedAsync(sender, e), Nothing)
                 Return
             End If
             OnListChanged(CType(sender, IBindingList), e, False)
