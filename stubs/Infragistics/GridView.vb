@@ -188,7 +188,7 @@ Namespace Infragistics.Win.UltraWinGrid
         ''' <summary>Builds the view's columns from band 0 (visible columns by fixed state and position).</summary>
         Private Sub ApplyLayout()
             LayoutQueued = False
-            If Not LayoutDirty Then Return
+            If Not LayoutDirty OrElse IsDisposed Then Return
             LayoutDirty = False
             Dim Band = Rows.Band
             If View.IsCurrentCellInEditMode Then View.EndEdit()
@@ -244,10 +244,10 @@ Namespace Infragistics.Win.UltraWinGrid
 
         ''' <summary>Sets the view's rows: filter row, add-row at the top, fixed rows, the other visible rows, add-row at the bottom.</summary>
         Private Sub RebuildRows()
-            If AddingNew Then Return
-            If Pushing Then
+            If AddingNew OrElse IsDisposed Then Return
+            If Pushing AndAlso IsHandleCreated Then
                 ' The view is storing an edit: it must not lose rows under it; rebuilt once it is done.
-                If Not RebuildQueued AndAlso IsHandleCreated Then
+                If Not RebuildQueued Then
                     RebuildQueued = True
                     BeginInvoke(New MethodInvoker(Sub()
                                                       RebuildQueued = False
@@ -513,11 +513,15 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Private Sub StoreFromUser(cell As UltraGridCell, v As Object)
+            Dim WasPushing = Pushing
+            Pushing = True
             Try
                 cell.SetValue(v, True)
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "Data Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 View.Invalidate()
+            Finally
+                Pushing = WasPushing
             End Try
         End Sub
 

@@ -765,6 +765,7 @@ Namespace Infragistics.Win.UltraWinTree
 
         Private Sub ApplyAppearances()
             RefreshQueued = False
+            If IsDisposed Then Return
             UpdateCheckBoxes()
             Dim TreeLook = _Override.NodeAppearanceIfSet
             For Each n In AllNodes()
