@@ -490,14 +490,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Sub AddRange(valueLists As ValueList())
             Items.AddRange(valueLists)
         End Sub
-        Public Sub Add(valueList As ValueList)
-            Items.Add(valueList)
-        End Sub
-        Default Public ReadOnly Property Item(key As String) As ValueList
-            Get
-                Return Items.Find(Function(v) String.Equals(v.Key, key, StringComparison.OrdinalIgnoreCase))
-            End Get
-        End Property
         Friend Function FindById(id As Integer) As ValueList
             Return Items.Find(Function(v) v.Id = id)
         End Function
@@ -953,12 +945,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Sub Clear()
             Items.Clear()
         End Sub
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Items.Count
-            End Get
-        End Property
     End Class
 #End Region
 
@@ -1114,21 +1100,9 @@ Namespace Infragistics.Win.UltraWinGrid
             Next
         End Sub
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Items.Count
-            End Get
-        End Property
-
         Default Public ReadOnly Property Item(index As Integer) As UltraGridChildBand
             Get
                 Return Items(index)
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(key As String) As UltraGridChildBand
-            Get
-                Return Items.Find(Function(c) String.Equals(c.Band.Key, key, StringComparison.OrdinalIgnoreCase))
             End Get
         End Property
     End Class
@@ -1364,12 +1338,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Default Public ReadOnly Property Item(index As Integer) As UltraGridCell
             Get
                 Return Row.GetCell(Row.Band.Columns(index))
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(column As UltraGridColumn) As UltraGridCell
-            Get
-                Return Row.GetCell(column)
             End Get
         End Property
 
@@ -1753,11 +1721,6 @@ Namespace Infragistics.Win.UltraWinGrid
             Get
                 If index <> 0 Then Throw New ArgumentOutOfRangeException(NameOf(index))
                 Return Region
-            End Get
-        End Property
-        Public ReadOnly Property Count As Integer
-            Get
-                Return 1
             End Get
         End Property
     End Class

@@ -193,27 +193,11 @@ Namespace Infragistics.Win.UltraWinToolbars
             If Manager IsNot Nothing Then Manager.ToolsChanged()
         End Sub
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Items.Count
-            End Get
-        End Property
-
-        Public Function Exists(key As String) As Boolean
-            Return Items.Exists(Function(t) t.Key = key)
-        End Function
-
         Default Public ReadOnly Property Item(key As String) As ToolBase
             Get
                 Dim Tool = Items.Find(Function(t) t.Key = key)
                 If Tool Is Nothing Then Throw New KeyNotFoundException("No tool with the key " & key)
                 Return Tool
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(index As Integer) As ToolBase
-            Get
-                Return Items(index)
             End Get
         End Property
 
@@ -265,7 +249,6 @@ Namespace Infragistics.Win.UltraWinToolbars
     End Class
 
     Public Class ToolbarsCollection
-        Implements IEnumerable
         Private ReadOnly Manager As UltraToolbarsManager
         Friend ReadOnly Items As New List(Of UltraToolbar)
 
@@ -278,21 +261,6 @@ Namespace Infragistics.Win.UltraWinToolbars
             Manager.ToolsChanged()
         End Sub
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Items.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(key As String) As UltraToolbar
-            Get
-                Return Items.Find(Function(t) t.Key = key)
-            End Get
-        End Property
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Items.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>An edge of the form where the manager's toolbars dock; the top one holds the menu bar and toolbars.</summary>

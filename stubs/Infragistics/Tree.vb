@@ -221,15 +221,6 @@ Namespace Infragistics.Win.UltraWinTree
             End Get
         End Property
 
-        Default Public ReadOnly Property Item(key As String) As UltraTreeNode
-            Get
-                For Each n As TreeNode In Inner
-                    If n.Name = key Then Return CType(n.Tag, UltraTreeNode)
-                Next
-                Return Nothing
-            End Get
-        End Property
-
         Friend Function ToArray() As UltraTreeNode()
             Dim Result(Inner.Count - 1) As UltraTreeNode
             For i = 0 To Inner.Count - 1
@@ -407,15 +398,6 @@ Namespace Infragistics.Win.UltraWinTree
             Get
                 Return Node.IsEditing
             End Get
-        End Property
-
-        Public Property Expanded As Boolean
-            Get
-                Return Node.IsExpanded
-            End Get
-            Set(value As Boolean)
-                If value Then Node.Expand() Else Node.Collapse()
-            End Set
         End Property
 
         Public Sub BringIntoView()
