@@ -201,6 +201,8 @@ Namespace Infragistics.Win.UltraWinGrid
                 DisplayColumns.Clear()
                 DisplayColumns.AddRange(Cols)
                 Dim Fit = DisplayLayout.AutoFitStyle
+                ' The view allows fill weights up to 65535 in all.
+                Dim Scale = Math.Min(1.0, 60000.0 / Math.Max(1, Cols.Sum(Function(c) Math.Max(c.Width, 5))))
                 For Each c In Cols
                     Dim Col As DataGridViewColumn
                     If IsCheckColumn(c) Then
@@ -211,7 +213,7 @@ Namespace Infragistics.Win.UltraWinGrid
                     Col.Name = c.Key
                     Col.HeaderText = c.Header.Caption
                     Col.Width = Math.Max(c.Width, 5)
-                    Col.FillWeight = Math.Max(c.Width, 5)
+                    Col.FillWeight = CSng(Math.Max(1.0, Math.Max(c.Width, 5) * Scale))
                     Col.SortMode = DataGridViewColumnSortMode.Programmatic
                     Col.Frozen = c.Header.Fixed
                     If c.LockedWidth Then Col.Resizable = DataGridViewTriState.False
