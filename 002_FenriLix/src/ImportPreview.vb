@@ -393,13 +393,13 @@ Public Class ImportPreview
 
                 For Each Product As SageFields.ProductsRow In SageFields1.Products
                     'assign column data types based on the sage field data type
-                    If vDataTable.Columns.Contains(Product.NameSDO) Then
+                    If vDataTable.Columns.Contains(Product.NameOdbc) Then
                         ' For example, a DataType of "Int32" becomes "System.Int32". GetType is
                         ' called with throwOnError and ignoreCase, so an unknown name throws. Only
-                        ' columns named like a field's NameSDO get a new type. The others keep
+                        ' columns named like a field's NameOdbc get a new type. The others keep
                         ' their cloned type.
                         Dim DtTyp As String = "System." & Product.DataType
-                        vDataTable.Columns(Product.NameSDO).DataType = System.Type.GetType(DtTyp, True, True)
+                        vDataTable.Columns(Product.NameOdbc).DataType = System.Type.GetType(DtTyp, True, True)
 
                     End If
 

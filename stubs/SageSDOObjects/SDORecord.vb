@@ -1,9 +1,10 @@
 ' Stand-in for Sage 50 Accounts' SDO records (the objects SageConnector.CreateObject makes), as
 ' 002_FenriLix and 003_GarnoRa use them late-bound: Record.Fields.Item(name).Value and
-' Record.Fields(name).Value, read and written. Not Sage's code. A record is one row of one table
+' Record.Fields(name).Value, read and written, and (002's import) Find, AddNew and Update. Not Sage's code. A record is one row of one table
 ' of the company's SQLite file; a field answers to its ODBC column name and to its SDO name
 ' (the company's SDO_FIELDS table lists those that differ).
 Imports System.Data.Odbc
+Imports System.Linq
 
 Namespace SageSDOObjects.Sage
 
@@ -48,6 +49,50 @@ Namespace SageSDOObjects.Sage
                     Return Found
                 End Using
             End Using
+        End Function
+
+        ''' <summary>
+        ''' Reads the first row whose field FieldName (ODBC or SDO name) equals Value; False, and every
+        ''' field empty, when there is none (002_FenriLix finds stock by STOCK_CODE or
+        ''' SUPPLIER_PART_NUMBER).
+        ''' </summary>
+        Public Function Find(ByVal FieldName As String, ByVal Value As Object) As Boolean
+            Return Read(_Fields.Item(FieldName).Name & " = ?", Value)
+        End Function
+
+        ''' <summary>Empties the record for a new row; Update adds it.</summary>
+        Public Sub AddNew()
+            RowId = 0
+            For Each Field As SDOField In _Fields.All
+                Field.Load(Nothing)
+            Next
+        End Sub
+
+        ''' <summary>
+        ''' Saves the fields written since the record was read: adds the row after AddNew, changes
+        ''' the row read otherwise, then reads it back (so fields not written show the table's
+        ''' defaults). Throws when the company refuses the row (a stock code already used).
+        ''' </summary>
+        Public Function Update() As Boolean
+            Dim Changed As List(Of SDOField) = _Fields.All.FindAll(Function(Field) Field.Changed)
+            If Changed.Count > 0 Then
+                Dim Names As IEnumerable(Of String) = Changed.Select(Function(Field) Field.Name)
+                Dim Sql As String = If(RowId = 0,
+                    "INSERT INTO " & TableName & " (" & String.Join(", ", Names) & ") VALUES (" & String.Join(", ", Names.Select(Function(Name) "?")) & ")",
+                    "UPDATE " & TableName & " SET " & String.Join(" = ?, ", Names) & " = ? WHERE rowid = " & RowId)
+                Using Command As New OdbcCommand(Sql, Connection)
+                    For Each Field As SDOField In Changed
+                        Command.Parameters.AddWithValue("P" & Command.Parameters.Count, If(Field.Value, DBNull.Value))
+                    Next
+                    Command.ExecuteNonQuery()
+                End Using
+                If RowId = 0 Then
+                    Using Command As New OdbcCommand("SELECT last_insert_rowid()", Connection)
+                        RowId = CLng(Command.ExecuteScalar())
+                    End Using
+                End If
+            End If
+            Return Read("rowid = ?", RowId)
         End Function
 
         Private Sub AddFields(ByVal Reader As OdbcDataReader)
