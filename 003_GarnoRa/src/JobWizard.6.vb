@@ -598,7 +598,30 @@ Partial Public Class JobWizard
 
     End Sub
 
-    Private Sub UltraTextEditor1_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs)
-
+    ''' <summary>
+    ''' The button of the FTP page's upload path: connects to the chosen FTP server and reports
+    ''' whether the folder exists there (an empty path is the server's root folder).
+    ''' </summary>
+    Private Sub UltraTextEditor1_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles UltraTextEditor1.EditorButtonClick
+        Dim FtpServer As DataDataSet.FTPServersRow = Nothing
+        If LstFtpConnection.Value IsNot Nothing AndAlso LstFtpConnection.Value IsNot DBNull.Value Then FtpServer = GetFtpConnectionInfo(LstFtpConnection.Value)
+        If FtpServer Is Nothing Then
+            MsgBox("Please choose an FTP connection first.", MsgBoxStyle.Exclamation, "Upload Path")
+            Exit Sub
+        End If
+        Dim RemotePath As String = If(UltraTextEditor1.Text = "", "/", UltraTextEditor1.Text)
+        Cursor = Cursors.WaitCursor
+        Try
+            If Not FtpServer.Connect() Then
+                MsgBox("Cannot connect to " & FtpServer.Server & ":" & vbNewLine & FtpServer.LastErrorText, MsgBoxStyle.Exclamation, "Upload Path")
+            ElseIf FtpServer.DirExists(RemotePath) Then
+                MsgBox("The folder """ & RemotePath & """ exists on " & FtpServer.Server & ".", MsgBoxStyle.Information, "Upload Path")
+            Else
+                MsgBox("The folder """ & RemotePath & """ was not found on " & FtpServer.Server & ".", MsgBoxStyle.Exclamation, "Upload Path")
+            End If
+        Finally
+            FtpServer.Disconnect()
+            Cursor = Cursors.Default
+        End Try
     End Sub
 End Class
