@@ -96,7 +96,7 @@ Public Module TestSupport
             File.Copy(Path.Combine(Built, Name), Path.Combine(Folder, Name))
         Next
         For Each Library As String In Directory.GetFiles(Built, "*.dll")
-            If Not Path.GetFileName(Library).StartsWith("xunit", StringComparison.OrdinalIgnoreCase) Then File.Copy(Library, Path.Combine(Folder, Path.GetFileName(Library)))
+            File.Copy(Library, Path.Combine(Folder, Path.GetFileName(Library)))
         Next
         Directory.CreateDirectory(Path.Combine(Folder, "SageDemoData"))
         For Each DemoFile As String In Directory.GetFiles(Path.Combine(Built, "SageDemoData"))
