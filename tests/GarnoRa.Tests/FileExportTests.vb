@@ -1,4 +1,5 @@
 Imports System.Windows.Forms
+Imports System.Xml.Linq
 
 ''' <summary>
 ''' The export jobs that write files, each run as a user runs it: the job selected in the main
@@ -158,6 +159,236 @@ Public Class FileExportTests
                       "MAR001" & vbTab & "Marsh Design Studio" & vbTab & "'Trade\'s \\ terms'",
                       "Marsh Design Studio" & vbTab & "1004",
                       "QUI001" & vbTab & "Quill & Co Booksellers" & vbTab & "'Trade\'s \\ terms'"}, Lines)
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>
+    ''' An XML job writes all its tables into one file, each column an XML attribute; with separate
+    ''' files and without attributes, one file per table with a child element per column.
+    ''' </summary>
+    <Fact>
+    Public Sub XmlWritesOneFileWithAttributesOrOneFilePerTable()
+        GiveLicence()
+        For Each SeparateFiles As Boolean In {False, True}
+            Dim Work As String = NewWorkFolder()
+            DemoData(Work, Sub(Data)
+                               Data.Jobs(0).JobName = "Sales"
+                               Data.Jobs(0).ExportTo = GarnoRa.ExportTo.XML
+                               Data.Jobs(0).SeparateFiles = SeparateFiles
+                               Data.Jobs(0).UseXMLAttrubutes = Not SeparateFiles
+                               AddTable(Data, GarnoRa.SageTableIDs.Invoices, "INVOICE_NUMBER", "ACCOUNT_REF")
+                           End Sub)
+            Assert.Empty(ExportFromMainWindow())
+            If SeparateFiles Then
+                Assert.Equal({"Demo Jobs-Sales-INVOICE.xml", "Demo Jobs-Sales-SALES_LEDGER.xml"}, Directory.GetFiles(Work, "Demo*").Select(Function(F) Path.GetFileName(F)).OrderBy(Function(F) F))
+                Dim Customers = XDocument.Load(Path.Combine(Work, "Demo Jobs-Sales-SALES_LEDGER.xml"))
+                Assert.Equal({"HOL001", "KEN001", "MAR001", "QUI001"}, Customers.Root.Elements("SALES_LEDGER").Select(Function(E) E.Element("ACCOUNT_REF").Value))
+                Dim Invoices = XDocument.Load(Path.Combine(Work, "Demo Jobs-Sales-INVOICE.xml"))
+                Assert.Equal({"1001", "1002", "1003", "1004"}, Invoices.Root.Elements("INVOICE").Select(Function(E) E.Element("INVOICE_NUMBER").Value))
+                Assert.Empty(Invoices.Root.Elements("SALES_LEDGER"))
+            Else
+                Dim Sales = XDocument.Load(Path.Combine(Work, "Demo Jobs-Sales.xml"))
+                Assert.Equal("SageData", Sales.Root.Name.LocalName)
+                Assert.Equal({"Holt Office Supplies", "Kendal Print Works", "Marsh Design Studio", "Quill & Co Booksellers"}, Sales.Root.Elements("SALES_LEDGER").Select(Function(E) E.Attribute("NAME").Value))
+                Assert.Equal({"HOL001", "KEN001", "HOL001", "MAR001"}, Sales.Root.Elements("INVOICE").Select(Function(E) E.Attribute("ACCOUNT_REF").Value))
+            End If
+            Directory.Delete(Work, True)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The order-importer job as the job wizard sets it up: the ledger, orders and order lines of
+    ''' its data source under the aliases Customers, Orders and OrderItems, related by account and
+    ''' order number.
+    ''' </summary>
+    Private Shared Sub OrderImporterJob(ByVal Data As GarnoRa.DataDataSet, ByVal Source As GarnoRa.SOIDataSource)
+        Dim Job = Data.Jobs(0)
+        Job.JobName = "Orders"
+        Job.ExportTo = GarnoRa.ExportTo.OrderImporter
+        Job.SOIDataSource = Source
+        Data.FieldMapping.Select("TableMappingID=" & Data.TableMapping(0).TableMappingID).ToList.ForEach(Sub(F) F.Delete())
+        Data.TableMapping(0).Delete()
+        Dim Ledger, Orders, Items As GarnoRa.SageTableIDs
+        Dim OrderNumber As String = "ORDER_NUMBER"
+        Dim Quantity As String = "QTY_ORDER"
+        Select Case Source
+            Case GarnoRa.SOIDataSource.Invoices
+                Ledger = GarnoRa.SageTableIDs.Customers : Orders = GarnoRa.SageTableIDs.Invoices : Items = GarnoRa.SageTableIDs.InvoiceItems
+                OrderNumber = "INVOICE_NUMBER" : Quantity = "QUANTITY"
+            Case GarnoRa.SOIDataSource.SalesOrders
+                Ledger = GarnoRa.SageTableIDs.Customers : Orders = GarnoRa.SageTableIDs.SalesOrders : Items = GarnoRa.SageTableIDs.SalesOrderItems
+            Case Else
+                Ledger = GarnoRa.SageTableIDs.Suppliers : Orders = GarnoRa.SageTableIDs.PurchaseOrders : Items = GarnoRa.SageTableIDs.PurchaseOrderItems
+        End Select
+        Dim Tables = {AddTable(Data, Ledger, "ACCOUNT_REF", "NAME"), AddTable(Data, Orders, "ACCOUNT_REF", OrderNumber, "CARR_TAX_CODE"), AddTable(Data, Items, OrderNumber, "STOCK_CODE", Quantity)}
+        Dim Aliases As New Dictionary(Of String, String) From {{"ACCOUNT_REF", "CustomerID"}, {"NAME", "CompanyName"}, {OrderNumber, "OrderID"}, {"CARR_TAX_CODE", "CarriageTaxCode"}, {"STOCK_CODE", "ProductCode"}, {Quantity, "Quantity"}}
+        For i As Integer = 0 To 2
+            Tables(i).ExportAlias = {"Customers", "Orders", "OrderItems"}(i)
+            For Each Mapping In Data.FieldMapping.Where(Function(F) F.RowState <> DataRowState.Deleted AndAlso F.TableMappingID = Tables(i).TableMappingID)
+                Mapping.ExportAlias = Aliases(Mapping.FieldName)
+            Next
+        Next
+        Data.TableRelations.AddTableRelationsRow(Job, Ledger, Orders, "ACCOUNT_REF", "ACCOUNT_REF")
+        Data.TableRelations.AddTableRelationsRow(Job, Orders, Items, OrderNumber, OrderNumber)
+    End Sub
+
+    ''' <summary>
+    ''' The order-importer XML (DsOrders) from invoices, sales orders and purchase orders: the
+    ''' accounts that have orders, their orders and the orders' lines, under the importer's names.
+    ''' </summary>
+    <Fact>
+    Public Sub OrderImporterWritesInvoicesSalesOrdersAndPurchaseOrders()
+        GiveLicence()
+        Dim Expected As New Dictionary(Of GarnoRa.SOIDataSource, String()) From {
+            {GarnoRa.SOIDataSource.Invoices, {"HOL001 KEN001 MAR001", "1001 1002 1003 1004", "1001:PAP-A4-80:10 1001:PEN-BLK-10:5 1002:INK-HP-22:4 1003:USB-32GB:2 1003:MOU-WL-01:2 1004:PAP-A3-80:3"}},
+            {GarnoRa.SOIDataSource.SalesOrders, {"HOL001 KEN001 MAR001", "501 502 503", "501:PAP-A4-80:20 501:PEN-BLK-10:10 502:INK-HP-22:2 503:MOU-WL-01:1"}},
+            {GarnoRa.SOIDataSource.PurchaseOrders, {"PAP001 TEC001", "2001 2002", "2001:PAP-A4-80:100 2001:PAP-A3-80:50 2002:USB-32GB:20 2002:MOU-WL-01:10"}}}
+        For Each Source In Expected.Keys
+            Dim Work As String = NewWorkFolder()
+            DemoData(Work, Sub(Data) OrderImporterJob(Data, Source))
+            Assert.Empty(ExportFromMainWindow())
+            Dim Orders = XDocument.Load(Path.Combine(Work, "Demo Jobs-Orders.xml"))
+            Assert.Equal("DsOrders", Orders.Root.Name.LocalName)
+            Assert.Equal(Expected(Source)(0), String.Join(" ", Orders.Root.Elements("Customers").Select(Function(E) E.Element("CustomerID").Value)))
+            Assert.Equal(Expected(Source)(1), String.Join(" ", Orders.Root.Elements("Orders").Select(Function(E) E.Element("OrderID").Value)))
+            Assert.Equal(Expected(Source)(2), String.Join(" ", Orders.Root.Elements("OrderItems").Select(Function(E) E.Element("OrderID").Value & ":" & E.Element("ProductCode").Value & ":" & E.Element("Quantity").Value)))
+            Directory.Delete(Work, True)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The paid filter of an invoice order-importer job keeps the invoices whose audit lines are
+    ''' all paid, or those with an unpaid line, and the accounts and lines that go with them.
+    ''' </summary>
+    <Fact>
+    Public Sub OrderImporterPaidFilterKeepsPaidOrUnpaidInvoices()
+        GiveLicence()
+        For Each PaidFilter In {GarnoRa.SOIInvoicePaidFilter.Paid, GarnoRa.SOIInvoicePaidFilter.UnPaid}
+            Dim Work As String = NewWorkFolder()
+            DemoData(Work, Sub(Data)
+                               OrderImporterJob(Data, GarnoRa.SOIDataSource.Invoices)
+                               Data.Jobs(0).SOIInvoicePaidFilter = PaidFilter
+                           End Sub)
+            Assert.Empty(ExportFromMainWindow())
+            Dim Orders = XDocument.Load(Path.Combine(Work, "Demo Jobs-Orders.xml"))
+            Dim Customers = String.Join(" ", Orders.Root.Elements("Customers").Select(Function(E) E.Element("CustomerID").Value))
+            Dim Invoices = String.Join(" ", Orders.Root.Elements("Orders").Select(Function(E) E.Element("OrderID").Value))
+            Dim Lines = String.Join(" ", Orders.Root.Elements("OrderItems").Select(Function(E) E.Element("OrderID").Value))
+            If PaidFilter = GarnoRa.SOIInvoicePaidFilter.Paid Then
+                Assert.Equal({"HOL001", "1001 1003", "1001 1001 1003 1003"}, {Customers, Invoices, Lines})
+            Else
+                Assert.Equal({"KEN001 MAR001", "1002 1004", "1002 1004"}, {Customers, Invoices, Lines})
+            End If
+            Assert.Empty(Orders.Root.Elements("Transactions"))
+            Directory.Delete(Work, True)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' An Excel job fills a worksheet per table (header row, then the rows) through Excel's
+    ''' automation object and saves one workbook, its default sheets removed; with separate files,
+    ''' one workbook per table.
+    ''' </summary>
+    <Fact>
+    Public Sub ExcelWritesOneWorkbookOrOnePerTable()
+        GiveLicence()
+        For Each SeparateFiles As Boolean In {False, True}
+            Dim Work As String = NewWorkFolder()
+            DemoData(Work, Sub(Data)
+                               Data.Jobs(0).JobName = "Sales"
+                               Data.Jobs(0).ExportTo = GarnoRa.ExportTo.Excel
+                               Data.Jobs(0).SeparateFiles = SeparateFiles
+                               AddTable(Data, GarnoRa.SageTableIDs.Invoices, "INVOICE_NUMBER", "ACCOUNT_REF")
+                           End Sub)
+            Assert.Empty(ExportFromMainWindow())
+            Dim Customers As String = String.Join(vbCrLf, {"[SALES_LEDGER]", "ACCOUNT_REF" & vbTab & "NAME", "HOL001" & vbTab & "Holt Office Supplies", "KEN001" & vbTab & "Kendal Print Works", "MAR001" & vbTab & "Marsh Design Studio", "QUI001" & vbTab & "Quill & Co Booksellers", ""})
+            Dim Invoices As String = String.Join(vbCrLf, {"[INVOICE]", "ACCOUNT_REF" & vbTab & "INVOICE_NUMBER", "HOL001" & vbTab & "1001", "KEN001" & vbTab & "1002", "HOL001" & vbTab & "1003", "MAR001" & vbTab & "1004", ""})
+            If SeparateFiles Then
+                Assert.Equal(Customers, File.ReadAllText(Path.Combine(Work, "Demo Jobs-Sales-SALES_LEDGER.xls")))
+                Assert.Equal(Invoices, File.ReadAllText(Path.Combine(Work, "Demo Jobs-Sales-INVOICE.xls")))
+            Else
+                Assert.Equal(Invoices & vbCrLf & Customers, File.ReadAllText(Path.Combine(Work, "Demo Jobs-Sales.xls")))
+            End If
+            Directory.Delete(Work, True)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A Word mail-merge job writes each table beside the table's Word document as CSV, makes it
+    ''' the document's mail-merge data source and saves the document: one merged letter a customer.
+    ''' </summary>
+    <Fact>
+    Public Sub WordMailMergeMergesTheTableIntoTheDocument()
+        GiveLicence()
+        Dim Work As String = NewWorkFolder()
+        Dim Letter As String = Path.Combine(Work, "Letter.doc")
+        File.WriteAllText(Letter, "Dear «NAME», your account is «ACCOUNT_REF».")
+        DemoData(Work, Sub(Data)
+                           Data.Jobs(0).ExportTo = GarnoRa.ExportTo.WordMailMerge
+                           Data.TableMapping(0).FilePath = Letter
+                       End Sub)
+        Assert.Empty(ExportFromMainWindow())
+        Assert.Equal("ACCOUNT_REF,NAME", File.ReadLines(Path.Combine(Work, "Letter.csv")).First)
+        Assert.Equal({"Dear Holt Office Supplies, your account is HOL001.", "Dear Kendal Print Works, your account is KEN001.", "Dear Marsh Design Studio, your account is MAR001.", "Dear Quill & Co Booksellers, your account is QUI001."},
+                     File.ReadAllText(Path.Combine(Work, "Letter.merged.txt")).Split(vbFormFeed))
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>
+    ''' An extension job hands the data it read and the job to the export class of its add-in (one
+    ''' of the add-ins the program loaded) and writes the text the add-in returns.
+    ''' </summary>
+    <Fact>
+    Public Sub ExtensionWritesWhatTheAddinReturns()
+        GiveLicence()
+        Dim Work As String = NewWorkFolder()
+        Dim Addin = GetType(SampleAddin.SampleExport).Assembly
+        GarnoRa.Module1.LoadedAddins.Add(Addin)
+        Try
+            DemoData(Work, Sub(Data)
+                               Data.Jobs(0).JobName = "Customers to add-in"
+                               Data.Jobs(0).ExportTo = GarnoRa.ExportTo.Extension
+                               Data.Jobs(0).Extension = Addin.Location
+                           End Sub)
+            Assert.Empty(ExportFromMainWindow())
+        Finally
+            GarnoRa.Module1.LoadedAddins.Remove(Addin)
+        End Try
+        Dim Written = XDocument.Load(Path.Combine(Work, "Demo Jobs-Customers to add-in.xml"))
+        Assert.Equal("Customers to add-in", Written.Root.Attribute("Job").Value)
+        Assert.Equal({"HOL001", "KEN001", "MAR001", "QUI001"}, Written.Root.Element("SALES_LEDGER").Elements("Row").Select(Function(E) E.Attribute("ACCOUNT_REF").Value))
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>
+    ''' A product image job copies each web image of the published stock from the company's
+    ''' IMAGES folder into its folder, at most the job's width, and into each thumbnail folder at
+    ''' that thumbnail's size.
+    ''' </summary>
+    <Fact>
+    Public Sub ProductImagesAreResizedIntoTheFolderAndTheThumbnailFolders()
+        GiveLicence()
+        Dim Work As String = NewWorkFolder()
+        Dim Images As String = Directory.CreateDirectory(Path.Combine(Work, "Images")).FullName
+        Dim Thumbnails As String = Directory.CreateDirectory(Path.Combine(Work, "Thumbnails")).FullName
+        DemoData(Work, Sub(Data)
+                           Data.Jobs(0).JobType = GarnoRa.JobType.PublishProductImages
+                           Data.Jobs(0).ExportTo = GarnoRa.ExportTo.LocalDirectory
+                           Data.Jobs(0).SaveIn = Images
+                           Data.Jobs(0).MaxImageWidth = 120
+                           Data.ImageThumbnails.AddImageThumbnailsRow(Data.Jobs(0), Thumbnails, 0, 100, 50)
+                       End Sub)
+        Assert.Empty(ExportFromMainWindow())
+        For Each Folder In {Images, Thumbnails}
+            Assert.Equal({"ink-colour.jpg", "paper.jpg", "pen-black.png"}, Directory.GetFiles(Folder).Select(Function(F) Path.GetFileName(F)).OrderBy(Function(F) F))
+            For Each Image As String In Directory.GetFiles(Folder)
+                Using Picture As New Drawing.Bitmap(Image)
+                    Dim Side As Integer = If(Folder = Images, 120, 50)
+                    Assert.Equal(New Drawing.Size(Side, Side), Picture.Size)
+                    Assert.Equal(If(Image.EndsWith(".png"), Drawing.Imaging.ImageFormat.Png, Drawing.Imaging.ImageFormat.Jpeg), Picture.RawFormat)
+                End Using
+            Next
+        Next
         Directory.Delete(Work, True)
     End Sub
 
