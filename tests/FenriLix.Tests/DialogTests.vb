@@ -55,6 +55,126 @@ Public Class DialogTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' New job, Add and update: the start page leads to the defaults page, whose Sage lists are read
+    ''' from the demo company (WaitingOnSage into the DataCache), then the custom defaults grid and
+    ''' Finish; the job is saved with its product defaults. (Mono's bindings do not write the boxes
+    ''' back into the job's row as .NET's do, so the row's own fields are not checked here.)
+    ''' </summary>
+    <Fact>
+    Public Sub JobWizardMakesAnAddAndUpdateJob()
+        Using Session As New ProgramSession
+            Dim Company As DataDataSet.SageConnectionsRow = Session.AddDemoCompany()
+            SaveData()
+            Session.Show()
+            Session.WhenOpen(Of JobWizard)(
+                Sub(f)
+                    f.JobName.Text = "Products"
+                    f.LstSageConnections.Value = Company.SageConnectionID
+                    f.UltraComboEditor1.Value = AddUpdateRule.AddAndUpdate
+                    f.UltraComboEditor3.Value = "STOCK_CODE"
+                    ProgramSession.ClickOn(f, "BtnNext")
+                    Assert.Same(f.WizardDefaults, f.Wizard1.Page)
+                    Assert.Contains("Paper Products", CType(f.CategoryUltraComboEditor.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) CStr(R("NAME"))))
+                    Assert.NotNull(SageDataCache.GetTable(Company.SageAccDataPath, "TaxCodes"))
+                    ProgramSession.ClickOn(f, "BtnNext")
+                    Assert.Same(f.WizardCustomDefaults, f.Wizard1.Page)
+                    ProgramSession.ClickOn(f, "BtnNext")
+                    ProgramSession.ClickOn(f, "BtnNext")
+                End Sub)
+            Session.Click(Session.Main.NewJobToolStripMenuItem)
+
+            AppDataSet = New DataDataSet
+            LoadData()
+            Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs.Single
+            Assert.Single(Job.GetProductDefaultsRows)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Update only needs no new-product defaults: Next goes from the start page straight to the
+    ''' finish page and Back straight back; Cancel drops the new job.
+    ''' </summary>
+    <Fact>
+    Public Sub JobWizardUpdateOnlySkipsTheDefaults()
+        Using Session As New ProgramSession
+            Dim Company As DataDataSet.SageConnectionsRow = Session.AddDemoCompany()
+            SaveData()
+            Session.Show()
+            Session.WhenOpen(Of JobWizard)(
+                Sub(f)
+                    f.JobName.Text = "Prices"
+                    f.LstSageConnections.Value = Company.SageConnectionID
+                    f.UltraComboEditor1.Value = AddUpdateRule.UpdateOnly
+                    f.UltraComboEditor3.Value = "STOCK_CODE"
+                    ProgramSession.ClickOn(f, "BtnNext")
+                    Assert.Same(f.WizardFinish, f.Wizard1.Page)
+                    ProgramSession.ClickOn(f, "BtnBack")
+                    Assert.Same(f.WizardStart, f.Wizard1.Page)
+                    ProgramSession.ClickOn(f, "BtnCancel")
+                End Sub)
+            Session.Click(Session.Main.NewJobToolStripMenuItem)
+
+            Assert.Empty(AppDataSet.Jobs)
+        End Using
+    End Sub
+
+    ''' <summary>About: the licence's owner, serial and subscription end.</summary>
+    <Fact>
+    Public Sub AboutShowsTheLicence()
+        Using Session As New ProgramSession(Trial:=False)
+            Session.Show()
+            Session.WhenOpen(Of AboutBox1)(
+                Sub(f)
+                    Assert.Equal("Name: Test User", f.LblRegisteredToName.Text)
+                    Assert.Equal("Company: Test Company", f.LblRegisteredToCompany.Text)
+                    Assert.Equal("Serial: PI-1234", f.LblRegisteredToSerial.Text)
+                    Assert.Equal("Subscription Expires: " & Date.Today.AddDays(200).ToShortDateString, f.LblSubscription.Text)
+                    Assert.False(f.BtnRegister.Visible)
+                    ProgramSession.ClickOn(f, "OKButton")
+                End Sub)
+            Session.Click(Session.Main.AboutToolStripMenuItem)
+        End Using
+    End Sub
+
+    ''' <summary>Transfer licence: the licensing stand-in refuses to release the licence; the program goes on.</summary>
+    <Fact>
+    Public Sub TransferLicenseIsRefused()
+        Using Session As New ProgramSession(Trial:=False)
+            Session.Show()
+            Session.WhenOpen(Of TransferLicense)(
+                Sub(f)
+                    ProgramSession.ClickOn(f, "BtnTransfer")
+                    Assert.True(f.BtnTransfer.Enabled)
+                    ProgramSession.ClickOn(f, "UltraButton3")
+                End Sub)
+            Session.Click(Session.Main.TransferLicenseToolStripMenuItem)
+
+            Assert.StartsWith("Deactivation was refused", Session.Messages.Single)
+            Assert.True(Session.Main.Visible)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The subscription reminder at the start: the subscription service (the stand-in) knows no paid
+    ''' subscription for the licence, so the status says it has expired.
+    ''' </summary>
+    <Fact>
+    Public Sub SubscriptionStatusShowsAnUnpaidSubscriptionAsExpired()
+        Using Session As New ProgramSession(Trial:=False), Server As New ServiceStandIn(Session.Work)
+            FenriLix.My.MySettings.Default("ProductImporter_SubscriptionService_SubscriptionService") = Server.Url & "SubscriptionService.asmx"
+            Dim Status As String = ""
+            Session.WhenOpen(Of SubscriptionStatus)(
+                Sub(f)
+                    Status = f.Label4.Text
+                    ProgramSession.ClickOn(f, "UltraButton1")
+                End Sub)
+            Session.Show()
+
+            Assert.StartsWith("Your subscription has expired", Status)
+        End Using
+    End Sub
+
     ''' <summary>Reads the current row into every bound box of the window.</summary>
     Private Shared Sub ShowCurrentRow(ByVal Window As Control)
         For Each Box As Control In Window.Controls
