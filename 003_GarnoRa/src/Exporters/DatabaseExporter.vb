@@ -496,9 +496,9 @@ Public Class DatabaseExporter
                         End Select
 
                         Dim SageDataTable As DataTable
-                        ' Source tables are keyed by NameOdbc, so GetSageData must have filled a
-                        ' table under that name.
-                        SageDataTable = SageData.Tables(SageTable.NameOdbc)
+                        ' GetSageData names each table by its ExportAlias, or by NameOdbc when it
+                        ' has none.
+                        SageDataTable = SageData.Tables(IIf(ExportTable.ExportAlias <> "", ExportTable.ExportAlias, SageTable.NameOdbc))
 
                         ' loop through each row of Sage Data for this table
                         For Each SageDataRow As DataRow In SageDataTable.Rows
