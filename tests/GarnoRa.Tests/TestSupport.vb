@@ -207,7 +207,11 @@ Public Class BrowserPage
             Case "get_Document", "get_DocumentElement" : Result = Child
             Case "get_OuterHTML" : Result = Page(0)
             Case "set_OuterHTML" : Page(0) = Calls.Args(0)
-            Case Else : If Method.ReturnType.IsValueType AndAlso Method.ReturnType IsNot GetType(Void) Then Result = Activator.CreateInstance(Method.ReturnType)
+            Case Else
+                If Method.ReturnType.IsValueType AndAlso Method.ReturnType IsNot GetType(Void) Then Result = Activator.CreateInstance(Method.ReturnType)
+                ' Other parts of the engine (Navigation, which Refresh uses when the window is
+                ' disabled under a dialog) do nothing either.
+                If Method.ReturnType.IsInterface Then Result = New BrowserPage(Method.ReturnType, Page, Nothing).GetTransparentProxy
         End Select
         Return New Runtime.Remoting.Messaging.ReturnMessage(Result, Nothing, 0, Calls.LogicalCallContext, Calls)
     End Function

@@ -1,0 +1,151 @@
+Imports System.Reflection
+Imports System.Drawing
+Imports System.Windows.Forms
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' A user's part in a test of 003 in the test's own process: the windows the program opens (modal
+''' dialogs included) are worked through, in the order queued with WhenOpen, while Run does what
+''' opens them; each message box is answered (Answer) or closed, and its text kept in Messages.
+''' </summary>
+Public Class UserActions
+
+    Public ReadOnly Messages As New List(Of String)
+    Private ReadOnly Steps As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private ReadOnly Answers As New Queue(Of DialogResult)
+
+    ''' <summary>Queues what to do with the next window of type T once it is shown.</summary>
+    Public Sub WhenOpen(Of T As Form)(ByVal Act As Action(Of T))
+        Steps.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(F) Act(CType(F, T))))
+    End Sub
+
+    ''' <summary>Queues the answer (its button's DialogResult) to the next message box; unanswered ones are closed.</summary>
+    Public Sub Answer(ByVal Result As DialogResult)
+        Answers.Enqueue(Result)
+    End Sub
+
+    ''' <summary>
+    ''' Does Act on this thread while the queued steps run on their windows; after 60 seconds every
+    ''' window still open but the ones open before is closed. Fails when a step failed (its window is
+    ''' closed then) or a queued window never opened.
+    ''' </summary>
+    Public Sub Run(ByVal Act As Action)
+        Dim Before As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim Handled As New HashSet(Of Form)
+        Dim Failure As Exception = Nothing
+        Dim Deadline As Date = Date.Now.AddSeconds(60)
+        Dim Timer As New Timer With {.Interval = 50}
+        AddHandler Timer.Tick,
+            Sub()
+                For Each F As Form In Application.OpenForms.Cast(Of Form).ToArray
+                    If Before.Contains(F) Then Continue For
+                    If Date.Now > Deadline Then F.Close()
+                    If Handled.Contains(F) OrElse Not F.Visible Then Continue For
+                    If F.GetType.Name = "MessageBoxForm" Then
+                        Handled.Add(F)
+                        Messages.Add(CStr(F.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F)))
+                        Dim Result As DialogResult = If(Answers.Count > 0, Answers.Dequeue, DialogResult.None)
+                        Dim Button As Button = F.Controls.OfType(Of Button).FirstOrDefault(Function(B) Result <> DialogResult.None AndAlso (B.DialogResult = Result OrElse String.Equals(B.Text.Replace("&", ""), Result.ToString, StringComparison.OrdinalIgnoreCase)))
+                        F.BeginInvoke(New Action(Sub() If Button IsNot Nothing Then Button.PerformClick() Else F.Close()))
+                    ElseIf Steps.Count > 0 AndAlso Steps.Peek.Key Is F.GetType Then
+                        Handled.Add(F)
+                        Dim StepToDo As Action(Of Form) = Steps.Dequeue.Value
+                        F.BeginInvoke(New Action(
+                            Sub()
+                                Try
+                                    StepToDo(F)
+                                Catch ex As Exception
+                                    If Failure Is Nothing Then Failure = ex
+                                    F.Close()
+                                End Try
+                            End Sub))
+                    End If
+                Next
+            End Sub
+        Timer.Start()
+        Try
+            Act()
+            Do While Steps.Count > 0 AndAlso Date.Now < Deadline
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+            Application.DoEvents()
+        Finally
+            Timer.Dispose()
+        End Try
+        If Failure IsNot Nothing Then Throw New Exception("A step failed: " & Failure.Message, Failure)
+        Assert.Empty(Steps)
+    End Sub
+
+    ''' <summary>Lets the window's queued work (layouts, posted calls) run.</summary>
+    Public Shared Sub Settle()
+        For i As Integer = 1 To 5
+            Application.DoEvents()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Reads the current row into every bound box of the window: Mono's BindingSource does not show
+    ''' a change the code makes to the current row in its bound boxes as .NET's does.
+    ''' </summary>
+    Public Shared Sub ShowCurrentRow(ByVal Window As Control)
+        For Each Box As Control In AllControls(Window)
+            For Each Bound As Binding In Box.DataBindings
+                Bound.ReadValue()
+            Next
+        Next
+    End Sub
+
+    ''' <summary>Clicks the menu item or toolbar button of a tool (by its key) on a window's toolbars.</summary>
+    Public Shared Sub ClickTool(ByVal Window As Form, ByVal Key As String)
+        Dim Found As ToolStripItem = Nothing
+        For Each Strip As ToolStrip In AllControls(Window).OfType(Of ToolStrip)
+            Found = FindItem(Strip.Items, Key)
+            If Found IsNot Nothing Then Exit For
+        Next
+        Assert.NotNull(Found)
+        Found.PerformClick()
+    End Sub
+
+    Private Shared Function FindItem(ByVal Items As ToolStripItemCollection, ByVal Key As String) As ToolStripItem
+        For Each Item As ToolStripItem In Items
+            If Item.Name = Key Then Return Item
+            Dim DropDown = TryCast(Item, ToolStripDropDownItem)
+            If DropDown IsNot Nothing Then
+                Dim Inner = FindItem(DropDown.DropDownItems, Key)
+                If Inner IsNot Nothing Then Return Inner
+            End If
+        Next
+        Return Nothing
+    End Function
+
+    Private Shared Function AllControls(ByVal Parent As Control) As IEnumerable(Of Control)
+        Return Parent.Controls.Cast(Of Control).SelectMany(Function(C) {C}.Concat(AllControls(C)))
+    End Function
+
+    ''' <summary>Clicks the button (by its name) on a window.</summary>
+    Public Shared Sub ClickOn(ByVal Window As Form, ByVal Name As String)
+        CType(Window.Controls.Find(Name, True)(0), Button).PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Clicks with the left mouse button on a grid's cell (on its right edge, where a cell's button is),
+    ''' or with no row on the left of the column's header (where a header's check box is).
+    ''' </summary>
+    Public Shared Sub ClickCell(ByVal Grid As UltraGrid, ByVal Row As UltraGridRow, ByVal Key As String)
+        Settle()
+        Dim View As DataGridView = Grid.Controls.OfType(Of DataGridView).First
+        Dim RowIndex As Integer = -1
+        If Row IsNot Nothing Then RowIndex = CType(GetType(UltraGrid).GetField("DisplayRows", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Grid), IList).IndexOf(Row)
+        Dim Bounds As Rectangle = View.GetCellDisplayRectangle(View.Columns(Key).Index, RowIndex, False)
+        Assert.True(Bounds.Width > 0, "The cell is not shown.")
+        Dim Point As New Point(If(Row Is Nothing, Bounds.Left + 6, Bounds.Right - 4), Bounds.Top + Bounds.Height \ 2)
+        Dim Press As New MouseEventArgs(MouseButtons.Left, 1, Point.X, Point.Y, 0)
+        For Each Name As String In {"OnMouseDown", "OnMouseUp", "OnClick", "OnMouseClick"}
+            Dim Method As MethodInfo = GetType(DataGridView).GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {If(Name = "OnClick", GetType(EventArgs), GetType(MouseEventArgs))}, Nothing)
+            Method.Invoke(View, {Press})
+        Next
+        Settle()
+    End Sub
+
+End Class
