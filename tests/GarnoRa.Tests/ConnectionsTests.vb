@@ -32,7 +32,7 @@ Public Class ConnectionsTests
                     Assert.Equal("Stationery & Computer Mart UK", Companies.Rows(0)("CompanyName"))
 
                     UserActions.ClickOn(f, "UltraButton1")
-                    AppDataSet.SageConnections(2).SageAccDataPath = Work
+                    UserActions.TypeInto(f.TxtSagePath, Work)
                     UserActions.ClickOn(f, "Button2")
                     Assert.True(f.Visible)
                     Assert.Equal(DialogResult.None, f.DialogResult)
@@ -52,6 +52,75 @@ Public Class ConnectionsTests
         Finally
             Main.Close()
             Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Database connections: Test opens a MySQL connection to MariaDB on 127.0.0.1 and says whether
+    ''' it worked (the wrong password is refused), then an ODBC data source by its DSN; OK keeps the
+    ''' connection, its password encrypted in the data file and plain again once loaded.
+    ''' </summary>
+    <Fact>
+    Public Sub DatabaseConnectionsTestMariaDbAndAnOdbcDataSource()
+        Dim Work As String = NewWorkFolder()
+        ' A user's ODBC data source (unixODBC reads ODBCINI) on the SQLite3 driver.
+        Dim OdbcIni As String = Path.Combine(Work, "odbc.ini")
+        File.WriteAllText(OdbcIni, "[GarnoRaTest]" & vbLf & "Driver=SQLite3" & vbLf & "Database=" & Path.Combine(Work, "target.db") & vbLf)
+        Environment.SetEnvironmentVariable("ODBCINI", OdbcIni)
+        Dim Main As Form1 = OpenMain(Work)
+        Try
+            Dim User As New UserActions
+            User.WhenOpen(Of DatabaseConnections)(
+                Sub(f)
+                    UserActions.ClickOn(f, "UltraButton1")
+                    UserActions.TypeInto(f.ConnectionNameUltraTextEditor, "Export test")
+                    f.DatabaseTypeUltraComboEditor.Value = "3"
+                    UserActions.Leave(f.DatabaseTypeUltraComboEditor)
+                    Assert.True(f.TxtPort.Enabled)
+                    UserActions.TypeInto(f.ServerUltraTextEditor, "127.0.0.1")
+                    UserActions.TypeInto(f.DatabaseUltraTextEditor, "exporttest")
+                    UserActions.TypeInto(f.UsernameUltraTextEditor, "exporter")
+                    UserActions.TypeInto(f.PasswordUltraTextEditor, "wrong-pw")
+                    UserActions.TypeInto(f.TxtPort, "3306")
+                    UserActions.ClickOn(f, "UltraButton3")
+                    UserActions.TypeInto(f.PasswordUltraTextEditor, "exporter-pw")
+                    UserActions.ClickOn(f, "UltraButton3")
+
+                    f.DatabaseTypeUltraComboEditor.Value = "4"
+                    UserActions.Leave(f.DatabaseTypeUltraComboEditor)
+                    Assert.False(f.ServerUltraTextEditor.Enabled)
+                    Assert.Equal("DSN:", f.DatabaseLabel.Text)
+                    UserActions.TypeInto(f.DatabaseUltraTextEditor, "GarnoRaTest")
+                    UserActions.ClickOn(f, "UltraButton3")
+                    UserActions.TypeInto(f.DatabaseUltraTextEditor, "NoSuchSource")
+                    UserActions.ClickOn(f, "UltraButton3")
+
+                    f.DatabaseTypeUltraComboEditor.Value = "3"
+                    UserActions.Leave(f.DatabaseTypeUltraComboEditor)
+                    UserActions.TypeInto(f.DatabaseUltraTextEditor, "exporttest")
+                    UserActions.ClickOn(f, "Button2")
+                End Sub)
+            User.Run(Sub() UserActions.ClickTool(Main, "DatabaseConnections"))
+
+            Assert.Equal(4, User.Messages.Count)
+            Assert.Contains("Access denied for user 'exporter'", User.Messages(0))
+            Assert.Equal("Test connection succeeded.", User.Messages(1))
+            Assert.Equal("Test connection succeeded.", User.Messages(2))
+            Assert.Contains("Data source name not found", User.Messages(3))
+
+            Dim Saved As String = File.ReadAllText(GarnoRa.My.MySettings.Default.DataFilePath)
+            Assert.Contains("<ConnectionName>Export test</ConnectionName>", Saved)
+            Assert.DoesNotContain("exporter-pw", Saved)
+            AppDataSet = New DataDataSet
+            LoadData()
+            Dim Connection As DataDataSet.DatabaseConnectionsRow = AppDataSet.DatabaseConnections.Single
+            Assert.Equal({"exporttest", "exporter", "exporter-pw", "127.0.0.1"}, {Connection.Database, Connection.Username, Connection.Password, Connection.Server})
+            Assert.Equal(CInt(DatabaseType.MySql), Connection.DatabaseType)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Environment.SetEnvironmentVariable("ODBCINI", Nothing)
             Directory.Delete(Work, True)
         End Try
     End Sub

@@ -96,6 +96,19 @@ Public Class UserActions
         Next
     End Sub
 
+    ''' <summary>Types Text into a box and leaves it.</summary>
+    Public Shared Sub TypeInto(ByVal Box As Control, ByVal Text As String)
+        Box.Text = Text
+        Leave(Box)
+    End Sub
+
+    ''' <summary>Leaves a box: its bindings write its value back to the data.</summary>
+    Public Shared Sub Leave(ByVal Box As Control)
+        For Each Bound As Binding In Box.DataBindings
+            Bound.WriteValue()
+        Next
+    End Sub
+
     ''' <summary>Clicks the menu item or toolbar button of a tool (by its key) on a window's toolbars.</summary>
     Public Shared Sub ClickTool(ByVal Window As Form, ByVal Key As String)
         Dim Found As ToolStripItem = Nothing
