@@ -1,24 +1,32 @@
 Imports System.Data.Odbc
+Imports System.IO.Compression
 Imports System.Net
 Imports System.Text
+Imports System.Text.RegularExpressions
 Imports System.Windows.Forms
 Imports MySql.Data.MySqlClient
 
 ''' <summary>
 ''' The export jobs that send to servers, each run from the main window's Export tool against a
 ''' server on 127.0.0.1: MariaDB (database "exporttest", user "exporter"), an ODBC data source
-''' (SQLite3 driver), an HTTP server run by the test, the SMTP server that keeps mail in
-''' /tmp/maildir, vsftpd on port 2121 and sshd on port 2222 (user "exporter"). .ci/run starts the
-''' servers. Each test reads back what the server received.
+''' (SQLite3 driver), an HTTP server run by the test, the SMTP server on port 25 that keeps mail
+''' in /tmp/maildir, vsftpd on port 2121 and sshd on port 2222 (user "exporter"). .ci/run starts
+''' the servers. Each test reads back what the server received.
 ''' </summary>
 Public Class ServerExportTests
 
     Private Const ServerUser As String = "exporter"
     Private Const ServerPassword As String = "exporter-pw"
     Private Const MailFolder As String = "/tmp/maildir"
+    Private Const FtpPort As Integer = 2121
+    Private Const SftpPort As Integer = 2222
+    ''' <summary>A loopback port where no server listens.</summary>
+    Private Const DeadPort As Integer = 2999
 
     ''' <summary>The demo company's customers, as the Sage stand-in holds them.</summary>
     Private Shared ReadOnly Customers As String() = {"HOL001=Holt Office Supplies", "KEN001=Kendal Print Works", "MAR001=Marsh Design Studio", "QUI001=Quill & Co Booksellers"}
+
+    Private Shared ReadOnly Latin1 As Encoding = Encoding.GetEncoding("ISO-8859-1")
 
 #Region "Database"
 
@@ -40,9 +48,7 @@ Public Class ServerExportTests
         Dim Work As String = NewWorkFolder()
         Using Target As New TargetTable(Type, Work)
             Target.Run("INSERT INTO " & Target.Name & " (AccountRef, CustomerName, Balance) VALUES ('HOL001', 'Old name', 1), ('ZZZ999', 'Not in Sage', 2)")
-            Dim Data = DatabaseJob(Work, Target, Mode)
-            Dim Shown = RunExportTool(Data)
-            Assert.Empty(Shown)
+            Assert.Empty(RunExportTool(DatabaseJob(Work, Target, Mode)))
             Assert.Equal(Expected, String.Join("|", Target.Rows("AccountRef, CustomerName")))
             If Mode <> GarnoRa.DatabaseUpdateMode.UpdateOnly Then Assert.Equal({"97.1"}, Target.Rows("Balance", "AccountRef='KEN001'"))
         End Using
@@ -50,14 +56,50 @@ Public Class ServerExportTests
     End Sub
 
     ''' <summary>
-    ''' Writes the demo data file with a database job: the demo job turned to export the
-    ''' customers (table alias "Customers") to Target in Mode.
+    ''' A row the database refuses (MAR001's name is already another key's, and names are
+    ''' unique) is logged with the Sage record and skipped; the other rows are written and the
+    ''' job ends "with errors".
     ''' </summary>
-    Private Function DatabaseJob(ByVal Work As String, ByVal Target As TargetTable, ByVal Mode As GarnoRa.DatabaseUpdateMode) As GarnoRa.DataDataSet
-        Dim Data = UseDemoDataFile(Work)
-        Dim Connection = Data.DatabaseConnections.AddDatabaseConnectionsRow("Test database", Target.Database, ServerUser, ServerPassword, "127.0.0.1", Target.Type, 15, 3306)
-        Dim Job = SendingJob(Data, GarnoRa.ExportTo.Database)
-        Job.DbConnectionID = Connection.DbConnectionID
+    <Fact>
+    Public Sub ADatabaseJobLogsAndSkipsARowTheDatabaseRefuses()
+        Dim Work As String = NewWorkFolder()
+        Using Target As New TargetTable(GarnoRa.DatabaseType.MySql, Work)
+            Target.Run("CREATE UNIQUE INDEX UniqueName ON " & Target.Name & " (CustomerName)")
+            Target.Run("INSERT INTO " & Target.Name & " (AccountRef, CustomerName, Balance) VALUES ('ZZZ999', 'Marsh Design Studio', 2)")
+            Dim Data = DatabaseJob(Work, Target, GarnoRa.DatabaseUpdateMode.InsertUpdate)
+            Assert.Equal({"Export Complete With Errors: Customers to database"}, RunExportTool(Data))
+            Assert.Equal("HOL001=Holt Office Supplies|KEN001=Kendal Print Works|QUI001=Quill & Co Booksellers|ZZZ999=Marsh Design Studio", String.Join("|", Target.Rows("AccountRef, CustomerName")))
+            Dim Logged = ErrorLog(Data.Jobs(0).JobID).ErrorLogs.Single
+            Assert.Contains("Duplicate entry 'Marsh Design Studio'", Logged.ErrorMessage)
+            Assert.Contains("ACCOUNT_REF=: MAR001", Logged.ExportData)
+        End Using
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>
+    ''' With no database server answering, opening the connection fails and the export stops with
+    ''' that error (the connection is opened outside the per-row error handling).
+    ''' </summary>
+    <Fact>
+    Public Sub ADatabaseJobStopsWhenTheServerDoesNotAnswer()
+        Dim Work As String = NewWorkFolder()
+        Using Target As New TargetTable(GarnoRa.DatabaseType.MySql, Work)
+            Dim Data = DatabaseJob(Work, Target, GarnoRa.DatabaseUpdateMode.InsertUpdate, DeadPort)
+            Dim Failure = Assert.Throws(Of MySqlException)(Sub() RunExportTool(Data))
+            Assert.Contains("Unable to connect", Failure.Message)
+            Assert.Empty(Target.Rows("AccountRef"))
+        End Using
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>
+    ''' The demo data file's job turned into a database job: the customers (table alias
+    ''' "Customers") to Target in Mode, through the server's Port.
+    ''' </summary>
+    Private Shared Function DatabaseJob(ByVal Work As String, ByVal Target As TargetTable, ByVal Mode As GarnoRa.DatabaseUpdateMode, Optional ByVal Port As Integer = 3306) As GarnoRa.DataDataSet
+        Dim Data = SendingJob(Work, GarnoRa.ExportTo.Database, "Customers to database")
+        Dim Connection = Data.DatabaseConnections.AddDatabaseConnectionsRow("Test database", Target.Database, ServerUser, ServerPassword, "127.0.0.1", Target.Type, 15, Port)
+        Data.Jobs(0).DbConnectionID = Connection.DbConnectionID
         Dim Table = Data.TableMapping(0)
         Table.ExportAlias = "Customers"
         Table.DbTable = Target.Name
@@ -65,17 +107,12 @@ Public Class ServerExportTests
         Data.FieldMapping(0).DbField = "AccountRef"
         Data.FieldMapping(0).IncludeInWhereSQL = True
         Data.FieldMapping(1).DbField = "CustomerName"
-        Data.FieldMapping.AddFieldMappingRow(NewField(Data, Table, "BALANCE", "Balance"))
-        Data.WriteXml(GarnoRa.My.MySettings.Default.DataFilePath)
+        Dim Balance = Data.FieldMapping.NewFieldMappingRow
+        Balance.TableMappingID = Table.TableMappingID
+        Balance.FieldName = "BALANCE"
+        Balance.DbField = "Balance"
+        Data.FieldMapping.AddFieldMappingRow(Balance)
         Return Data
-    End Function
-
-    Private Shared Function NewField(ByVal Data As GarnoRa.DataDataSet, ByVal Table As GarnoRa.DataDataSet.TableMappingRow, ByVal FieldName As String, ByVal DbField As String) As GarnoRa.DataDataSet.FieldMappingRow
-        Dim Field = Data.FieldMapping.NewFieldMappingRow
-        Field.TableMappingID = Table.TableMappingID
-        Field.FieldName = FieldName
-        Field.DbField = DbField
-        Return Field
     End Function
 
     ''' <summary>
@@ -141,28 +178,471 @@ Public Class ServerExportTests
 
 #End Region
 
-#Region "Running a job"
+#Region "HTTP"
 
-    ''' <summary>Turns the demo data file's job into a job of ExportTo with no preview.</summary>
-    Private Shared Function SendingJob(ByVal Data As GarnoRa.DataDataSet, ByVal ExportTo As GarnoRa.ExportTo) As GarnoRa.DataDataSet.JobsRow
-        Dim Job = Data.Jobs(0)
-        Job.ExportTo = ExportTo
-        Job.ShowExportPreview = False
-        Return Job
+    ''' <summary>
+    ''' Posting one record a request, each customer goes as a form of its fields, the table, the
+    ''' key column and PostMode 2.
+    ''' </summary>
+    <Fact>
+    Public Sub HttpPostsOneRequestPerRecord()
+        Dim Work As String = NewWorkFolder()
+        Using Server As New WebServer
+            Assert.Empty(RunExportTool(HttpJob(Work, Server, GarnoRa.HttpPostMode.Individual)))
+            Assert.Equal(Customers, Server.Received.Select(Function(R) R.Value("ACCOUNT_REF") & "=" & R.Value("NAME")))
+            Assert.All(Server.Received, Sub(R) Assert.Equal("SALES_LEDGER|ACCOUNT_REF|2", R.Value("SageTable") & "|" & R.Value("KeyColumn") & "|" & R.Value("PostMode")))
+        End Using
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>
+    ''' Posting all records in one request, the form names the tables, each table's record count,
+    ''' columns and key column, and each value by table, column and row number.
+    ''' </summary>
+    <Fact>
+    Public Sub HttpPostsAllRecordsInOneRequest()
+        Dim Work As String = NewWorkFolder()
+        Using Server As New WebServer
+            Assert.Empty(RunExportTool(HttpJob(Work, Server, GarnoRa.HttpPostMode.PostAllRecordsInOneHttpPost)))
+            Dim Posted = Server.Received.Single
+            Assert.Equal("4|SALES_LEDGER|4|ACCOUNT_REF,NAME|ACCOUNT_REF", String.Join("|", {"PostMode", "TableNames", "SALES_LEDGER_RecordCount", "SALES_LEDGER_ColumnNames", "SALES_LEDGER_KeyColumn"}.Select(Function(Name) Posted.Value(Name))))
+            Assert.Equal(Customers, Enumerable.Range(0, 4).Select(Function(I) Posted.Value("SALES_LEDGER_ACCOUNT_REF_" & I) & "=" & Posted.Value("SALES_LEDGER_NAME_" & I)))
+        End Using
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>
+    ''' The upload modes send the job's data as an XML file (with a PrimaryKeys table): plain, in
+    ''' a zip file, or gzipped.
+    ''' </summary>
+    <Theory>
+    <InlineData(GarnoRa.HttpPostMode.UploadXmlFile, "Demo Jobs-Customers to web.xml")>
+    <InlineData(GarnoRa.HttpPostMode.Zipped, "Demo Jobs-Customers to web.zip")>
+    <InlineData(GarnoRa.HttpPostMode.DotNetComppressed, "Demo Jobs-Customers to web.gz")>
+    Public Sub HttpUploadsTheDataAsAnXmlFile(ByVal Mode As GarnoRa.HttpPostMode, ByVal FileName As String)
+        Dim Work As String = NewWorkFolder()
+        Using Server As New WebServer
+            Assert.Empty(RunExportTool(HttpJob(Work, Server, Mode)))
+            Dim Posted = Server.Received.Single
+            Assert.Equal("1", Posted.Value("PostMode"))
+            Dim Upload = Posted.Parts.Single(Function(P) P.Name = "SageData")
+            Assert.Equal(FileName, Upload.FileName)
+            Dim Xml As Byte() = Upload.Data
+            If Mode = GarnoRa.HttpPostMode.Zipped Then
+                Using Archive As New ZipArchive(New MemoryStream(Xml)), Entry = Archive.Entries.Single.Open, Unzipped As New MemoryStream
+                    Assert.Equal("Demo Jobs-Customers to web.xml", Archive.Entries.Single.Name)
+                    Entry.CopyTo(Unzipped)
+                    Xml = Unzipped.ToArray
+                End Using
+            ElseIf Mode = GarnoRa.HttpPostMode.DotNetComppressed Then
+                Using Gzip As New GZipStream(New MemoryStream(Xml), CompressionMode.Decompress), Unzipped As New MemoryStream
+                    Gzip.CopyTo(Unzipped)
+                    Xml = Unzipped.ToArray
+                End Using
+            End If
+            Dim SageData = XDocument.Load(New MemoryStream(Xml)).Root
+            Assert.Equal(Customers, SageData.Elements("SALES_LEDGER").Select(Function(E) E.Attribute("ACCOUNT_REF").Value & "=" & E.Attribute("NAME").Value))
+            If Mode <> GarnoRa.HttpPostMode.DotNetComppressed Then Assert.Equal("SALES_LEDGER=ACCOUNT_REF", String.Join("|", SageData.Elements("PrimaryKeys").Select(Function(E) E.Element("Table").Value & "=" & E.Element("KeyColumn").Value)))
+        End Using
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>
+    ''' With the error response option the server's ExportErrors XML is read: posting one record a
+    ''' request, each remote error is logged; uploading, the remote errors become the job's
+    ''' errors. The display option shows the server's page after an upload.
+    ''' </summary>
+    <Fact>
+    Public Sub HttpReadsTheServersErrorsAndShowsItsResponse()
+        Dim Work As String = NewWorkFolder()
+        Using Server As New WebServer
+            ' The server reports its errors as the ExportErrors data set writes them with .NET's
+            ' WriteXml (Mono's leaves out the declaration).
+            Dim Remote As New GarnoRa.ExportErrors
+            Remote.ErrorLogs.AddErrorLogsRow("Refused", "Customer on stop", "", False, "")
+            Server.Answer = "<?xml version=""1.0"" standalone=""yes""?>" & vbCrLf & Remote.GetXml
+            Dim Data = HttpJob(Work, Server, GarnoRa.HttpPostMode.Individual)
+            Data.Jobs(0).UseHttpErrorResponse = True
+            Assert.Equal({"Export Complete With Errors: Customers to web"}, RunExportTool(Data))
+            Assert.Equal(Enumerable.Repeat("Remote Http Error: Refused: Customer on stop", 4), ErrorLog(Data.Jobs(0).JobID).ErrorLogs.Select(Function(E) E.ErrorTitle & ": " & E.ErrorMessage))
+
+            Data.Jobs(0).HttpPostMode = GarnoRa.HttpPostMode.UploadXmlFile
+            Data.Jobs(0).HttpDisplayResponse = True
+            Assert.Equal({"Export Complete With Errors: Customers to web", "Http Response: Customers to web"}, RunExportTool(Data))
+            Assert.Equal({"Remote Http Error: Refused: Customer on stop"}, ErrorLog(Data.Jobs(0).JobID).ErrorLogs.Select(Function(E) E.ErrorTitle & ": " & E.ErrorMessage))
+        End Using
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>
+    ''' An error status from the server, or no server at all, is logged and shown as an HTML
+    ''' error.
+    ''' </summary>
+    <Fact>
+    Public Sub HttpShowsAnErrorStatusOrAServerThatDoesNotAnswer()
+        Dim Work As String = NewWorkFolder()
+        Using Server As New WebServer
+            Server.Status = 500
+            Server.Answer = "<html><body>Database offline</body></html>"
+            Dim Data = HttpJob(Work, Server, GarnoRa.HttpPostMode.PostAllRecordsInOneHttpPost)
+            Assert.Equal({"Export Complete With Errors: Customers to web", "500:HTTP/1.1 500 Internal Server Error"}, RunExportTool(Data))
+            Dim Logged = ErrorLog(Data.Jobs(0).JobID).ErrorLogs.Single
+            Assert.True(Logged.IsHtml)
+            Assert.Equal(Server.Answer, Logged.ErrorMessage)
+        End Using
+        Dim Nobody = HttpJob(Work, Nothing, GarnoRa.HttpPostMode.PostAllRecordsInOneHttpPost)
+        Assert.Equal({"Export Complete With Errors: Customers to web", "Http Error"}, RunExportTool(Nobody))
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>The demo job turned to post the customers to Server (Nothing: a port where none listens).</summary>
+    Private Shared Function HttpJob(ByVal Work As String, ByVal Server As WebServer, ByVal Mode As GarnoRa.HttpPostMode) As GarnoRa.DataDataSet
+        Dim Data = SendingJob(Work, GarnoRa.ExportTo.URL, "Customers to web")
+        Data.Jobs(0).HttpUrl = If(Server Is Nothing, "http://127.0.0.1:" & DeadPort & "/export/", Server.Url)
+        Data.Jobs(0).HttpPostMode = Mode
+        Return Data
     End Function
 
     ''' <summary>
-    ''' Opens the main window on the data file, selects the data file's first job and clicks the
-    ''' Export tool, as a user does. Returns the message boxes and error windows the export showed
-    ''' (each answered with OK or closed), as "title: text" or the window's title.
+    ''' An HTTP server on a free loopback port that keeps each request's form and answers every
+    ''' request with Status and Answer.
     ''' </summary>
-    Private Function RunExportTool(ByVal Data As GarnoRa.DataDataSet) As List(Of String)
+    Private Class WebServer
+        Implements IDisposable
+
+        Public ReadOnly Url As String
+        Public ReadOnly Received As New List(Of PostedForm)
+        Public Property Status As Integer = 200
+        Public Property Answer As String = "<html><body>Thank you</body></html>"
+        Private ReadOnly Listener As New HttpListener
+        Private ReadOnly Worker As Threading.Thread
+
+        Public Sub New()
+            Dim Probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
+            Probe.Start()
+            Url = "http://127.0.0.1:" & CType(Probe.LocalEndpoint, IPEndPoint).Port & "/export/"
+            Probe.Stop()
+            Listener.Prefixes.Add(Url)
+            Listener.Start()
+            Worker = New Threading.Thread(AddressOf Serve) With {.IsBackground = True}
+            Worker.Start()
+        End Sub
+
+        Private Sub Serve()
+            While Listener.IsListening
+                Dim Context As HttpListenerContext
+                Try
+                    Context = Listener.GetContext
+                Catch ex As Exception
+                    Return
+                End Try
+                Using Body As New MemoryStream
+                    Context.Request.InputStream.CopyTo(Body)
+                    SyncLock Received
+                        Received.Add(New PostedForm(Context.Request.ContentType, Body.ToArray))
+                    End SyncLock
+                End Using
+                Dim Reply = Encoding.UTF8.GetBytes(Answer)
+                Context.Response.StatusCode = Status
+                Context.Response.ContentType = "text/html; charset=utf-8"
+                Context.Response.ContentLength64 = Reply.Length
+                Context.Response.OutputStream.Write(Reply, 0, Reply.Length)
+                Context.Response.Close()
+            End While
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Listener.Close()
+            Worker.Join(5000)
+        End Sub
+    End Class
+
+    ''' <summary>A posted form: its fields, and its files when it was a multipart upload.</summary>
+    Private Class PostedForm
+        Public ReadOnly Parts As New List(Of Part)
+
+        Public Sub New(ByVal ContentType As String, ByVal Body As Byte())
+            If ContentType.StartsWith("multipart/") Then
+                Parts = ReadParts("Content-Type: " & ContentType & vbCrLf & vbCrLf & Latin1.GetString(Body), vbCrLf)
+            Else
+                For Each Field In Encoding.UTF8.GetString(Body).Split("&"c)
+                    Dim NameAndValue = Field.Split({"="c}, 2)
+                    Parts.Add(New Part With {.Name = WebUtility.UrlDecode(NameAndValue(0)), .Data = Encoding.UTF8.GetBytes(WebUtility.UrlDecode(NameAndValue(1)))})
+                Next
+            End If
+        End Sub
+
+        Public Function Value(ByVal Name As String) As String
+            Return Encoding.UTF8.GetString(Parts.Single(Function(P) P.Name = Name).Data)
+        End Function
+    End Class
+
+    ''' <summary>A form field, a mail's part or an attached file.</summary>
+    Private Class Part
+        Public Name As String = ""
+        Public FileName As String = ""
+        Public Data As Byte()
+    End Class
+
+    ''' <summary>
+    ''' The leaf parts of a MIME entity (headers, an empty line, the body; each character one
+    ''' byte) whose lines end in NewLine. Multiparts are opened; base64 bodies decoded.
+    ''' </summary>
+    Private Shared Function ReadParts(ByVal Entity As String, ByVal NewLine As String) As List(Of Part)
+        Dim HeaderEnd = Entity.IndexOf(NewLine & NewLine)
+        Dim Headers = Regex.Replace(Entity.Substring(0, HeaderEnd), NewLine & "[ \t]+", " ")
+        Dim Body = Entity.Substring(HeaderEnd + 2 * NewLine.Length)
+        Dim Header = Function(Name As String) Regex.Match(Headers, "^" & Name & ":(.*)$", RegexOptions.Multiline Or RegexOptions.IgnoreCase).Groups(1).Value.Trim
+        Dim Parameter = Function(Text As String, Name As String) Regex.Match(Text, "(?:^|;)\s*" & Name & "=""?([^"";]*)""?", RegexOptions.IgnoreCase).Groups(1).Value
+        Dim ContentType As String = Header("Content-Type")
+        Dim Result As New List(Of Part)
+        If ContentType.StartsWith("multipart/", StringComparison.OrdinalIgnoreCase) Then
+            Dim Pieces = Body.Split({"--" & Parameter(ContentType, "boundary")}, StringSplitOptions.None)
+            For Each Piece In Pieces.Skip(1).Take(Pieces.Length - 2)
+                Result.AddRange(ReadParts(Piece.Substring(NewLine.Length, Piece.Length - 2 * NewLine.Length), NewLine))
+            Next
+            Return Result
+        End If
+        Dim Disposition As String = Header("Content-Disposition")
+        Dim Found As New Part With {.Name = Parameter(Disposition, "name"), .FileName = Parameter(Disposition, "filename")}
+        If Found.FileName = "" Then Found.FileName = Parameter(ContentType, "name")
+        Found.Data = If(Header("Content-Transfer-Encoding").ToLower = "base64", Convert.FromBase64String(Body), Latin1.GetBytes(Body))
+        Result.Add(Found)
+        Return Result
+    End Function
+
+#End Region
+
+#Region "E-mail"
+
+    ''' <summary>
+    ''' An e-mail job mails the customers to the job's recipient through the job's SMTP server,
+    ''' as a CSV or XML attachment, or zipped into Sage_Data.zip.
+    ''' </summary>
+    <Theory>
+    <InlineData("CSV", False)>
+    <InlineData("Xml", False)>
+    <InlineData("CSV", True)>
+    <InlineData("Xml", True)>
+    Public Sub EmailSendsTheDataAsAnAttachment(ByVal Format As String, ByVal Zipped As Boolean)
+        Dim Work As String = NewWorkFolder()
+        Dim Data = EmailJob(Work, "127.0.0.1")
+        Data.Jobs(0).FileFormat = Format
+        Data.Jobs(0).UploadAsZip = Zipped
+        Assert.Empty(RunExportTool(Data))
+        Dim Mail = Received(Data.Jobs(0).SmtpTo).Single
+        Dim AttachedName As String = "Demo Jobs-Customers by mail-SALES_LEDGER." & Format.ToLower
+        Dim Attached = Mail.Where(Function(P) P.FileName <> "").Single
+        Dim Contents As Byte() = Attached.Data
+        If Zipped Then
+            Assert.Equal("Sage_Data.zip", Attached.FileName)
+            Using Archive As New ZipArchive(New MemoryStream(Attached.Data)), Unzipped As New MemoryStream
+                Assert.Equal(AttachedName, Archive.Entries.Single.Name)
+                Archive.Entries.Single.Open.CopyTo(Unzipped)
+                Contents = Unzipped.ToArray
+            End Using
+        Else
+            Assert.Equal(AttachedName, Attached.FileName)
+        End If
+        Dim Text As String = Encoding.UTF8.GetString(Contents)
+        If Format = "CSV" Then
+            Assert.Contains("KEN001,Kendal Print Works", Text)
+        Else
+            Assert.Equal(Customers, XDocument.Parse(Text.TrimStart(ChrW(&HFEFF))).Root.Elements("SALES_LEDGER").Select(Function(E) E.Attribute("ACCOUNT_REF").Value & "=" & E.Attribute("NAME").Value))
+        End If
+        Assert.Contains("The customers, as asked.", String.Concat(Mail.Where(Function(P) P.FileName = "").Select(Function(P) Latin1.GetString(P.Data))))
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>With no SMTP server answering, the failed send is logged and shown.</summary>
+    <Fact>
+    Public Sub EmailShowsAServerThatDoesNotAnswer()
+        Dim Work As String = NewWorkFolder()
+        Dim Data = EmailJob(Work, "127.0.0.2")
+        Assert.Equal({"Export Complete With Errors: Customers by mail", "Send Mail Failed"}, RunExportTool(Data))
+        Assert.Equal("Send Mail Failed", ErrorLog(Data.Jobs(0).JobID).ErrorLogs.Single.ErrorTitle)
+        Assert.Empty(Received(Data.Jobs(0).SmtpTo))
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>The demo job turned to mail the customers through the SMTP server at Host (port 25) to a new address.</summary>
+    Private Shared Function EmailJob(ByVal Work As String, ByVal Host As String) As GarnoRa.DataDataSet
+        Dim Data = SendingJob(Work, GarnoRa.ExportTo.Email, "Customers by mail")
+        Dim Job = Data.Jobs(0)
+        Job.SmtpServer = Host
+        Job.SmtpUser = ""
+        Job.SmtpPassword = ""
+        Job.SmtpFrom = "exporter@localhost"
+        Job.SmtpTo = "accounts-" & Guid.NewGuid.ToString("N") & "@localhost"
+        Job.EmailSubject = "Customers"
+        Job.EmailBody = "The customers, as asked."
+        Return Data
+    End Function
+
+    ''' <summary>The parts (text bodies and attachments) of each mail the SMTP server kept for Recipient.</summary>
+    Private Shared Function Received(ByVal Recipient As String) As List(Of List(Of Part))
+        Dim Mails As New List(Of List(Of Part))
+        For Each MailFile In Directory.GetFiles(Path.Combine(MailFolder, "new"))
+            Dim Mail As String = File.ReadAllText(MailFile, Latin1).Replace(vbCrLf, vbLf)
+            If Mail.Contains(Recipient) Then Mails.Add(ReadParts(Mail, vbLf))
+        Next
+        Return Mails
+    End Function
+
+#End Region
+
+#Region "FTP and SFTP"
+
+    ''' <summary>
+    ''' An FTP job uploads the customers as a CSV file, or zipped into Sage_Data.zip, to the job's
+    ''' folder on the job's FTP or SFTP server.
+    ''' </summary>
+    <Theory>
+    <InlineData("FTP", False)>
+    <InlineData("FTP", True)>
+    <InlineData("SFTP", False)>
+    <InlineData("SFTP", True)>
+    Public Sub FtpUploadsTheDataToTheServersFolder(ByVal FtpType As String, ByVal Zipped As Boolean)
+        Dim Work As String = NewWorkFolder()
+        Dim Folder As String = NewFtpFolder()
+        Dim Data = FtpJob(Work, FtpType, Folder)
+        Data.Jobs(0).FileFormat = "CSV"
+        Data.Jobs(0).UploadAsZip = Zipped
+        Assert.Empty(RunExportTool(Data))
+        Dim CsvName As String = "Demo Jobs-Customers by FTP-SALES_LEDGER.csv"
+        Dim Csv As Byte()
+        If Zipped Then
+            Assert.Equal({"Sage_Data.zip"}, FtpFiles(Folder))
+            Using Archive As New ZipArchive(New MemoryStream(FtpDownload(Folder & "/Sage_Data.zip"))), Unzipped As New MemoryStream
+                Assert.Equal(CsvName, Archive.Entries.Single.Name)
+                Archive.Entries.Single.Open.CopyTo(Unzipped)
+                Csv = Unzipped.ToArray
+            End Using
+        Else
+            Assert.Equal({CsvName}, FtpFiles(Folder))
+            Csv = FtpDownload(Folder & "/" & CsvName)
+        End If
+        Assert.Contains("QUI001,Quill & Co Booksellers", Encoding.UTF8.GetString(Csv))
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>With no FTP or SFTP server answering, the failed connection is logged and shown, and the job cancelled.</summary>
+    <Theory>
+    <InlineData("FTP")>
+    <InlineData("SFTP")>
+    Public Sub FtpShowsAServerThatDoesNotAnswer(ByVal FtpType As String)
+        Dim Work As String = NewWorkFolder()
+        Dim Data = FtpJob(Work, FtpType, "nowhere")
+        Data.FTPServers(0).Port = DeadPort
+        Assert.Equal({"Ftp Error"}, RunExportTool(Data))
+        Assert.Equal("Ftp Error", ErrorLog(Data.Jobs(0).JobID).ErrorLogs.Single.ErrorTitle)
+        Assert.Equal("Never", GarnoRa.SharedCode.AppDataSet.Jobs(0).LastExported)
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>A zip file that cannot be written is logged as a "Zip Error" carrying the zip's own error, and nothing is uploaded.</summary>
+    <Fact>
+    Public Sub FtpLogsAZipThatCannotBeWritten()
+        Dim Work As String = NewWorkFolder()
+        Dim Folder As String = NewFtpFolder()
+        Dim Data = FtpJob(Work, "FTP", Folder)
+        Data.Jobs(0).UploadAsZip = True
+        ' A folder where the zip file should go.
+        Dim Blocker As String = Path.Combine(Path.GetTempPath, "Sage_Data.zip")
+        File.Delete(Blocker)
+        Directory.CreateDirectory(Blocker)
+        Try
+            Assert.Equal({"Export Complete With Errors: Customers by FTP"}, RunExportTool(Data))
+        Finally
+            Directory.Delete(Blocker)
+        End Try
+        Dim Logged = ErrorLog(Data.Jobs(0).JobID).ErrorLogs.Single
+        Assert.Equal("Zip Error", Logged.ErrorTitle)
+        Assert.True(Logged.IsHtml)
+        Assert.Contains("Sage_Data.zip", Logged.ErrorMessage)
+        Assert.Empty(FtpFiles(Folder))
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>The demo job turned to upload the customers to Folder on the FTP or SFTP server.</summary>
+    Private Shared Function FtpJob(ByVal Work As String, ByVal FtpType As String, ByVal Folder As String) As GarnoRa.DataDataSet
+        Dim Data = SendingJob(Work, GarnoRa.ExportTo.FTP, "Customers by FTP")
+        AddFtpServer(Data, FtpType)
+        Data.Jobs(0).FtpDirectory = Folder
+        Return Data
+    End Function
+
+    ''' <summary>The test server (FTP or SFTP) as the job's FTP connection.</summary>
+    Private Shared Sub AddFtpServer(ByVal Data As GarnoRa.DataDataSet, ByVal FtpType As String)
+        Dim Server = Data.FTPServers.AddFTPServersRow("Test server", "127.0.0.1", ServerUser, ServerPassword, True, FtpType, "", If(FtpType = "SFTP", SftpPort, FtpPort))
+        Data.Jobs(0).FTPConnectionID = Server.FTPConnectionID
+    End Sub
+
+    ''' <summary>
+    ''' A new folder in the FTP user's home folder, which is also the SFTP login folder; both
+    ''' servers take its name relative to it.
+    ''' </summary>
+    Private Shared Function NewFtpFolder() As String
+        Dim Folder As String = "garnora-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        FtpCommand(WebRequestMethods.Ftp.MakeDirectory, Folder).Dispose()
+        Return Folder
+    End Function
+
+    Private Shared Function FtpCommand(ByVal Method As String, ByVal RemotePath As String) As FtpWebResponse
+        Dim Request = CType(WebRequest.Create("ftp://127.0.0.1:" & FtpPort & "/" & RemotePath), FtpWebRequest)
+        Request.Method = Method
+        Request.Credentials = New NetworkCredential(ServerUser, ServerPassword)
+        Request.UsePassive = True
+        Request.UseBinary = True
+        Request.KeepAlive = False
+        Request.Proxy = Nothing
+        Return CType(Request.GetResponse, FtpWebResponse)
+    End Function
+
+    ''' <summary>The names of the files in the FTP folder, in order.</summary>
+    Private Shared Function FtpFiles(ByVal Folder As String) As String()
+        Using Response = FtpCommand(WebRequestMethods.Ftp.ListDirectory, Folder & "/"), Reader As New StreamReader(Response.GetResponseStream)
+            Return Reader.ReadToEnd.Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(Name) Name.Substring(Name.LastIndexOf("/"c) + 1)).OrderBy(Function(Name) Name, StringComparer.Ordinal).ToArray
+        End Using
+    End Function
+
+    Private Shared Function FtpDownload(ByVal RemotePath As String) As Byte()
+        Using Response = FtpCommand(WebRequestMethods.Ftp.DownloadFile, RemotePath), Contents As New MemoryStream
+            Response.GetResponseStream.CopyTo(Contents)
+            Return Contents.ToArray
+        End Using
+    End Function
+
+#End Region
+
+#Region "Running a job"
+
+    ''' <summary>
+    ''' The demo data (UseDemoDataFile) with its job renamed and turned to ExportTo, without a
+    ''' preview.
+    ''' </summary>
+    Private Shared Function SendingJob(ByVal Work As String, ByVal ExportTo As GarnoRa.ExportTo, ByVal JobName As String) As GarnoRa.DataDataSet
+        Dim Data = UseDemoDataFile(Work)
+        Dim Job = Data.Jobs(0)
+        Job.JobName = JobName
+        Job.ExportTo = ExportTo
+        Job.ShowExportPreview = False
+        Return Data
+    End Function
+
+    ''' <summary>
+    ''' Writes Data to the data file, opens the main window on it, selects the first job and clicks
+    ''' the Export tool, as a user does. Returns the texts of the message boxes (each answered with
+    ''' OK), then the titles of the error and response windows the export showed (each closed).
+    ''' </summary>
+    Private Shared Function RunExportTool(ByVal Data As GarnoRa.DataDataSet) As List(Of String)
+        Data.WriteXml(GarnoRa.My.MySettings.Default.DataFilePath)
         GiveLicence()
         GarnoRa.SharedCode.AppDataSet = New GarnoRa.DataDataSet
-        ' A job left in the monitor by an earlier failed test would never start.
+        ' A job left in the monitor by an earlier failed run would never start.
         GarnoRa.SharedCode.JobMonitor.Progress.Clear()
         Dim Shown As New List(Of String)
-        Using Boxes As New MessageBoxAnswerer, Windows As New WindowCloser("ErrorViewer", "HtmlErrorViewer")
+        Using Boxes As New MessageBoxAnswerer, Closer As New WindowCloser("ErrorViewer", "HtmlErrorViewer")
             Dim Main As New GarnoRa.Form1
             BrowserPage.Keep(Main.WebBrowser1)
             BrowserPage.Keep(Main.WebBrowser2)
@@ -174,11 +654,12 @@ Public Class ServerExportTests
                 ToolItem(Main, "Export").PerformClick()
                 Application.DoEvents()
             Finally
+                Closer.CloseRemaining()
                 Main.Close()
                 Main.Dispose()
             End Try
             Shown.AddRange(Boxes.Texts)
-            Shown.AddRange(Windows.Titles)
+            Shown.AddRange(Closer.Titles)
         End Using
         Return Shown
     End Function
@@ -203,11 +684,9 @@ Public Class ServerExportTests
         Return Items.First(Function(I) I.Name = Key AndAlso I.Enabled)
     End Function
 
-    ''' <summary>The errors the last run of the job logged (the program's error log of the job).</summary>
+    ''' <summary>The errors the last run of the job logged, as the program's error log viewer loads them.</summary>
     Private Shared Function ErrorLog(ByVal JobID As Integer) As GarnoRa.ExportErrors
-        Dim Log As New GarnoRa.ExportErrors
-        Log.ReadXml(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "NorvaTor\Sage Exporter\Error Logs", JobID & ".xml"))
-        Return Log
+        Return GarnoRa.SharedCode.LoadErrorLog(JobID)
     End Function
 
     ''' <summary>
@@ -232,28 +711,30 @@ Public Class ServerExportTests
         Private Sub Watch()
             While Running
                 Threading.Thread.Sleep(100)
-                For Each OpenForm As Form In Application.OpenForms.Cast(Of Form).ToArray
-                    If Names.Contains(OpenForm.GetType.Name) AndAlso Not Closed.Contains(OpenForm) Then
-                        Closed.Add(OpenForm)
-                        SyncLock Titles
-                            Titles.Add(OpenForm.Text)
-                        End SyncLock
-                        OpenForm.BeginInvoke(New Action(AddressOf OpenForm.Close))
-                    End If
-                Next
+                Close(Sub(Window) Window.BeginInvoke(New Action(AddressOf Window.Close)))
             End While
         End Sub
 
-        ''' <summary>Stops watching, then closes the windows still open (those shown without waiting).</summary>
+        Private Sub Close(ByVal Closing As Action(Of Form))
+            SyncLock Titles
+                For Each Window As Form In Application.OpenForms.Cast(Of Form).ToArray
+                    If Names.Contains(Window.GetType.Name) AndAlso Not Closed.Contains(Window) Then
+                        Closed.Add(Window)
+                        Titles.Add(Window.Text)
+                        Closing(Window)
+                    End If
+                Next
+            End SyncLock
+        End Sub
+
+        ''' <summary>Closes, on the calling (window) thread, the windows shown without waiting that are still open.</summary>
+        Public Sub CloseRemaining()
+            Close(Sub(Window) Window.Close())
+        End Sub
+
         Public Sub Dispose() Implements IDisposable.Dispose
             Running = False
             Watcher.Join()
-            For Each OpenForm As Form In Application.OpenForms.Cast(Of Form).ToArray
-                If Names.Contains(OpenForm.GetType.Name) AndAlso Not Closed.Contains(OpenForm) Then
-                    Titles.Add(OpenForm.Text)
-                    OpenForm.Close()
-                End If
-            Next
         End Sub
     End Class
 

@@ -182,7 +182,7 @@ Public Class FtpExporter
 
                 ' A failed zip write is logged and the upload is skipped.
                 If Not Zip.WriteZipAndClose Then
-                    LogReportHtmlError("Zip Error", "", Zip.LastErrorHtml, Nothing, False)
+                    LogReportHtmlError("Zip Error", Zip.LastErrorHtml, "", Nothing, False)
                 Else
                     Dim UploadFile = Path.Combine(Job.FtpDirectory, Path.GetFileName(ZipFileName)).Replace("\", "/")
                     If Not FtpInfo.UploadFile(ZipFileName, UploadFile) Then
