@@ -125,6 +125,59 @@ Public Class ConnectionsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' FTP servers: a server added in the Edit menu's dialog is kept in the data file; an FTP job's
+    ''' wizard, whose button opens the same dialog, checks the job's upload folder on that server
+    ''' (vsftpd on 127.0.0.1:2121).
+    ''' </summary>
+    <Fact>
+    Public Sub FtpServersAreKeptAndAJobsUploadFolderCheckedOnTheServer()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = OpenMain(Work)
+        Try
+            Dim User As New UserActions
+            User.WhenOpen(Of FTPServers)(
+                Sub(f)
+                    UserActions.ClickOn(f, "UltraButton1")
+                    f.LstType.Value = "FTP"
+                    UserActions.Leave(f.LstType)
+                    Assert.Equal(21, CInt(f.FtpPort.Value))
+                    UserActions.TypeInto(f.ServerUltraTextEditor, "127.0.0.1")
+                    UserActions.TypeInto(f.FtpPort, "2121")
+                    UserActions.TypeInto(f.UsernameUltraTextEditor, "exporter")
+                    UserActions.TypeInto(f.PasswordUltraTextEditor, "exporter-pw")
+                    UserActions.ClickOn(f, "Button2")
+                End Sub)
+            User.Run(Sub() UserActions.ClickTool(Main, "FTPServers"))
+            Dim Saved As New DataDataSet
+            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
+            Dim Server As DataDataSet.FTPServersRow = Saved.FTPServers.Single
+            Assert.Equal({"FTP", "127.0.0.1", "exporter", "exporter-pw"}, {Server.FtpType, Server.Server, Server.User, Server.Password})
+            Assert.Equal(2121, Server.Port)
+
+            Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
+            Job.ExportTo = ExportTo.FTP
+            Main.TreeView1.GetNodeByKey("Job_" & Job.JobID).Selected = True
+            User.WhenOpen(Of JobWizard)(
+                Sub(f)
+                    UserActions.ClickOn(f, "BtnNext")
+                    UserActions.ClickOn(f, "BtnNext")
+                    Assert.Same(f.WizardFTP, f.Wizard1.Page)
+                    f.LstFtpConnection.Value = Server.FTPConnectionID
+                    UserActions.ClickEditorButton(f.UltraTextEditor1, "Check")
+                    UserActions.TypeInto(f.UltraTextEditor1, "/no-such-folder")
+                    UserActions.ClickEditorButton(f.UltraTextEditor1, "Check")
+                    UserActions.ClickOn(f, "BtnCancel")
+                End Sub)
+            User.Run(Sub() UserActions.ClickTool(Main, "EditJob"))
+            Assert.Equal({"The folder ""/"" exists on 127.0.0.1.", "The folder ""/no-such-folder"" was not found on 127.0.0.1."}, User.Messages)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
     ''' <summary>The main window with the demo data file of Work, shown.</summary>
     Friend Shared Function OpenMain(ByVal Work As String) As Form1
         GiveLicence()

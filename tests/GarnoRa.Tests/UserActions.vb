@@ -102,6 +102,12 @@ Public Class UserActions
         Leave(Box)
     End Sub
 
+    ''' <summary>Clicks the button (by its key) on the right of an editor.</summary>
+    Public Shared Sub ClickEditorButton(ByVal Editor As Infragistics.Win.UltraWinEditors.UltraTextEditor, ByVal Key As String)
+        Dim Found = Editor.ButtonsRight.Cast(Of Infragistics.Win.UltraWinEditors.EditorButton).Single(Function(B) B.Key = Key)
+        CType(GetType(Infragistics.Win.UltraWinEditors.EditorButton).GetField("Host", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Found), Button).PerformClick()
+    End Sub
+
     ''' <summary>Leaves a box: its bindings write its value back to the data.</summary>
     Public Shared Sub Leave(ByVal Box As Control)
         For Each Bound As Binding In Box.DataBindings
