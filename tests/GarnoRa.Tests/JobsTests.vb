@@ -1,0 +1,164 @@
+Imports System.Windows.Forms
+Imports GarnoRa
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>Managing jobs and categories from the main window's menus and tree.</summary>
+Public Class JobsTests
+
+    ''' <summary>Copy Job adds "Customers to CSV (2)" with the job's tables and fields, saved and selected.</summary>
+    <Fact>
+    Public Sub CopyJobAddsACopyWithItsTablesAndFields()
+        Using Session As New MainWindowSession
+            Session.SelectNode("Job_" & Session.DemoJob.JobID)
+            Session.ClickContextTool("CopyJob")
+
+            Dim Copy = Session.SavedData.Jobs.Single(Function(J) J.JobName = "Customers to CSV (2)")
+            Assert.Equal(Session.DemoJob.CategoryID, Copy.CategoryID)
+            Dim Table = Copy.GetTableMappingRows.Single
+            Assert.Equal(CInt(SageTableIDs.Customers), Table.TableID)
+            Assert.Equal({"ACCOUNT_REF", "NAME"}, Table.GetFieldMappingRows.Select(Function(F) F.FieldName))
+            Assert.Equal("Job_" & Copy.JobID, Session.Main.TreeView1.SelectedNodes(0).Key)
+            Assert.Empty(Session.Messages)
+        End Using
+    End Sub
+
+    ''' <summary>Delete asks first; Yes removes the job, its tree node and its error log.</summary>
+    <Fact>
+    Public Sub DeleteRemovesTheJobAndItsErrorLogAfterAsking()
+        Using Session As New MainWindowSession
+            Dim JobID As Integer = Session.DemoJob.JobID
+            SharedCode.SaveErrorLog(JobID, New ExportErrors)
+            Assert.True(File.Exists(ErrorLogFile(JobID)))
+            Session.SelectNode("Job_" & JobID)
+            Session.Answer("Yes")
+            Session.ClickTool("Delete")
+
+            Assert.Equal({"Are you sure you want to delete: ""Customers to CSV"""}, Session.Messages)
+            Assert.Empty(Session.SavedData.Jobs)
+            Assert.Null(Session.Main.TreeView1.GetNodeByKey("Job_" & JobID))
+            Assert.False(File.Exists(ErrorLogFile(JobID)))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Job Categories: a name that is not file-system safe is refused, a category that jobs use
+    ''' cannot be deleted, and a new category is saved and shown in the tree.
+    ''' </summary>
+    <Fact>
+    Public Sub JobCategoriesAddsACategoryWithASafeName()
+        Using Session As New MainWindowSession
+            Session.WhenOpen(Of JobCategories)(
+                Sub(F)
+                    Dim Used As UltraGridRow = F.UltraGrid1.Rows(0)
+                    Used.Delete(False)
+                    MainWindowSession.TypeInto(F.UltraGrid1, Nothing, "CategoryName", "Night/Day")
+                    MainWindowSession.TypeInto(F.UltraGrid1, F.UltraGrid1.Rows(1), "CategoryName", "Night Jobs")
+                    F.Button2.PerformClick()
+                End Sub)
+            Session.ClickTool("JobCategories")
+
+            Assert.Equal({"Cannot delete a category when there are jobs are using it",
+                          "This name is invalid, it must be file system safe and cannot contain any of the following characters \/:*?""<>|"}, Session.Messages)
+            Assert.Equal({"Demo Jobs", "Night Jobs"}, Session.SavedData.JobCategories.Select(Function(C) C.CategoryName))
+            Dim NightJobs = SharedCode.AppDataSet.JobCategories.Single(Function(C) C.CategoryName = "Night Jobs")
+            Assert.Equal("Night Jobs", Session.Main.TreeView1.GetNodeByKey("Cat_" & NightJobs.CategoryID).Text)
+        End Using
+    End Sub
+
+    ''' <summary>Deleting a category from the tree: refused while it holds a job, done when it is empty.</summary>
+    <Fact>
+    Public Sub DeleteRemovesACategoryOnlyWhenItIsEmpty()
+        Using Session As New MainWindowSession
+            Dim Empty As Integer = SharedCode.AppDataSet.JobCategories.AddJobCategoriesRow("Empty").CategoryID
+            SharedCode.SaveData()
+            Session.Main.SyncTreeNodes()
+            Session.SelectNode("Cat_" & Session.DemoJob.CategoryID)
+            Session.Answer("Yes")
+            Session.ClickTool("Delete")
+            Session.SelectNode("Cat_" & Empty)
+            Session.Answer("Yes")
+            Session.ClickTool("Delete")
+
+            Assert.Equal({"Are you sure you want to delete the selected category?",
+                          "Cannot delete a category that contains jobs, move the jobs first",
+                          "Are you sure you want to delete the selected category?"}, Session.Messages)
+            Assert.Null(Session.Main.TreeView1.GetNodeByKey("Cat_" & Empty))
+            Assert.NotNull(Session.Main.TreeView1.GetNodeByKey("Cat_" & Session.DemoJob.CategoryID))
+            Session.Run(AddressOf Session.Main.Close)
+            Assert.Equal({"Demo Jobs"}, Session.SavedData.JobCategories.Select(Function(C) C.CategoryName))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Rename edits the job's label in the tree: a name that is not file-system safe and a name
+    ''' another job of the category has are refused and the old name comes back; a good one is saved.
+    ''' </summary>
+    <Fact>
+    Public Sub RenameTakesOnlyASafeAndUniqueName()
+        Using Session As New MainWindowSession
+            Session.SelectNode("Job_" & Session.DemoJob.JobID)
+            Session.ClickContextTool("CopyJob")
+            Dim Copy As DataDataSet.JobsRow = SharedCode.AppDataSet.Jobs.Single(Function(J) J.JobName = "Customers to CSV (2)")
+            Dim View As TreeView = Session.Main.TreeView1.Controls.OfType(Of TreeView).Single
+            For Each Name As String In {"Customers: CSV", "customers to csv", "Customer List"}
+                Session.SelectNode("Job_" & Copy.JobID)
+                Session.ClickContextTool("Rename")
+                View.Controls.OfType(Of TextBox).Single.Text = Name
+                Session.Run(Sub() View.SelectedNode.EndEdit(False))
+                Assert.Equal(Name = "Customer List", Session.Main.TreeView1.GetNodeByKey("Job_" & Copy.JobID).Text = Name)
+            Next
+
+            Assert.Equal({"This name is invalid, it must be file system safe and cannot contain any of the following characters \/:*?""<>|",
+                          "Category ""Demo Jobs"" already contains a job called ""customers to csv"""}, Session.Messages)
+            Assert.Equal({"Customers to CSV", "Customer List"}, Session.SavedData.Jobs.Select(Function(J) J.JobName))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A job dragged onto another category moves there (saved); dragged onto a category that has a
+    ''' job of its name, it is refused and stays.
+    ''' </summary>
+    <Fact>
+    Public Sub DragAndDropMovesAJobToAnotherCategory()
+        Using Session As New MainWindowSession
+            Dim Job As DataDataSet.JobsRow = Session.DemoJob
+            Dim Home As Integer = Job.CategoryID
+            Dim Archive = SharedCode.AppDataSet.JobCategories.AddJobCategoriesRow("Archive")
+            Session.Main.SyncTreeNodes()
+            Drag(Session, "Job_" & Job.JobID, "Cat_" & Archive.CategoryID)
+
+            Assert.Equal(Archive.CategoryID, Session.SavedData.Jobs.Single.CategoryID)
+            Assert.Equal("Cat_" & Archive.CategoryID, Session.Main.TreeView1.GetNodeByKey("Job_" & Job.JobID).Parent.Key)
+
+            Dim Namesake = SharedCode.AppDataSet.Jobs.NewJobsRow
+            Namesake.JobName = Job.JobName
+            Namesake.CategoryID = Home
+            SharedCode.AppDataSet.Jobs.AddJobsRow(Namesake)
+            Session.Main.SyncTreeNodes()
+            Drag(Session, "Job_" & Job.JobID, "Cat_" & Home)
+
+            Assert.Equal({"Category ""Demo Jobs"" already contains as job called ""Customers to CSV"""}, Session.Messages)
+            Assert.Equal(Archive.CategoryID, Job.CategoryID)
+            Assert.Equal("Cat_" & Archive.CategoryID, Session.Main.TreeView1.GetNodeByKey("Job_" & Job.JobID).Parent.Key)
+        End Using
+    End Sub
+
+    ''' <summary>Drags the node of one key onto the node of another: the press selects it, the drop lands on the other's middle.</summary>
+    Private Sub Drag(ByVal Session As MainWindowSession, ByVal FromKey As String, ByVal ToKey As String)
+        Dim View As TreeView = Session.Main.TreeView1.Controls.OfType(Of TreeView).Single
+        Session.SelectNode(FromKey)
+        Dim Target As Drawing.Rectangle = View.Nodes.Find(ToKey, True).Single.Bounds
+        Dim Point As Drawing.Point = View.PointToScreen(New Drawing.Point(Target.Left + Target.Width \ 2, Target.Top + Target.Height \ 2))
+        Dim Dragged As New DataObject(Session.Main.TreeView1.GetNodeByKey(FromKey))
+        Session.Run(
+            Sub()
+                MainWindowSession.Raise(View, "OnDragOver", New DragEventArgs(Dragged, 1, Point.X, Point.Y, DragDropEffects.All, DragDropEffects.None))
+                MainWindowSession.Raise(View, "OnDragDrop", New DragEventArgs(Dragged, 1, Point.X, Point.Y, DragDropEffects.All, DragDropEffects.Move))
+            End Sub)
+    End Sub
+
+    Private Function ErrorLogFile(ByVal JobID As Integer) As String
+        Return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "NorvaTor\Sage Exporter\Error Logs\" & JobID & ".xml")
+    End Function
+
+End Class
