@@ -220,8 +220,8 @@ Public Class Scheduler
         Me.Close()
     End Sub
 
-    Private Sub LstTasks_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        If UltraTree1.SelectedNodes.Count > 1 Then
+    Private Sub LstTasks_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraTree1.DoubleClick
+        If UltraTree1.SelectedNodes.Count > 0 Then
             EditTask()
         End If
     End Sub
