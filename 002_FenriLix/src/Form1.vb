@@ -254,14 +254,9 @@ Public Class Form1
     End Sub
 
     Private Sub PreferencesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PreferencesToolStripMenuItem.Click
-        ' The dialog's bindings write into My.Settings as the user types; Cancel reloads the saved values.
-        My.Settings.Save()
+        ' The dialog's bindings write into My.Settings as the user types; OK saves them.
         Dim f As New Preferences
-        If f.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            My.Settings.Save()
-        Else
-            My.Settings.Reload()
-        End If
+        If f.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then My.Settings.Save()
         f.Dispose()
     End Sub
 

@@ -5,8 +5,13 @@ Imports System.ComponentModel
 
 Namespace NorvatorUI.Wizard
 
+    ''' <summary>
+    ''' A plain container, not a UserControl: under Mono a UserControl read for its binding context before it
+    ''' sits on its form keeps a context of its own and never tells the controls added later to its pages,
+    ''' so their data bindings would stay dead.
+    ''' </summary>
     Public Class Wizard
-        Inherits UserControl
+        Inherits Panel
 
         ''' <summary>
         ''' Raised by the Cancel button. Unless a handler sets e.Cancel, the form holding the

@@ -58,8 +58,7 @@ Public Class DialogTests
     ''' <summary>
     ''' New job, Add and update: the start page leads to the defaults page, whose Sage lists are read
     ''' from the demo company (WaitingOnSage into the DataCache), then the custom defaults grid and
-    ''' Finish; the job is saved with its product defaults. (Mono's bindings do not write the boxes
-    ''' back into the job's row as .NET's do, so the row's own fields are not checked here.)
+    ''' Finish; the job is saved with what was entered and its product defaults.
     ''' </summary>
     <Fact>
     Public Sub JobWizardMakesAnAddAndUpdateJob()
@@ -73,6 +72,7 @@ Public Class DialogTests
                     f.LstSageConnections.Value = Company.SageConnectionID
                     f.UltraComboEditor1.Value = AddUpdateRule.AddAndUpdate
                     f.UltraComboEditor3.Value = "STOCK_CODE"
+                    WriteBoxes(f)
                     ProgramSession.ClickOn(f, "BtnNext")
                     Assert.Same(f.WizardDefaults, f.Wizard1.Page)
                     Assert.Contains("Paper Products", CType(f.CategoryUltraComboEditor.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) CStr(R("NAME"))))
@@ -87,6 +87,8 @@ Public Class DialogTests
             AppDataSet = New DataDataSet
             LoadData()
             Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs.Single
+            Assert.Equal("Products", Job.JobName)
+            Assert.Equal(AddUpdateRule.AddAndUpdate, CType(Job.AddUpdateRule, AddUpdateRule))
             Assert.Single(Job.GetProductDefaultsRows)
         End Using
     End Sub
@@ -137,6 +139,29 @@ Public Class DialogTests
         End Using
     End Sub
 
+    ''' <summary>Preferences: what the user sets is in My.Settings, and OK saves it for the next start.</summary>
+    <Fact>
+    Public Sub PreferencesAreSavedOnOK()
+        Using Session As New ProgramSession
+            Session.Show()
+            Session.WhenOpen(Of Preferences)(
+                Sub(f)
+                    f.ChkUseProxy.Checked = True
+                    Assert.True(f.PanelProxySettings.Enabled)
+                    f.TextBox1.Text = "proxy.test"
+                    f.TabControl1.SelectedTab = f.TabControl1.Tabs("History")
+                    f.UltraTextEditor1.Text = Session.Work
+                    ProgramSession.ClickOn(f, "Button2")
+                End Sub)
+            Session.Click(Session.Main.PreferencesToolStripMenuItem)
+
+            FenriLix.My.MySettings.Default.Reload()
+            Assert.True(FenriLix.My.MySettings.Default.UseProxy)
+            Assert.Equal("proxy.test", FenriLix.My.MySettings.Default.ProxyAddress)
+            Assert.Equal(Session.Work, FenriLix.My.MySettings.Default.HistoryLogsPath)
+        End Using
+    End Sub
+
     ''' <summary>Transfer licence: the licensing stand-in refuses to release the licence; the program goes on.</summary>
     <Fact>
     Public Sub TransferLicenseIsRefused()
@@ -173,6 +198,19 @@ Public Class DialogTests
 
             Assert.StartsWith("Your subscription has expired", Status)
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' Writes every bound box of the window into its row, as leaving each box does for a user (Mono
+    ''' does not validate a box whose text a test sets).
+    ''' </summary>
+    Private Shared Sub WriteBoxes(ByVal Window As Control)
+        For Each Box As Control In Window.Controls
+            For Each Bound As Binding In Box.DataBindings
+                Bound.WriteValue()
+            Next
+            WriteBoxes(Box)
+        Next
     End Sub
 
     ''' <summary>Reads the current row into every bound box of the window.</summary>
