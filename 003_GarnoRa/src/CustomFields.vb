@@ -23,6 +23,8 @@ Public Class CustomFields
         ' The view filters the shared AppDataSet.CustomFields table to this mapping, so grid edits
         ' and deletes land directly in AppDataSet rows; CurrentRows hides rows already deleted.
         BsCustomFields.DataSource = New DataView(AppDataSet.CustomFields, "TableMappingID=" & TableInfo.TableMappingID, "", DataViewRowState.CurrentRows)
+        ' Mono's BindingSource clears a DataView's RowFilter when the view becomes its DataSource.
+        BsCustomFields.Filter = "TableMappingID=" & TableInfo.TableMappingID
         ' Rows added from the template row get this mapping's ID, which keeps them inside the
         ' filtered view.
         UltraGrid1.DisplayLayout.Bands(0).Columns("TableMappingID").DefaultCellValue = TableInfo.TableMappingID

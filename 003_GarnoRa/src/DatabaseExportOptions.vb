@@ -23,6 +23,9 @@ Public Class DatabaseExportOptions
         ' shared rows, not to the designer's DataDataSet.
         BsTables.DataSource = New DataView(SharedCode.AppDataSet.TableMapping, "TableMappingID=" & TableInfo.TableMappingID, "", DataViewRowState.CurrentRows)
         BsWhereFields.DataSource = New DataView(SharedCode.AppDataSet.FieldMapping, "TableMappingID=" & TableInfo.TableMappingID, "", DataViewRowState.CurrentRows)
+        ' Mono's BindingSource clears a DataView's RowFilter when the view becomes its DataSource.
+        BsTables.Filter = "TableMappingID=" & TableInfo.TableMappingID
+        BsWhereFields.Filter = "TableMappingID=" & TableInfo.TableMappingID
         Dim ObjJobInfo As datadataset.JobsRow = SharedCode.GetJobFromJobID(TableInfo.JobID)
         SageConnectionInfo = SharedCode.GetSageConnectionInfo(CStr(ObjJobInfo.SageConnectionID))
         ' Below Sage version 15 the updated-only export is forced off on the row itself, not just

@@ -43,6 +43,9 @@ Public Class ExportOptions
 
         ' Set the datasource of the underlying Jobs BDS.
         Me.JobsBindingSource.DataSource = New DataView(SharedCode.AppDataSet.Jobs, "JobID=" & TableInfo.JobID, "", DataViewRowState.CurrentRows)
+        ' Mono's BindingSource clears a DataView's RowFilter when the view becomes its DataSource.
+        BsTables.Filter = "TableMappingID=" & TableInfo.TableMappingID
+        Me.JobsBindingSource.Filter = "JobID=" & TableInfo.JobID
 
         ' Retrieve the RST information for the Job.
         Dim RstJob As DataDataSet.JobsRow = SharedCode.GetJobFromJobID(TableInfo.JobID)

@@ -35,6 +35,9 @@ Public Class FrmDataFilters
             "Common Desc,NameOdbc", _
             DataViewRowState.CurrentRows _
         )
+        ' Mono's BindingSource clears a DataView's RowFilter when the view becomes its DataSource.
+        BsDataFilters.Filter = "TableMappingID=" & TableInfo.TableMappingID
+        BsSageFields.Filter = "TableID=" & TableInfo.TableID
 
         ' Rows added through the add row belong to this mapping.
         UltraGrid1.DisplayLayout.Bands(0).Columns("TableMappingID").DefaultCellValue = TableInfo.TableMappingID

@@ -26,6 +26,9 @@ Public Class Relations
 
         Me.BindingSource1.DataSource = New DataView(SharedCode.AppDataSet.TableRelations, "JobID=" & JobID, "", DataViewRowState.CurrentRows)
         Me.BindingSourceJobs.DataSource = New DataView(SharedCode.AppDataSet.Jobs, "JobID=" & JobID, "", DataViewRowState.CurrentRows)
+        ' Mono's BindingSource clears a DataView's RowFilter when the view becomes its DataSource.
+        Me.BindingSource1.Filter = "JobID=" & JobID
+        Me.BindingSourceJobs.Filter = "JobID=" & JobID
 
         Dim SageTables As New List(Of String)
         Dim TableMapping As New DataView(SharedCode.AppDataSet.TableMapping, "JobID=" & JobID, "", DataViewRowState.CurrentRows)

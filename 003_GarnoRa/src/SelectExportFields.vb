@@ -24,6 +24,8 @@ Public Class SelectExportFields
         ' Grid rows come from this view, so only this table's fields are listed, ordered by
         ' NameOdbc.
         BindingSource1.DataSource = New DataView(SageSchema.SageFields, "TableID=" & TableInfo.TableID, "NameOdbc", DataViewRowState.CurrentRows)
+        ' Mono's BindingSource clears a DataView's RowFilter when the view becomes its DataSource.
+        BindingSource1.Filter = "TableID=" & TableInfo.TableID
 
         Dim FieldMappings As DataDataSet.FieldMappingRow() = SharedCode.AppDataSet.FieldMapping.Select("TableMappingID=" & TableInfo.TableMappingID)
 
@@ -67,6 +69,8 @@ Public Class SelectExportFields
         If e.Header.Column.DataType Is GetType(Boolean) Then
             Dim row As UltraGridRow
             For Each row In e.Rows
+                ' A row already in that state is skipped: ticking it again would map the field twice.
+                If Convert.ToBoolean(row.Cells(e.Header.Column.Index).Value) = e.CheckState.Equals(CheckState.Checked) Then Continue For
                 row.Cells(e.Header.Column.Index).Value = e.CheckState.Equals(CheckState.Checked)
                 ' Setting Value in code does not raise CellChange, so the handler is called
                 ' directly to add or delete the FieldMapping row for each row.

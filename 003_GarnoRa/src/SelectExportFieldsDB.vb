@@ -24,6 +24,9 @@ Public Class SelectExportFieldsDB
         BindingSource1.DataSource = New DataView(SharedCode.AppDataSet.FieldMapping, "TableMappingID=" & TableInfo.TableMappingID, "", DataViewRowState.CurrentRows)
 
         BsSageFields.DataSource = New DataView(SageSchema.SageFields, "TableID=" & TableInfo.TableID, "NameOdbc", DataViewRowState.CurrentRows)
+        ' Mono's BindingSource clears a DataView's RowFilter when the view becomes its DataSource.
+        BindingSource1.Filter = "TableMappingID=" & TableInfo.TableMappingID
+        BsSageFields.Filter = "TableID=" & TableInfo.TableID
         BsDbFields.DataSource = Columns
 
 

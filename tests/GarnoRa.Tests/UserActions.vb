@@ -142,23 +142,29 @@ Public Class UserActions
         Return Parent.Controls.Cast(Of Control).SelectMany(Function(C) {C}.Concat(AllControls(C)))
     End Function
 
+    ''' <summary>The control of that name on a window.</summary>
+    Public Shared Function Find(Of T As Control)(ByVal Window As Form, ByVal Name As String) As T
+        Return CType(Window.Controls.Find(Name, True).Single, T)
+    End Function
+
     ''' <summary>Clicks the button (by its name) on a window.</summary>
     Public Shared Sub ClickOn(ByVal Window As Form, ByVal Name As String)
         CType(Window.Controls.Find(Name, True)(0), Button).PerformClick()
     End Sub
 
     ''' <summary>
-    ''' Clicks with the left mouse button on a grid's cell (on its right edge, where a cell's button is),
-    ''' or with no row on the left of the column's header (where a header's check box is).
+    ''' Clicks with the left mouse button on a grid's cell: in its middle (a check box), or with
+    ''' AtButton on its right edge (where a cell's button is); with no row, on the left of the
+    ''' column's header (where a header's check box is).
     ''' </summary>
-    Public Shared Sub ClickCell(ByVal Grid As UltraGrid, ByVal Row As UltraGridRow, ByVal Key As String)
+    Public Shared Sub ClickCell(ByVal Grid As UltraGrid, ByVal Row As UltraGridRow, ByVal Key As String, Optional ByVal AtButton As Boolean = False)
         Settle()
         Dim View As DataGridView = Grid.Controls.OfType(Of DataGridView).First
         Dim RowIndex As Integer = -1
         If Row IsNot Nothing Then RowIndex = CType(GetType(UltraGrid).GetField("DisplayRows", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Grid), IList).IndexOf(Row)
         Dim Bounds As Rectangle = View.GetCellDisplayRectangle(View.Columns(Key).Index, RowIndex, False)
         Assert.True(Bounds.Width > 0, "The cell is not shown.")
-        Dim Point As New Point(If(Row Is Nothing, Bounds.Left + 6, Bounds.Right - 4), Bounds.Top + Bounds.Height \ 2)
+        Dim Point As New Point(If(Row Is Nothing, Bounds.Left + 6, If(AtButton, Bounds.Right - 4, Bounds.Left + Bounds.Width \ 2)), Bounds.Top + Bounds.Height \ 2)
         Dim Press As New MouseEventArgs(MouseButtons.Left, 1, Point.X, Point.Y, 0)
         For Each Name As String In {"OnMouseDown", "OnMouseUp", "OnClick", "OnMouseClick"}
             Dim Method As MethodInfo = GetType(DataGridView).GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {If(Name = "OnClick", GetType(EventArgs), GetType(MouseEventArgs))}, Nothing)

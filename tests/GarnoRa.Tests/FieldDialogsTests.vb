@@ -1,0 +1,70 @@
+Imports System.Windows.Forms
+Imports Infragistics.Win.UltraWinGrid
+Imports GarnoRa
+
+''' <summary>
+''' The dialogs that shape what a job exports (fields, custom fields, column order, filters,
+''' relations, options), opened as the program opens them: from the buttons of the job wizard's
+''' grids, or from the job details page's links (Form1's methods that page script calls).
+''' </summary>
+Public Class FieldDialogsTests
+
+    ''' <summary>
+    ''' The wizard's Fields button lists the table's fields with the job's ticked: ticking a field
+    ''' maps it, the header's check box ticks or clears them all, an alias is kept; finishing the
+    ''' wizard saves the mappings.
+    ''' </summary>
+    <Fact>
+    Public Sub FieldsAreTickedOneByOneOrAllFromTheHeader()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
+            Dim TableMappingID As Integer = AppDataSet.TableMapping(0).TableMappingID
+            Dim Mapped = Function() AppDataSet.FieldMapping.Where(Function(M) M.RowState <> DataRowState.Deleted AndAlso M.TableMappingID = TableMappingID).Select(Function(M) M.FieldName).OrderBy(Function(N) N).ToArray
+            Dim User As New UserActions
+            User.WhenOpen(Of JobWizard)(
+                Sub(f)
+                    UserActions.ClickOn(f, "BtnNext")
+                    Dim Tables As UltraGrid = UserActions.Find(Of UltraGrid)(f, "GridSelectedSageFields")
+                    UserActions.ClickCell(Tables, Tables.Rows(0), "Fields", True)
+                    UserActions.ClickOn(f, "BtnNext")
+                    UserActions.ClickOn(f, "BtnNext")
+                    UserActions.ClickOn(f, "BtnNext")
+                End Sub)
+            User.WhenOpen(Of SelectExportFields)(
+                Sub(f)
+                    Assert.Equal("Select Fields: Customers", f.Text)
+                    Dim Rows = f.UltraGrid1.Rows.Cast(Of UltraGridRow).ToList
+                    Dim RowOf = Function(Name As String) Rows.Single(Function(R) CStr(R.Cells("NameOdbc").Value) = Name)
+                    Assert.Equal({"ACCOUNT_REF", "NAME"}, Rows.Where(Function(R) CBool(R.Cells("Selected").Value)).Select(Function(R) CStr(R.Cells("NameOdbc").Value)))
+
+                    UserActions.ClickCell(f.UltraGrid1, RowOf("ADDRESS_1"), "Selected")
+                    Assert.Equal({"ACCOUNT_REF", "ADDRESS_1", "NAME"}, Mapped())
+                    Assert.Equal(Activation.AllowEdit, RowOf("ADDRESS_1").Cells("ExportAlias").Activation)
+
+                    UserActions.ClickCell(f.UltraGrid1, Nothing, "Selected")
+                    Assert.Equal(Rows.Select(Function(R) CStr(R.Cells("NameOdbc").Value)).OrderBy(Function(N) N), Mapped())
+                    UserActions.ClickCell(f.UltraGrid1, Nothing, "Selected")
+                    Assert.Empty(Mapped())
+
+                    UserActions.ClickCell(f.UltraGrid1, RowOf("ACCOUNT_REF"), "Selected")
+                    RowOf("ACCOUNT_REF").Cells("ExportAlias").Value = "Account"
+                    UserActions.ClickOn(f, "Button2")
+                End Sub)
+            Main.TreeView1.GetNodeByKey("Job_" & Job.JobID).Selected = True
+            User.Run(Sub() UserActions.ClickTool(Main, "EditJob"))
+
+            Dim Saved As New DataDataSet
+            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
+            Dim Field As DataDataSet.FieldMappingRow = Saved.FieldMapping.Single
+            Assert.Equal({"ACCOUNT_REF", "Account"}, {Field.FieldName, Field.ExportAlias})
+            Assert.Empty(User.Messages)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
+End Class
