@@ -615,6 +615,123 @@ Public Class ServerExportTests
 
 #End Region
 
+#Region "Product images"
+
+    ''' <summary>
+    ''' A product image job posts each web image of the published stock as the upload
+    ''' "ImageFile" with the job's page login: shrunk to the job's width, or the file itself
+    ''' when the job sets no limit and full quality.
+    ''' </summary>
+    <Theory>
+    <InlineData(120)>
+    <InlineData(0)>
+    Public Sub ProductImagesArePostedOneARequest(ByVal MaxWidth As Integer)
+        Dim Work As String = NewWorkFolder()
+        Using Server As New WebServer
+            Dim Data = SendingJob(Work, GarnoRa.ExportTo.URL, "Images to web")
+            Dim Job = Data.Jobs(0)
+            Job.JobType = GarnoRa.JobType.PublishProductImages
+            Job.HttpUrl = Server.Url
+            Job.HttpUsername = "shop"
+            Job.HttpPassword = "shop-pw"
+            Job.MaxImageWidth = MaxWidth
+            Job.ImgCompressionLevel = If(MaxWidth = 0, 100, 80)
+            Assert.Empty(RunExportTool(Data))
+            Assert.Equal({"ink-colour.jpg", "paper.jpg", "pen-black.png"}, Server.Received.Select(Function(R) R.Parts.Single(Function(P) P.Name = "ImageFile").FileName).OrderBy(Function(Name) Name))
+            For Each Posted In Server.Received
+                Assert.Equal("shop|shop-pw", Posted.Value("PageUsername") & "|" & Posted.Value("PagePassword"))
+                Dim Image = Posted.Parts.Single(Function(P) P.Name = "ImageFile")
+                If MaxWidth = 0 Then
+                    Assert.Equal(File.ReadAllBytes(Path.Combine(DemoCompanyPath, "IMAGES", Image.FileName)), Image.Data)
+                Else
+                    Using Picture As New Drawing.Bitmap(New MemoryStream(Image.Data))
+                        Assert.Equal(New Drawing.Size(120, 120), Picture.Size)
+                    End Using
+                End If
+            Next
+        End Using
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>
+    ''' Over FTP or SFTP, each web image goes to the job's folder as it is (no limit, full
+    ''' quality) and, shrunk, to each thumbnail folder.
+    ''' </summary>
+    <Theory>
+    <InlineData("FTP")>
+    <InlineData("SFTP")>
+    Public Sub ProductImagesAreUploadedWithTheirThumbnails(ByVal FtpType As String)
+        Dim Work As String = NewWorkFolder()
+        Dim Folder As String = NewFtpFolder()
+        FtpCommand(WebRequestMethods.Ftp.MakeDirectory, Folder & "/thumbs").Dispose()
+        Dim Data = SendingJob(Work, GarnoRa.ExportTo.FTP, "Images by FTP")
+        Dim Job = Data.Jobs(0)
+        Job.JobType = GarnoRa.JobType.PublishProductImages
+        AddFtpServer(Data, FtpType)
+        Job.FtpDirectory = Folder
+        Job.MaxImageWidth = 0
+        Job.ImgCompressionLevel = 100
+        Data.ImageThumbnails.AddImageThumbnailsRow(Job, Folder & "/thumbs", 50, 80, 0)
+        Assert.Empty(RunExportTool(Data))
+        Dim Images = {"ink-colour.jpg", "paper.jpg", "pen-black.png"}
+        Assert.Equal(Images.Concat({"thumbs"}), FtpFiles(Folder))
+        Assert.Equal(Images, FtpFiles(Folder & "/thumbs"))
+        For Each Image In Images
+            Assert.Equal(File.ReadAllBytes(Path.Combine(DemoCompanyPath, "IMAGES", Image)), FtpDownload(Folder & "/" & Image))
+            Using Picture As New Drawing.Bitmap(New MemoryStream(FtpDownload(Folder & "/thumbs/" & Image)))
+                Assert.Equal(New Drawing.Size(50, 50), Picture.Size)
+            End Using
+        Next
+        Directory.Delete(Work, True)
+    End Sub
+
+#End Region
+
+#Region "Notification e-mail"
+
+    ''' <summary>
+    ''' After a job the program mails its report (job, last export, errors, scheduled or not)
+    ''' through the SMTP server of its settings: always, or only when the job logged errors.
+    ''' </summary>
+    <Theory>
+    <InlineData(GarnoRa.NotificationReport.Always, True, 1)>
+    <InlineData(GarnoRa.NotificationReport.OnError, True, 0)>
+    <InlineData(GarnoRa.NotificationReport.OnError, False, 1)>
+    Public Sub AJobsReportIsMailedAsTheNotificationsSettingSays(ByVal Notifications As GarnoRa.NotificationReport, ByVal JobSucceeds As Boolean, ByVal Mails As Integer)
+        Dim Work As String = NewWorkFolder()
+        Dim Data = UseDemoDataFile(Work)
+        Data.Jobs(0).ShowExportPreview = False
+        If Not JobSucceeds Then Data.Jobs(0).SaveIn = Path.Combine(Work, "missing")
+        Dim Settings = GarnoRa.My.MySettings.Default
+        Dim Recipient As String = "reports-" & Guid.NewGuid.ToString("N") & "@localhost"
+        Dim Saved = {Settings.Notifications, Settings.SmtpServer, Settings.SmtpPort, Settings.ToEmail, Settings.FromEmail}
+        Settings.Notifications = Notifications
+        Settings.SmtpServer = "127.0.0.1"
+        Settings.SmtpPort = "25"
+        Settings.ToEmail = Recipient
+        Settings.FromEmail = "exporter@localhost"
+        Try
+            RunExportTool(Data)
+        Finally
+            Settings.Notifications = Saved(0)
+            Settings.SmtpServer = Saved(1)
+            Settings.SmtpPort = Saved(2)
+            Settings.ToEmail = Saved(3)
+            Settings.FromEmail = Saved(4)
+        End Try
+        Dim Sent = Received(Recipient)
+        Assert.Equal(Mails, Sent.Count)
+        If Mails = 1 Then
+            Dim Report As String = Latin1.GetString(Sent(0).Single.Data)
+            Assert.Contains("Customers to CSV (ID " & Data.Jobs(0).JobID & ")", Report)
+            Assert.Contains("<td><b>Errors</b></td><td>" & If(JobSucceeds, 0, 1) & "</td>", Report)
+            Assert.Contains("<td><b>Scheduled run</b></td><td>No</td>", Report)
+        End If
+        Directory.Delete(Work, True)
+    End Sub
+
+#End Region
+
 #Region "Running a job"
 
     ''' <summary>
@@ -727,9 +844,18 @@ Public Class ServerExportTests
             End SyncLock
         End Sub
 
-        ''' <summary>Closes, on the calling (window) thread, the windows shown without waiting that are still open.</summary>
+        ''' <summary>
+        ''' Closes, on the calling (window) thread, the windows still open: those shown without
+        ''' waiting, and those whose closing has not run yet.
+        ''' </summary>
         Public Sub CloseRemaining()
-            Close(Sub(Window) Window.Close())
+            Close(Sub(Window)
+                  End Sub)
+            SyncLock Titles
+                For Each Window As Form In Closed
+                    If Not Window.IsDisposed Then Window.Close()
+                Next
+            End SyncLock
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose

@@ -93,6 +93,7 @@ Public Class ProductImageHttpExporter
                     ' The request object is reused for every image, so whatever the previous
                     ' iteration added is cleared before the next upload part is attached.
                     objHttpReq.RemoveAllParams()
+                    If Job.HttpUsername <> "" Then objHttpReq.AddParam("PageUsername", Job.HttpUsername) : objHttpReq.AddParam("PagePassword", Job.HttpPassword)
                     objHttpReq.AddBytesForUpload("ImageFile", IO.Path.GetFileName(sDestination), ms.ToArray())
                     objHttp.SynchronousRequest(objUrl.Host, objUrl.Port, objUrl.Scheme.ToLower() = "https", objHttpReq)
 
@@ -101,6 +102,7 @@ Public Class ProductImageHttpExporter
 
                 Else
                     objHttpReq.RemoveAllParams()
+                    If Job.HttpUsername <> "" Then objHttpReq.AddParam("PageUsername", Job.HttpUsername) : objHttpReq.AddParam("PagePassword", Job.HttpPassword)
                     objHttpReq.AddFileForUpload("ImageFile", sFileName)
                     objHttp.SynchronousRequest(objUrl.Host, objUrl.Port, objUrl.Scheme.ToLower() = "https", objHttpReq)
                 End If
