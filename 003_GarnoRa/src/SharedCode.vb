@@ -559,6 +559,13 @@ Module SharedCode
                             DirExporter.Export()
                     End Select
             End Select
+
+            ' Every exporter removes its row when it ends; with no exporter run, the row goes here.
+            SyncLock JobMonitor.Progress
+                For Each Left As JobStatus.ProgressRow In JobMonitor.Progress.Select("JobID=" & Job.JobID)
+                    Left.Delete()
+                Next
+            End SyncLock
         End If
 
     End Sub

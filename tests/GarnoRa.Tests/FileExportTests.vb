@@ -44,9 +44,15 @@ Public Class FileExportTests
     ''' <summary>
     ''' Opens the main window, selects the data file's job, clicks the Export tool and closes the
     ''' window; returns the texts of the message boxes shown meanwhile (each answered OK). OnWindow,
-    ''' when given, is called with each other window (a dialog) the export opens, and closes it.
+    ''' when given, is called with each other window (a dialog) the export opens, and closes it;
+    ''' without it, such a window is closed and its title returned with the message boxes' texts.
     ''' </summary>
     Private Shared Function ExportFromMainWindow(Optional ByVal OnWindow As Action(Of Form) = Nothing) As List(Of String)
+        Dim Unexpected As New List(Of String)
+        If OnWindow Is Nothing Then OnWindow = Sub(Window)
+                                                   Unexpected.Add("Window: " & Window.Text)
+                                                   Window.Close()
+                                               End Sub
         Using Boxes As New MessageBoxAnswerer, Windows As New WindowWatcher(OnWindow)
             Dim Main As New GarnoRa.Form1
             BrowserPage.Keep(Main.WebBrowser1)
@@ -62,7 +68,7 @@ Public Class FileExportTests
                 Main.Close()
                 Main.Dispose()
             End Try
-            Return Boxes.Texts
+            Return Unexpected.Concat(Boxes.Texts).ToList
         End Using
     End Function
 
@@ -392,6 +398,310 @@ Public Class FileExportTests
         Directory.Delete(Work, True)
     End Sub
 
+    ''' <summary>
+    ''' Previewing a job from its details page shows the data it would export, a tab a table, and
+    ''' exports nothing: no file, LastExported unchanged, no progress row left.
+    ''' </summary>
+    <Fact>
+    Public Sub PreviewShowsTheJobsDataAndExportsNothing()
+        GiveLicence()
+        Dim Work As String = NewWorkFolder()
+        DemoData(Work, Sub(Data) AddTable(Data, GarnoRa.SageTableIDs.Invoices, "INVOICE_NUMBER"))
+        Dim Tabs As New List(Of String)
+        Dim Rows As Integer
+        Using Windows As New WindowWatcher(Sub(Window)
+                                               Dim Preview = CType(Window, GarnoRa.PreviewData)
+                                               Tabs.AddRange(Preview.TabControl1.TabPages.Cast(Of TabPage).Select(Function(P) P.Text))
+                                               Rows = CType(Preview.TabControl1.TabPages(0).Controls(0), Infragistics.Win.UltraWinGrid.UltraGrid).Rows.Count
+                                               Preview.BtnOK.PerformClick()
+                                           End Sub), Boxes As New MessageBoxAnswerer
+            Dim Main As New GarnoRa.Form1
+            BrowserPage.Keep(Main.WebBrowser1)
+            BrowserPage.Keep(Main.WebBrowser2)
+            Try
+                Main.Show()
+                Application.DoEvents()
+                Main.PreviewExportData(RunJob.JobID)
+                Application.DoEvents()
+            Finally
+                Main.Close()
+                Main.Dispose()
+            End Try
+            Assert.Empty(Boxes.Texts)
+        End Using
+        Assert.Equal({"SALES_LEDGER (4)", "INVOICE (4)"}, Tabs)
+        Assert.Equal(4, Rows)
+        Assert.Equal("Never", RunJob.LastExported)
+        Assert.Equal(0, GarnoRa.SharedCode.JobMonitor.Progress.Count)
+        Assert.Equal({"Data.xml"}, Directory.GetFiles(Work).Select(Function(F) Path.GetFileName(F)))
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>
+    ''' A job set to show the export preview shows the data before it writes: OK writes the file,
+    ''' Cancel stops the job (no file, LastExported unchanged).
+    ''' </summary>
+    <Fact>
+    Public Sub TheExportPreviewComesFirstAndCancelStopsTheExport()
+        GiveLicence()
+        For Each Answer In {DialogResult.Cancel, DialogResult.OK}
+            Dim Work As String = NewWorkFolder()
+            DemoData(Work, Sub(Data) Data.Jobs(0).ShowExportPreview = True)
+            Dim Previewed As New List(Of String)
+            Assert.Empty(ExportFromMainWindow(Sub(Window)
+                                                  Dim Preview = CType(Window, GarnoRa.PreviewData)
+                                                  Previewed.Add(Preview.TabControl1.TabPages(0).Text)
+                                                  Previewed.Add(Directory.GetFiles(Work, "*.csv").Length.ToString)
+                                                  If Answer = DialogResult.OK Then Preview.BtnOK.PerformClick() Else Preview.BtnCancel.PerformClick()
+                                              End Sub))
+            Assert.Equal({"SALES_LEDGER (4)", "0"}, Previewed)
+            Dim Written As Boolean = File.Exists(Path.Combine(Work, "Demo Jobs-Customers to CSV-SALES_LEDGER.csv"))
+            Assert.Equal(Answer = DialogResult.OK, Written)
+            Assert.Equal(Answer = DialogResult.Cancel, RunJob.LastExported = "Never")
+            Directory.Delete(Work, True)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' After a run the job's LastExported is the time of the run and its error count 0, both saved
+    ''' to the data file; its progress row is gone and the progress tab hidden again; the job's
+    ''' (empty) error log is written.
+    ''' </summary>
+    <Fact>
+    Public Sub ARunIsRecordedAndItsProgressRowRemoved()
+        GiveLicence()
+        Dim Work As String = NewWorkFolder()
+        DemoData(Work)
+        Dim Started As Date = Date.Now.AddSeconds(-1)
+        Dim Progress As New List(Of String)
+        Dim Shown As Boolean
+        Using Boxes As New MessageBoxAnswerer
+            Dim Main As New GarnoRa.Form1
+            BrowserPage.Keep(Main.WebBrowser1)
+            BrowserPage.Keep(Main.WebBrowser2)
+            Dim Watch As GarnoRa.JobStatus.ProgressRowChangeEventHandler =
+                Sub(Sender, e)
+                    If e.Row.RowState <> DataRowState.Detached AndAlso Not Progress.Contains(e.Row.Text) Then Progress.Add(e.Row.Text)
+                    Shown = Shown OrElse Main.UltraTabControl1.Tabs("Progress").Visible
+                End Sub
+            AddHandler GarnoRa.SharedCode.JobMonitor.Progress.ProgressRowChanged, Watch
+            Try
+                Main.Show()
+                Application.DoEvents()
+                Main.TreeView1.GetNodeByKey("Job_" & RunJob.JobID).Selected = True
+                Tool(Main, "Export").PerformClick()
+                Application.DoEvents()
+                Assert.False(Main.UltraTabControl1.Tabs("Progress").Visible)
+            Finally
+                RemoveHandler GarnoRa.SharedCode.JobMonitor.Progress.ProgressRowChanged, Watch
+                Main.Close()
+                Main.Dispose()
+            End Try
+            Assert.Empty(Boxes.Texts)
+        End Using
+        Assert.Equal({"Pending...", "Loading sage data, please wait...", "Exporting: Customers (Table 1 of 1)"}, Progress)
+        Assert.True(Shown)
+        Assert.Equal(0, GarnoRa.SharedCode.JobMonitor.Progress.Count)
+        Assert.InRange(Date.Parse(RunJob.LastExported), Started, Date.Now)
+        Dim Saved As New GarnoRa.DataDataSet
+        Saved.ReadXml(Path.Combine(Work, "Data.xml"))
+        Assert.Equal(RunJob.LastExported, Saved.Jobs(0).LastExported)
+        Assert.Equal(0, Saved.Jobs(0).LastRunErrorCount)
+        Dim Log As New GarnoRa.ExportErrors
+        Log.ReadXml(ErrorLogFile(RunJob.JobID))
+        Assert.Equal(0, Log.ErrorLogs.Count)
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>The error log the program keeps for a job.</summary>
+    Private Shared Function ErrorLogFile(ByVal JobID As Integer) As String
+        Return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "NorvaTor", "Sage Exporter", "Error Logs", JobID & ".xml")
+    End Function
+
+    ''' <summary>
+    ''' An error stops the job and is shown, kept in the job's error log and counted; the job keeps
+    ''' its LastExported and is shown in red in the job tree.
+    ''' </summary>
+    <Fact>
+    Public Sub AnErrorIsShownLoggedAndCounted()
+        GiveLicence()
+        Dim Work As String = NewWorkFolder()
+        Dim Missing As String = Path.Combine(Work, "Missing")
+        DemoData(Work, Sub(Data) Data.Jobs(0).SaveIn = Missing)
+        Dim Shown As New List(Of String)
+        Assert.Empty(ExportFromMainWindow(Sub(Window)
+                                              Dim Viewer = CType(Window, GarnoRa.ErrorViewer)
+                                              Shown.Add(Viewer.Text)
+                                              Shown.Add(Viewer.TextBox1.Text.Trim)
+                                              Viewer.Close()
+                                          End Sub))
+        Dim Message As String = "Directory: """ & Missing & """ was not found"
+        Assert.Equal({"Save In directory not found", Message}, Shown)
+        Assert.Equal("Never", RunJob.LastExported)
+        Assert.Equal(1, RunJob.LastRunErrorCount)
+        Dim Log As New GarnoRa.ExportErrors
+        Log.ReadXml(ErrorLogFile(RunJob.JobID))
+        Assert.Equal({"Save In directory not found: " & Message}, Log.ErrorLogs.Select(Function(E) E.ErrorTitle & ": " & E.ErrorMessage))
+        Assert.Equal(0, GarnoRa.SharedCode.JobMonitor.Progress.Count)
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>
+    ''' Aliases name the columns, fixed values fill empty fields or every field, custom fields add
+    ''' a constant, the current date, the last export date or a computed column, and the table's
+    ''' column order puts the listed columns first.
+    ''' </summary>
+    <Fact>
+    Public Sub AliasesFixedValuesCustomFieldsAndColumnOrderShapeTheColumns()
+        GiveLicence()
+        Dim Work As String = NewWorkFolder()
+        DemoData(Work, Sub(Data)
+                           Dim Customers = Data.TableMapping(0)
+                           Data.Jobs(0).LastExported = New Date(2024, 4, 1, 8, 30, 0).ToString
+                           For Each Name As String In {"ADDRESS_2", "COUNTRY_CODE", "CREDIT_LIMIT"}
+                               Dim Mapping = Data.FieldMapping.NewFieldMappingRow
+                               Mapping.TableMappingID = Customers.TableMappingID
+                               Mapping.FieldName = Name
+                               Data.FieldMapping.AddFieldMappingRow(Mapping)
+                           Next
+                           Field(Data, Customers, "NAME").ExportAlias = "Customer"
+                           Field(Data, Customers, "ADDRESS_2").FixedValue = "-"
+                           Field(Data, Customers, "COUNTRY_CODE").ExportAlias = "Country"
+                           Field(Data, Customers, "COUNTRY_CODE").FixedValue = "UK"
+                           Field(Data, Customers, "COUNTRY_CODE").FixedValueMode = GarnoRa.FixedValueMode.AlwaysUseFixedValue
+                           Data.CustomFields.AddCustomFieldsRow(Customers, "Source", "Sage", "String", "None", False)
+                           Data.CustomFields.AddCustomFieldsRow(Customers, "Exported", "{CurrentDate}", "String", "DateTime:yyyyMMdd", True)
+                           Data.CustomFields.AddCustomFieldsRow(Customers, "Since", "{LastExported}", "String", "None", True)
+                           Data.CustomFields.AddCustomFieldsRow(Customers, "Limit", "CREDIT_LIMIT * 2", "Double", "None", True)
+                           Customers.ColumnOrder = "Customer,Limit"
+                       End Sub)
+        Assert.Empty(ExportFromMainWindow())
+        Dim Today As String = Date.Today.ToString("yyyyMMdd")
+        Assert.Equal({"Customer,Limit,ACCOUNT_REF,ADDRESS_2,Country,CREDIT_LIMIT,Source,Exported,Since",
+                      "Holt Office Supplies,10000,HOL001,-,UK,5000,Sage," & Today & ",2024-04-01",
+                      "Kendal Print Works,6000,KEN001,Shap Road,UK,3000,Sage," & Today & ",2024-04-01",
+                      "Marsh Design Studio,2000,MAR001,Church Lane,UK,1000,Sage," & Today & ",2024-04-01",
+                      "Quill & Co Booksellers,1000,QUI001,-,UK,500,Sage," & Today & ",2024-04-01"},
+                     File.ReadAllLines(Path.Combine(Work, "Demo Jobs-Customers to CSV-SALES_LEDGER.csv")))
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>
+    ''' Filters restrict what is read, with {LastExported} and {CurrentDate} standing for the last
+    ''' export's date and today; a table related to a parent gets only the parent's children.
+    ''' </summary>
+    <Fact>
+    Public Sub FiltersTakeTheDatesAndRelatedTablesOnlyTheParentsChildren()
+        GiveLicence()
+        Dim Work As String = NewWorkFolder()
+        DemoData(Work, Sub(Data)
+                           Data.Jobs(0).LastExported = New Date(2024, 3, 10, 17, 0, 0).ToString
+                           Data.DataFilters.AddDataFiltersRow(Data.TableMapping(0), "WHERE", "ACCOUNT_REF", "{0}<>'{1}'", "MAR001")
+                           Dim Invoices = AddTable(Data, GarnoRa.SageTableIDs.Invoices, "INVOICE_NUMBER", "ACCOUNT_REF")
+                           Data.DataFilters.AddDataFiltersRow(Invoices, "WHERE", "INVOICE_DATE", "{0}>={{d '{1}'}}", "{LastExported}")
+                           Data.DataFilters.AddDataFiltersRow(Invoices, "AND", "INVOICE_DATE", "{0}<={{d '{1}'}}", "{currentdate}")
+                           Data.TableRelations.AddTableRelationsRow(Data.Jobs(0), GarnoRa.SageTableIDs.Customers, GarnoRa.SageTableIDs.Invoices, "ACCOUNT_REF", "ACCOUNT_REF")
+                       End Sub)
+        Assert.Empty(ExportFromMainWindow())
+        Assert.Equal({"ACCOUNT_REF,NAME", "HOL001,Holt Office Supplies", "KEN001,Kendal Print Works", "QUI001,Quill & Co Booksellers"}, File.ReadAllLines(Path.Combine(Work, "Demo Jobs-Customers to CSV-SALES_LEDGER.csv")))
+        Assert.Equal({"ACCOUNT_REF,INVOICE_NUMBER", "KEN001,1002", "HOL001,1003"}, File.ReadAllLines(Path.Combine(Work, "Demo Jobs-Customers to CSV-INVOICE.csv")))
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>
+    ''' A table exported updated-only leaves out the records not modified since the last export
+    ''' (by RECORD_MODIFY_DATE, which is read for it and not written), also in a joined export.
+    ''' </summary>
+    <Fact>
+    Public Sub UpdatedOnlyExportsLeaveOutRecordsUnchangedSinceTheLastExport()
+        GiveLicence()
+        For Each Joined As Boolean In {False, True}
+            Dim Work As String = NewWorkFolder()
+            DemoData(Work, Sub(Data)
+                               Data.Jobs(0).LastExported = New Date(2024, 4, 1).ToString
+                               Data.TableMapping(0).ExportUpdatedDataOnly = True
+                               If Joined Then
+                                   Data.Jobs(0).UseJoins = True
+                                   AddTable(Data, GarnoRa.SageTableIDs.Invoices, "INVOICE_NUMBER", "ACCOUNT_REF")
+                                   Data.TableRelations.AddTableRelationsRow(Data.Jobs(0), GarnoRa.SageTableIDs.Customers, GarnoRa.SageTableIDs.Invoices, "ACCOUNT_REF", "ACCOUNT_REF")
+                               End If
+                           End Sub)
+            Assert.Empty(ExportFromMainWindow())
+            If Joined Then
+                Dim Lines = File.ReadAllLines(Path.Combine(Work, "Demo Jobs-Customers to CSV.csv")).Select(Function(L) L.Split(","c)).ToList
+                Dim Account As Integer = Array.IndexOf(Lines(0), "ACCOUNT_REF")
+                Dim Invoice As Integer = Array.IndexOf(Lines(0), "INVOICE_NUMBER")
+                Assert.Equal({"HOL001 1001", "HOL001 1003", "MAR001 1004"}, Lines.Skip(1).Select(Function(L) L(Account) & " " & L(Invoice)).OrderBy(Function(L) L))
+            Else
+                Assert.Equal({"ACCOUNT_REF,NAME", "HOL001,Holt Office Supplies", "MAR001,Marsh Design Studio"}, File.ReadAllLines(Path.Combine(Work, "Demo Jobs-Customers to CSV-SALES_LEDGER.csv")))
+            End If
+            Directory.Delete(Work, True)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Related tables are exported as they are, or with OnlyIncludeRecordsWithChildren only the
+    ''' parents that have children.
+    ''' </summary>
+    <Fact>
+    Public Sub OnlyRecordsWithChildrenDropsParentsWithoutChildren()
+        GiveLicence()
+        For Each OnlyWithChildren As Boolean In {False, True}
+            Dim Work As String = NewWorkFolder()
+            DemoData(Work, Sub(Data)
+                               Data.Jobs(0).ExportTo = GarnoRa.ExportTo.XML
+                               Data.Jobs(0).SeparateFiles = False
+                               Data.Jobs(0).OnlyIncludeRecordsWithChildren = OnlyWithChildren
+                               AddTable(Data, GarnoRa.SageTableIDs.Invoices, "INVOICE_NUMBER", "ACCOUNT_REF")
+                               Data.TableRelations.AddTableRelationsRow(Data.Jobs(0), GarnoRa.SageTableIDs.Customers, GarnoRa.SageTableIDs.Invoices, "ACCOUNT_REF", "ACCOUNT_REF")
+                           End Sub)
+            Assert.Empty(ExportFromMainWindow())
+            Dim Written = XDocument.Load(Path.Combine(Work, "Demo Jobs-Customers to CSV.xml"))
+            Assert.Equal(If(OnlyWithChildren, "HOL001 KEN001 MAR001", "HOL001 KEN001 MAR001 QUI001"), String.Join(" ", Written.Root.Elements("SALES_LEDGER").Select(Function(E) E.Attribute("ACCOUNT_REF").Value)))
+            Assert.Equal(4, Written.Root.Elements("INVOICE").Count)
+            Directory.Delete(Work, True)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A joined export of a single table (no relation) takes the table's filters, and its fixed
+    ''' values fill the columns also when they have an alias.
+    ''' </summary>
+    <Fact>
+    Public Sub AJoinedExportWithoutRelationsTakesFiltersAndFixedValues()
+        GiveLicence()
+        Dim Work As String = NewWorkFolder()
+        DemoData(Work, Sub(Data)
+                           Dim Customers = Data.TableMapping(0)
+                           Data.Jobs(0).UseJoins = True
+                           Data.DataFilters.AddDataFiltersRow(Customers, "WHERE", "ACCOUNT_REF", "{0}<>'{1}'", "KEN001")
+                           Dim Street = Data.FieldMapping.NewFieldMappingRow
+                           Street.TableMappingID = Customers.TableMappingID
+                           Street.FieldName = "ADDRESS_2"
+                           Street.ExportAlias = "Street"
+                           Street.FixedValue = "-"
+                           Data.FieldMapping.AddFieldMappingRow(Street)
+                       End Sub)
+        Assert.Empty(ExportFromMainWindow())
+        Assert.Equal({"ACCOUNT_REF,NAME,Street", "HOL001,Holt Office Supplies,-", "MAR001,Marsh Design Studio,Church Lane", "QUI001,Quill & Co Booksellers,-"}, File.ReadAllLines(Path.Combine(Work, "Demo Jobs-Customers to CSV.csv")))
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>
+    ''' A job whose ExportTo no exporter of its type handles exports nothing and leaves no
+    ''' progress row behind, so it can be run (and edited) again.
+    ''' </summary>
+    <Fact>
+    Public Sub AnExportNoExporterHandlesLeavesNoProgressRow()
+        GiveLicence()
+        Dim Work As String = NewWorkFolder()
+        DemoData(Work, Sub(Data) Data.Jobs(0).ExportTo = GarnoRa.ExportTo.LocalDirectory)
+        Assert.Empty(ExportFromMainWindow())
+        Assert.Equal(0, GarnoRa.SharedCode.JobMonitor.Progress.Count)
+        Assert.Equal({"Data.xml"}, Directory.GetFiles(Work).Select(Function(F) Path.GetFileName(F)))
+        Directory.Delete(Work, True)
+    End Sub
+
 End Class
 
 ''' <summary>
@@ -408,7 +718,6 @@ Public Class WindowWatcher
 
     Public Sub New(ByVal OnWindow As Action(Of Form))
         Me.OnWindow = OnWindow
-        If OnWindow Is Nothing Then Return
         Watcher = New Threading.Thread(AddressOf Watch) With {.IsBackground = True}
         Watcher.Start()
     End Sub
@@ -428,7 +737,7 @@ Public Class WindowWatcher
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Running = False
-        If Watcher IsNot Nothing Then Watcher.Join()
+        Watcher.Join()
     End Sub
 
 End Class

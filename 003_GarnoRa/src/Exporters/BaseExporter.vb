@@ -1063,8 +1063,8 @@ CancelPending:
             End If
             If ExportTable.ExportUpdatedDataOnly Then
                 If CInt(SageSchema.SageFields.Compute("COUNT(NameOdbc)", "TableID=" & ExportTable.TableID & " AND NameOdbc='RECORD_MODIFY_DATE'")) > 0 Then
-                    If Not fieldsList.Contains(TableSchema.NameOdbc & ".RECORD_MODIFY_DATE") Then
-                        fieldsList.Add(TableSchema.NameOdbc & ".RECORD_MODIFY_DATE")
+                    If Not fieldsList.Contains(TableSchema.NameOdbc & ".RECORD_MODIFY_DATE AS '" & TableSchema.NameOdbc & ".RECORD_MODIFY_DATE'") Then
+                        fieldsList.Add(TableSchema.NameOdbc & ".RECORD_MODIFY_DATE AS '" & TableSchema.NameOdbc & ".RECORD_MODIFY_DATE'")
                     End If
                 End If
             End If
@@ -1121,7 +1121,8 @@ CancelPending:
 
 
         ''Execute the query
-        SelectString &= WhereString
+        ' Without relations the WHERE opens with the first filter, or is left out.
+        SelectString &= If(WhereString = " WHERE", "", WhereString.Replace(" WHERE AND ", " WHERE "))
 
         Try
             Dim SageTable = _SageData.Tables.Add("JoinedData")
@@ -1143,7 +1144,7 @@ CancelPending:
 
                             For Each Row As System.Data.DataRow In SageTable.Rows
                                 Dim RecordModifyDate As DateTime
-                                If DateTime.TryParse("" & Row("RECORD_MODIFY_DATE"), RecordModifyDate) Then
+                                If DateTime.TryParse("" & Row(sageFieldName), RecordModifyDate) Then
                                     If DateTime.Compare(RecordModifyDate, LastExportedDate) < 0 Then
                                         Row.Delete()
                                     End If
@@ -1164,33 +1165,31 @@ CancelPending:
 
             For Each ExportTable As DataDataSet.TableMappingRow In ExportTables
                 Dim TableSchema As SageSchema.SageTablesRow = SageSchema.SageTables.Select("TableID=" & ExportTable.TableID)(0)
-                Dim sageTableName As String = IIf(ExportTable.ExportAlias <> "", ExportTable.ExportAlias, TableSchema.NameOdbc)
 
                 For Each FieldMapping As DataDataSet.FieldMappingRow In AppDataSet.FieldMapping.Select("TableMappingID=" & ExportTable.TableMappingID)
 
                     If FieldMapping.FixedValue <> "" Then
                         Dim ExportField As String
 
+                        ' The joined column is named by the field's alias, or Table.Field.
                         If FieldMapping.ExportAlias <> "" Then
                             ExportField = FieldMapping.ExportAlias
                         Else
-                            ExportField = FieldMapping.FieldName
+                            ExportField = TableSchema.NameOdbc & "." & FieldMapping.FieldName
                         End If
 
 
-                        ' Fixed values are applied only to a column named
-                        ' sageTableName.ExportField.
-                        If SageTable.Columns.Contains(sageTableName & "." & ExportField) Then
+                        If SageTable.Columns.Contains(ExportField) Then
                             Select Case FieldMapping.FixedValueMode
                                 Case FixedValueMode.UseWhenNoExportValue
                                     For Each row As DataRow In SageTable.Rows
-                                        If row(sageTableName & "." & ExportField) Is DBNull.Value OrElse CStr(row(sageTableName & "." & ExportField)) = "" Then
-                                            row(sageTableName & "." & ExportField) = FieldMapping.FixedValue
+                                        If row(ExportField) Is DBNull.Value OrElse CStr(row(ExportField)) = "" Then
+                                            row(ExportField) = FieldMapping.FixedValue
                                         End If
                                     Next
                                 Case FixedValueMode.AlwaysUseFixedValue
                                     For Each row As DataRow In SageTable.Rows
-                                        row(sageTableName & "." & ExportField) = FieldMapping.FixedValue
+                                        row(ExportField) = FieldMapping.FixedValue
                                     Next
                             End Select
 
