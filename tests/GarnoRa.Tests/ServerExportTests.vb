@@ -1,4 +1,5 @@
 Imports System.Data.Odbc
+Imports System.Diagnostics
 Imports System.IO.Compression
 Imports System.Net
 Imports System.Text
@@ -77,6 +78,37 @@ Public Class ServerExportTests
     End Sub
 
     ''' <summary>
+    ''' The connection's command timeout bounds the update of a row that another client holds
+    ''' locked (QUI001, the last): after 2 seconds, not the server's lock wait, the row is logged
+    ''' with the connector's error and the job ends; the rows before it are written.
+    ''' </summary>
+    <Fact>
+    Public Sub ADatabaseJobGivesUpOnALockedRowAfterItsCommandTimeout()
+        Dim Work As String = NewWorkFolder()
+        Using Target As New TargetTable(GarnoRa.DatabaseType.MySql, Work)
+            Target.Run("INSERT INTO " & Target.Name & " (AccountRef, CustomerName, Balance) VALUES ('QUI001', 'Old name', 1)")
+            Dim Data = DatabaseJob(Work, Target, GarnoRa.DatabaseUpdateMode.InsertUpdate)
+            Data.DatabaseConnections(0).CommandTimeout = 2
+            Using Locker As New MySqlConnection(TargetTable.MySqlConnectionString)
+                Locker.Open()
+                Dim Lock = Locker.BeginTransaction
+                Using Command As New MySqlCommand("SELECT * FROM " & Target.Name & " WHERE AccountRef = 'QUI001' FOR UPDATE", Locker, Lock)
+                    Command.ExecuteScalar()
+                End Using
+                Dim Clock = Stopwatch.StartNew
+                Assert.Equal({"Export Complete With Errors: Customers to database"}, RunExportTool(Data))
+                Assert.InRange(Clock.Elapsed.TotalSeconds, 2, 15)
+                Lock.Rollback()
+            End Using
+            Assert.Equal("HOL001=Holt Office Supplies|KEN001=Kendal Print Works|MAR001=Marsh Design Studio", String.Join("|", Target.Rows("AccountRef, CustomerName", "AccountRef <> 'QUI001'")))
+            Dim Logged = ErrorLog(Data.Jobs(0).JobID).ErrorLogs.Single
+            Assert.Equal("Fatal error encountered during command execution.", Logged.ErrorMessage)
+            Assert.Contains("ACCOUNT_REF=: QUI001", Logged.ExportData)
+        End Using
+        Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>
     ''' With no database server answering, opening the connection fails and the export stops with
     ''' that error (the connection is opened outside the per-row error handling).
     ''' </summary>
@@ -139,10 +171,12 @@ Public Class ServerExportTests
             Run("CREATE TABLE " & Name & " (AccountRef VARCHAR(8) NOT NULL PRIMARY KEY, CustomerName VARCHAR(60), Balance DOUBLE)")
         End Sub
 
+        Public Const MySqlConnectionString As String = "Server=127.0.0.1;Port=3306;Database=exporttest;User ID=" & ServerUser & ";Password=" & ServerPassword
+
         Private Function Open() As IDbConnection
             Dim Connection As IDbConnection
             If Type = GarnoRa.DatabaseType.MySql Then
-                Connection = New MySqlConnection("Server=127.0.0.1;Port=3306;Database=exporttest;User ID=" & ServerUser & ";Password=" & ServerPassword)
+                Connection = New MySqlConnection(MySqlConnectionString)
             Else
                 Connection = New OdbcConnection("DSN=" & Database)
             End If
@@ -523,6 +557,7 @@ Public Class ServerExportTests
             Csv = FtpDownload(Folder & "/" & CsvName)
         End If
         Assert.Contains("QUI001,Quill & Co Booksellers", Encoding.UTF8.GetString(Csv))
+        DeleteFtpFolder(Folder)
         Directory.Delete(Work, True)
     End Sub
 
@@ -561,6 +596,7 @@ Public Class ServerExportTests
         Assert.True(Logged.IsHtml)
         Assert.Contains("Sage_Data.zip", Logged.ErrorMessage)
         Assert.Empty(FtpFiles(Folder))
+        DeleteFtpFolder(Folder)
         Directory.Delete(Work, True)
     End Sub
 
@@ -587,6 +623,18 @@ Public Class ServerExportTests
         FtpCommand(WebRequestMethods.Ftp.MakeDirectory, Folder).Dispose()
         Return Folder
     End Function
+
+    ''' <summary>Deletes the FTP folder with everything in it.</summary>
+    Private Shared Sub DeleteFtpFolder(ByVal Folder As String)
+        For Each Name In FtpFiles(Folder)
+            Try
+                FtpCommand(WebRequestMethods.Ftp.DeleteFile, Folder & "/" & Name).Dispose()
+            Catch NotAFile As WebException
+                DeleteFtpFolder(Folder & "/" & Name)
+            End Try
+        Next
+        FtpCommand(WebRequestMethods.Ftp.RemoveDirectory, Folder).Dispose()
+    End Sub
 
     Private Shared Function FtpCommand(ByVal Method As String, ByVal RemotePath As String) As FtpWebResponse
         Dim Request = CType(WebRequest.Create("ftp://127.0.0.1:" & FtpPort & "/" & RemotePath), FtpWebRequest)
@@ -682,6 +730,7 @@ Public Class ServerExportTests
                 Assert.Equal(New Drawing.Size(50, 50), Picture.Size)
             End Using
         Next
+        DeleteFtpFolder(Folder)
         Directory.Delete(Work, True)
     End Sub
 
