@@ -43,9 +43,9 @@ Public Class FieldDialogsTests
                     Assert.Equal({"ACCOUNT_REF", "ADDRESS_1", "NAME"}, Mapped())
                     Assert.Equal(Activation.AllowEdit, RowOf("ADDRESS_1").Cells("ExportAlias").Activation)
 
-                    UserActions.ClickCell(f.UltraGrid1, Nothing, "Selected")
+                    UserActions.ClickHeader(f.UltraGrid1, "Selected")
                     Assert.Equal(Rows.Select(Function(R) CStr(R.Cells("NameOdbc").Value)).OrderBy(Function(N) N), Mapped())
-                    UserActions.ClickCell(f.UltraGrid1, Nothing, "Selected")
+                    UserActions.ClickHeader(f.UltraGrid1, "Selected")
                     Assert.Empty(Mapped())
 
                     UserActions.ClickCell(f.UltraGrid1, RowOf("ACCOUNT_REF"), "Selected")
@@ -59,6 +59,47 @@ Public Class FieldDialogsTests
             Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
             Dim Field As DataDataSet.FieldMappingRow = Saved.FieldMapping.Single
             Assert.Equal({"ACCOUNT_REF", "Account"}, {Field.FieldName, Field.ExportAlias})
+            Assert.Empty(User.Messages)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Custom fields, from the Fields dialog that the job details page's field link opens: a fixed
+    ''' value typed in, an expression picked from the list (typed as text); OK saves them.
+    ''' </summary>
+    <Fact>
+    Public Sub CustomFieldsTakeFixedValuesAndExpressions()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim TableMappingID As Integer = AppDataSet.TableMapping(0).TableMappingID
+            Dim User As New UserActions
+            User.WhenOpen(Of SelectExportFields)(
+                Sub(f)
+                    UserActions.ClickOn(f, "UltraButton1")
+                    UserActions.ClickOn(f, "Button2")
+                End Sub)
+            User.WhenOpen(Of CustomFields)(
+                Sub(f)
+                    UserActions.TypeIntoCell(f.UltraGrid1, Nothing, "FieldName", "Source")
+                    UserActions.TypeIntoCell(f.UltraGrid1, f.UltraGrid1.Rows(0), "Value", "Sage")
+                    ' Leaving the new row adds it; the add-row shows again.
+                    f.UltraGrid1.UpdateData()
+                    UserActions.TypeIntoCell(f.UltraGrid1, Nothing, "FieldName", "Exported")
+                    UserActions.ClickCell(f.UltraGrid1, f.UltraGrid1.Rows(1), "Value", True)
+                    UserActions.ChooseFromMenu("{CurrentDate}")
+                    UserActions.ClickOn(f, "Button2")
+                End Sub)
+            User.Run(Sub() Main.EditFieldMapping(TableMappingID))
+
+            Dim Saved As New DataDataSet
+            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
+            Dim Fields = Saved.CustomFields.Where(Function(C) C.TableMappingID = TableMappingID).Select(Function(C) String.Join("|", C.FieldName, C.Value, C.DataType, C.IsExpression))
+            Assert.Equal({"Source|Sage|String|False", "Exported|{CurrentDate}|String|True"}, Fields)
             Assert.Empty(User.Messages)
         Finally
             Main.Close()

@@ -108,6 +108,20 @@ Public Class UserActions
         CType(GetType(Infragistics.Win.UltraWinEditors.EditorButton).GetField("Host", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Found), Button).PerformClick()
     End Sub
 
+    ''' <summary>Clicks the item (by its text) of the menu or list that is open (a cell's list, a popup menu).</summary>
+    Public Shared Sub ChooseFromMenu(ByVal ItemText As String)
+        Settle()
+        Dim Menu As ToolStripDropDown = OpenMenu()
+        Menu.Items.Cast(Of ToolStripItem).Single(Function(I) I.Text = ItemText).PerformClick()
+        If Menu.Visible Then Menu.Close()
+        Settle()
+    End Sub
+
+    Private Shared Function OpenMenu() As ToolStripDropDown
+        Dim Strips = CType(GetType(ToolStripManager).GetField("toolstrips", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), List(Of WeakReference))
+        Return Strips.Select(Function(W) TryCast(W.Target, ToolStripDropDown)).LastOrDefault(Function(M) M IsNot Nothing AndAlso Not M.IsDisposed AndAlso M.Visible)
+    End Function
+
     ''' <summary>Leaves a box: its bindings write its value back to the data.</summary>
     Public Shared Sub Leave(ByVal Box As Control)
         For Each Bound As Binding In Box.DataBindings
@@ -153,19 +167,55 @@ Public Class UserActions
     End Sub
 
     ''' <summary>
-    ''' Clicks with the left mouse button on a grid's cell: in its middle (a check box), or with
-    ''' AtButton on its right edge (where a cell's button is); with no row, on the left of the
-    ''' column's header (where a header's check box is).
+    ''' Clicks with the left mouse button on a grid's cell (Row Nothing: the add-row's) in its middle
+    ''' (a check box, or a text or list cell's text), or with AtButton on its right edge (where a
+    ''' cell's button or list arrow is).
     ''' </summary>
     Public Shared Sub ClickCell(ByVal Grid As UltraGrid, ByVal Row As UltraGridRow, ByVal Key As String, Optional ByVal AtButton As Boolean = False)
         Settle()
+        Dim Shown = CType(GetType(UltraGrid).GetField("DisplayRows", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Grid), List(Of UltraGridRow))
+        ClickView(Grid, If(Row Is Nothing, Shown.FindIndex(Function(R) R.Index = -1), Shown.IndexOf(Row)), Key, If(AtButton, 1, 0))
+    End Sub
+
+    ''' <summary>Clicks the check box on the left of a grid column's header.</summary>
+    Public Shared Sub ClickHeader(ByVal Grid As UltraGrid, ByVal Key As String)
+        Settle()
+        ClickView(Grid, -1, Key, -1)
+    End Sub
+
+    ''' <summary>Types a text into a grid's cell (Row Nothing: the add-row's) and presses Enter.</summary>
+    Public Shared Sub TypeIntoCell(ByVal Grid As UltraGrid, ByVal Row As UltraGridRow, ByVal Key As String, ByVal Text As String)
+        ClickCell(Grid, Row, Key)
         Dim View As DataGridView = Grid.Controls.OfType(Of DataGridView).First
-        Dim RowIndex As Integer = -1
-        If Row IsNot Nothing Then RowIndex = CType(GetType(UltraGrid).GetField("DisplayRows", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Grid), IList).IndexOf(Row)
+        If View.EditingControl Is Nothing Then
+            ' A click on a list cell opened its list: closed, F2 edits the cell's text.
+            Escape()
+            PressKey(View, Keys.F2)
+        End If
+        View.EditingControl.Text = Text
+        PressKey(View, Keys.Enter)
+    End Sub
+
+    Private Shared Sub PressKey(ByVal View As DataGridView, ByVal Key As Keys)
+        GetType(DataGridView).GetMethod("ProcessDataGridViewKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(View, {New KeyEventArgs(Key)})
+        Settle()
+    End Sub
+
+    ''' <summary>Closes the menu or list that is open.</summary>
+    Public Shared Sub Escape()
+        Settle()
+        Dim Menu As ToolStripDropDown = OpenMenu()
+        If Menu IsNot Nothing Then Menu.Close()
+        Settle()
+    End Sub
+
+    ''' <summary>A left click on the grid's view in a cell (row -1: a header): Where -1 its left, 0 its middle, 1 its right edge.</summary>
+    Private Shared Sub ClickView(ByVal Grid As UltraGrid, ByVal RowIndex As Integer, ByVal Key As String, ByVal Where As Integer)
+        Dim View As DataGridView = Grid.Controls.OfType(Of DataGridView).First
         Dim Bounds As Rectangle = View.GetCellDisplayRectangle(View.Columns(Key).Index, RowIndex, False)
         Assert.True(Bounds.Width > 0, "The cell is not shown.")
-        Dim Point As New Point(If(Row Is Nothing, Bounds.Left + 6, If(AtButton, Bounds.Right - 4, Bounds.Left + Bounds.Width \ 2)), Bounds.Top + Bounds.Height \ 2)
-        Dim Press As New MouseEventArgs(MouseButtons.Left, 1, Point.X, Point.Y, 0)
+        Dim X As Integer = If(Where < 0, Bounds.Left + 6, If(Where > 0, Bounds.Right - 4, Bounds.Left + Bounds.Width \ 2))
+        Dim Press As New MouseEventArgs(MouseButtons.Left, 1, X, Bounds.Top + Bounds.Height \ 2, 0)
         For Each Name As String In {"OnMouseDown", "OnMouseUp", "OnClick", "OnMouseClick"}
             Dim Method As MethodInfo = GetType(DataGridView).GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {If(Name = "OnClick", GetType(EventArgs), GetType(MouseEventArgs))}, Nothing)
             Method.Invoke(View, {Press})
