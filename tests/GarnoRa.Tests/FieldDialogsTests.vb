@@ -108,4 +108,43 @@ Public Class FieldDialogsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Column order, from the Fields dialog: the mapped fields and custom fields are listed, the
+    ''' slider moves the chosen one (to the top here); OK keeps the order on the job's table.
+    ''' </summary>
+    <Fact>
+    Public Sub ColumnOrderMovesAColumnWithTheSlider()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim Table As DataDataSet.TableMappingRow = AppDataSet.TableMapping(0)
+            AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Source", "Sage", "String", "None", False)
+            Dim User As New UserActions
+            User.WhenOpen(Of SelectExportFields)(
+                Sub(f)
+                    UserActions.ClickOn(f, "UltraButton2")
+                    UserActions.ClickOn(f, "Button2")
+                End Sub)
+            User.WhenOpen(Of ColumnOrder)(
+                Sub(f)
+                    Dim Names = Function() f.UltraTree1.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).Select(Function(N) N.Text).ToArray
+                    Assert.Equal({"ACCOUNT_REF", "NAME", "Source"}, Names())
+                    f.UltraTree1.Nodes(2).Selected = True
+                    Assert.Equal(1, f.UltraTrackBar1.Value)
+                    f.UltraTrackBar1.Value = 3
+                    Assert.Equal({"Source", "ACCOUNT_REF", "NAME"}, Names())
+                    UserActions.ClickOn(f, "Button2")
+                End Sub)
+            User.Run(Sub() Main.EditFieldMapping(Table.TableMappingID))
+
+            Dim Saved As New DataDataSet
+            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
+            Assert.Equal("Source,ACCOUNT_REF,NAME", Saved.TableMapping(0).ColumnOrder)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
 End Class
