@@ -88,7 +88,7 @@ Public Class FieldDialogsTests
                     UserActions.TypeIntoCell(f.UltraGrid1, Nothing, "FieldName", "Source")
                     UserActions.TypeIntoCell(f.UltraGrid1, f.UltraGrid1.Rows(0), "Value", "Sage")
                     ' Leaving the new row adds it; the add-row shows again.
-                    f.UltraGrid1.UpdateData()
+                    UserActions.LeaveGrid(f.UltraGrid1)
                     UserActions.TypeIntoCell(f.UltraGrid1, Nothing, "FieldName", "Exported")
                     UserActions.ClickCell(f.UltraGrid1, f.UltraGrid1.Rows(1), "Value", True)
                     UserActions.ChooseFromMenu("{CurrentDate}")
@@ -140,6 +140,51 @@ Public Class FieldDialogsTests
             Dim Saved As New DataDataSet
             Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
             Assert.Equal("Source,ACCOUNT_REF,NAME", Saved.TableMapping(0).ColumnOrder)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Data filters, from the job details page's filter link: a condition is built from the field,
+    ''' operator and value lists, Preview runs the job's query with it on the Sage company and
+    ''' counts the records; OK saves the filter.
+    ''' </summary>
+    <Fact>
+    Public Sub DataFiltersPreviewTheRecordsTheyLeave()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim TableMappingID As Integer = AppDataSet.TableMapping(0).TableMappingID
+            Dim User As New UserActions
+            User.WhenOpen(Of FrmDataFilters)(
+                Sub(f)
+                    UserActions.ClickCell(f.UltraGrid1, Nothing, "FieldName", True)
+                    UserActions.ChooseFromMenu("ACCOUNT_REF")
+                    Dim Row As UltraGridRow = f.UltraGrid1.Rows(0)
+                    Assert.Equal("WHERE", Row.Cells("Clause").Value)
+                    Assert.Equal("Equals", Row.Cells("Operator").Text)
+                    UserActions.ClickCell(f.UltraGrid1, Row, "Operator", True)
+                    UserActions.ChooseFromMenu("Starts With")
+                    UserActions.TypeIntoCell(f.UltraGrid1, Row, "Value", "K")
+                    UserActions.ClickOn(f, "UltraButton3")
+                    Assert.Equal("1 Results", f.UltraLabel1.Text)
+                    Assert.Equal("SELECT ACCOUNT_REF,NAME FROM SALES_LEDGER WHERE ACCOUNT_REF LIKE 'K%'", f.GetSQL.SelectSQL)
+                    Dim Found As DataTable = CType(f.UltraGrid2.DataSource, DataTable)
+                    Assert.Equal("KEN001", Found.Rows(0)("ACCOUNT_REF"))
+                    UserActions.LeaveGrid(f.UltraGrid1)
+                    UserActions.ClickOn(f, "UltraButton1")
+                End Sub)
+            User.Run(Sub() Main.EditFilters(TableMappingID))
+
+            Dim Saved As New DataDataSet
+            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
+            Dim Filter As DataDataSet.DataFiltersRow = Saved.DataFilters.Single
+            Assert.Equal({"WHERE", "ACCOUNT_REF", "{0} LIKE '{1}%'", "K"}, {Filter.Clause, Filter.FieldName, Filter._Operator, Filter.Value})
+            Assert.Equal(TableMappingID, Filter.TableMappingID)
+            Assert.Empty(User.Messages)
         Finally
             Main.Close()
             Main.Dispose()

@@ -122,6 +122,15 @@ Public Class UserActions
         Return Strips.Select(Function(W) TryCast(W.Target, ToolStripDropDown)).LastOrDefault(Function(M) M IsNot Nothing AndAlso Not M.IsDisposed AndAlso M.Visible)
     End Function
 
+    ''' <summary>
+    ''' Focus leaves a grid (for a button): Infragistics' grid then commits the row being edited or
+    ''' added (its default UpdateMode, OnRowChangeOrLostFocus); the stand-in grid does so on UpdateData.
+    ''' </summary>
+    Public Shared Sub LeaveGrid(ByVal Grid As UltraGrid)
+        Grid.UpdateData()
+        Settle()
+    End Sub
+
     ''' <summary>Leaves a box: its bindings write its value back to the data.</summary>
     Public Shared Sub Leave(ByVal Box As Control)
         For Each Bound As Binding In Box.DataBindings
