@@ -192,4 +192,64 @@ Public Class FieldDialogsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Relations, from the job wizard's button for a job of two tables: the parent and child tables
+    ''' are picked from the job's tables, their key columns follow (the parent's primary key, the
+    ''' same name in the child); merging tables is set; finishing the wizard saves them.
+    ''' </summary>
+    <Fact>
+    Public Sub RelationsLinkTheJobsTablesByTheirKeys()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
+            Dim Invoices As DataDataSet.TableMappingRow = AppDataSet.TableMapping.NewTableMappingRow
+            Invoices.JobID = Job.JobID
+            Invoices.TableID = SageTableIDs.Invoices
+            Invoices.SortOrder = 1
+            AppDataSet.TableMapping.AddTableMappingRow(Invoices)
+            For Each Field As String In {"INVOICE_NUMBER", "ACCOUNT_REF"}
+                AppDataSet.FieldMapping.AddFieldMappingRow(Invoices, Field, "", "", False, "", 0)
+            Next
+            Dim User As New UserActions
+            User.WhenOpen(Of JobWizard)(
+                Sub(f)
+                    UserActions.ClickOn(f, "BtnNext")
+                    UserActions.ClickOn(f, "Button1")
+                    UserActions.ClickOn(f, "BtnNext")
+                    UserActions.ClickOn(f, "BtnNext")
+                    UserActions.ClickOn(f, "BtnNext")
+                End Sub)
+            User.WhenOpen(Of Relations)(
+                Sub(f)
+                    UserActions.ClickCell(f.UltraGrid1, Nothing, "ParentTable", True)
+                    UserActions.ChooseFromMenu("Customers")
+                    Dim Row As UltraGridRow = f.UltraGrid1.Rows(0)
+                    Assert.Equal("ACCOUNT_REF", Row.Cells("ParentColumn").Value)
+                    UserActions.ClickCell(f.UltraGrid1, Row, "ChildTable", True)
+                    UserActions.ChooseFromMenu("Invoices")
+                    Assert.Equal("ACCOUNT_REF", Row.Cells("ChildColumn").Value)
+                    UserActions.ClickCheckBox(f.UltraCheckEditor1)
+                    UserActions.Leave(f.UltraCheckEditor1)
+                    Assert.False(f.UltraCheckEditor2.Enabled)
+                    UserActions.LeaveGrid(f.UltraGrid1)
+                    UserActions.ClickOn(f, "UltraButton1")
+                End Sub)
+            Main.TreeView1.GetNodeByKey("Job_" & Job.JobID).Selected = True
+            User.Run(Sub() UserActions.ClickTool(Main, "EditJob"))
+
+            Dim Saved As New DataDataSet
+            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
+            Dim Relation As DataDataSet.TableRelationsRow = Saved.TableRelations.Single
+            Assert.Equal({CInt(SageTableIDs.Customers), CInt(SageTableIDs.Invoices)}, {Relation.ParentTable, Relation.ChildTable})
+            Assert.Equal({"ACCOUNT_REF", "ACCOUNT_REF"}, {Relation.ParentColumn, Relation.ChildColumn})
+            Assert.True(Saved.Jobs(0).UseJoins)
+            Assert.Empty(User.Messages)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
 End Class

@@ -131,6 +131,12 @@ Public Class UserActions
         Settle()
     End Sub
 
+    ''' <summary>Clicks a check box (it toggles, as a user's click does).</summary>
+    Public Shared Sub ClickCheckBox(ByVal Box As CheckBox)
+        GetType(CheckBox).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box, {EventArgs.Empty})
+        Settle()
+    End Sub
+
     ''' <summary>Leaves a box: its bindings write its value back to the data.</summary>
     Public Shared Sub Leave(ByVal Box As Control)
         For Each Bound As Binding In Box.DataBindings
