@@ -252,4 +252,57 @@ Public Class FieldDialogsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Export options, from the wizard's Options button: a file name that is not file-system safe
+    ''' is refused, a placeholder is put in from the "..." menu at the cursor, an alias is set;
+    ''' finishing the wizard saves them on the job's table.
+    ''' </summary>
+    <Fact>
+    Public Sub ExportOptionsBuildASafeFileName()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
+            Dim User As New UserActions
+            User.WhenOpen(Of JobWizard)(
+                Sub(f)
+                    UserActions.ClickOn(f, "BtnNext")
+                    Dim Tables As UltraGrid = UserActions.Find(Of UltraGrid)(f, "GridSelectedSageFields")
+                    UserActions.ClickCell(Tables, Tables.Rows(0), "Options", True)
+                    UserActions.ClickOn(f, "BtnNext")
+                    UserActions.ClickOn(f, "BtnNext")
+                    UserActions.ClickOn(f, "BtnNext")
+                End Sub)
+            User.WhenOpen(Of ExportOptions)(
+                Sub(f)
+                    Assert.Equal(".csv", f.LblFileExtension.Text)
+                    Dim FileName = f.FileNameExpressionUltraTextEditor
+                    UserActions.TypeInto(FileName, "Customers/")
+                    UserActions.ClickOn(f, "Button2")
+                    Assert.Equal(DialogResult.None, f.DialogResult)
+                    Assert.StartsWith("Resulting file name would be invalid", f.ErrorProvider1.GetError(FileName))
+
+                    UserActions.TypeInto(FileName, "Customers_")
+                    FileName.SelectionStart = FileName.Text.Length
+                    UserActions.ClickEditorButton(FileName, Nothing)
+                    UserActions.ChooseFromMenu("Date  (dd-MM-yyyy)")
+                    Assert.Equal("Customers_{date}", FileName.Text)
+                    UserActions.Leave(FileName)
+                    UserActions.TypeInto(f.ExportAliasUltraTextEditor, "Clients")
+                    UserActions.ClickOn(f, "Button2")
+                End Sub)
+            Main.TreeView1.GetNodeByKey("Job_" & Job.JobID).Selected = True
+            User.Run(Sub() UserActions.ClickTool(Main, "EditJob"))
+
+            Dim Saved As New DataDataSet
+            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
+            Assert.Equal({"Customers_{date}", "Clients"}, {Saved.TableMapping(0).FileNameExpression, Saved.TableMapping(0).ExportAlias})
+            Assert.Empty(User.Messages)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
 End Class
