@@ -1,3 +1,4 @@
+Imports System.Diagnostics
 Imports System.Windows.Forms
 Imports GarnoRa
 Imports Infragistics.Win.UltraWinGrid
@@ -140,6 +141,114 @@ Public Class JobsTests
             Assert.Equal({"Category ""Demo Jobs"" already contains as job called ""Customers to CSV"""}, Session.Messages)
             Assert.Equal(Archive.CategoryID, Job.CategoryID)
             Assert.Equal("Cat_" & Archive.CategoryID, Session.Main.TreeView1.GetNodeByKey("Job_" & Job.JobID).Parent.Key)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Export Job writes the job to a .sejob file without this machine's category and connections;
+    ''' Import Job reads it into the selected category as a copy with its tables and fields, the one
+    ''' Sage connection given.
+    ''' </summary>
+    <Fact>
+    Public Sub ExportJobWritesASejobFileThatImportJobReadsBack()
+        Using Session As New MainWindowSession
+            Dim JobFile As String = Path.Combine(Session.Work, "Customers.sejob")
+            Session.SelectNode("Job_" & Session.DemoJob.JobID)
+            Session.WhenFileDialog(JobFile)
+            Session.ClickTool("ExportJob")
+
+            Dim Exported As New DataDataSet
+            Exported.ReadXml(JobFile)
+            Assert.Equal("Customers to CSV", Exported.Jobs.Single.JobName)
+            Assert.Equal(0, Exported.Jobs.Single.SageConnectionID)
+            Assert.Empty(Exported.JobCategories)
+            Assert.Empty(Exported.SageConnections)
+            Assert.Equal(2, Exported.FieldMapping.Count)
+
+            Session.SelectNode("Cat_" & Session.DemoJob.CategoryID)
+            Session.WhenFileDialog(JobFile)
+            Session.ClickTool("ImportJob")
+
+            Dim Imported = Session.SavedData.Jobs.Single(Function(J) J.JobName = "Customers to CSV (2)")
+            Assert.Equal(Session.DemoJob.CategoryID, Imported.CategoryID)
+            Assert.Equal(Session.DemoJob.SageConnectionID, Imported.SageConnectionID)
+            Assert.Equal({"ACCOUNT_REF", "NAME"}, Imported.GetTableMappingRows.Single.GetFieldMappingRows.Select(Function(F) F.FieldName))
+            Assert.NotNull(Session.Main.TreeView1.GetNodeByKey("Job_" & Imported.JobID))
+            Assert.Empty(Session.Messages)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A .sejob path on the command line (as Explorer opens one) asks, then imports the job into a
+    ''' new category "Imported"; the program run out of process with its own data folder.
+    ''' </summary>
+    <Fact>
+    Public Sub ASejobFileOnTheCommandLineIsImportedIntoImported()
+        Dim Work As String = NewWorkFolder()
+        Dim ProgramFolder As String = CopyProgram()
+        Dim DataHome As String = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
+        Try
+            Dim Job As DataDataSet = UseDemoDataFile(Work)
+            Job.Tables.Remove("SageConnections")
+            ' A path relative to the program's folder: the program takes a first argument that
+            ' starts with "/" for a switch, as an absolute path on Linux does.
+            Directory.CreateDirectory(Path.Combine(ProgramFolder, "My Jobs"))
+            Job.WriteXml(Path.Combine(ProgramFolder, "My Jobs", "Customers.sejob"))
+            Dim DataFile As String = Path.Combine(Work, "data", "NorvaTor", "Sage Exporter", "Data.xml")
+
+            ' The program runs on (it has no Exit to click while its start asks) until the job is
+            ' saved, then it is stopped.
+            Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Work, "data"))
+            Dim Start As New ProcessStartInfo("mono", """" & Path.Combine(ProgramFolder, "ProgramRunner.exe") & """ --trial-license --answer=Yes """ & Path.Combine(ProgramFolder, "GarnoRa.exe") & """ My Jobs/Customers.sejob") With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = ProgramFolder}
+            Using Program As Process = Process.Start(Start)
+                Try
+                    Dim Asked = Program.StandardOutput.ReadLineAsync
+                    Assert.True(Asked.Wait(60000))
+                    Assert.Equal("Are you sure you want to import this job?", Asked.Result)
+                    For Wait As Integer = 1 To 100
+                        If File.Exists(DataFile) Then Exit For
+                        Threading.Thread.Sleep(100)
+                    Next
+                    Threading.Thread.Sleep(500)
+                Finally
+                    If Not Program.HasExited Then Program.Kill()
+                End Try
+            End Using
+            Dim Saved As New DataDataSet
+            Saved.ReadXml(DataFile)
+            Assert.Equal("Imported", Saved.JobCategories.Single.CategoryName)
+            Assert.Equal("Customers to CSV", Saved.Jobs.Single.JobName)
+            Assert.Equal(Saved.JobCategories.Single.CategoryID, Saved.Jobs.Single.CategoryID)
+            Assert.Equal(2, Saved.FieldMapping.Count)
+        Finally
+            Environment.SetEnvironmentVariable("XDG_DATA_HOME", DataHome)
+            Directory.Delete(ProgramFolder, True)
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
+    ''' <summary>Backup zips the data file; Restore puts it back over later changes and reloads the tree.</summary>
+    <Fact>
+    Public Sub RestoreBringsBackWhatBackupSaved()
+        Using Session As New MainWindowSession
+            Dim BackupFile As String = Path.Combine(Session.Work, "Jobs.bak")
+            Session.WhenFileDialog(BackupFile)
+            Session.ClickTool("Backup")
+            Using Archive As New IO.Compression.ZipArchive(File.OpenRead(BackupFile))
+                Assert.Equal({"Data.xml"}, Archive.Entries.Select(Function(E) E.FullName))
+            End Using
+
+            Session.SelectNode("Job_" & Session.DemoJob.JobID)
+            Session.ClickContextTool("CopyJob")
+            Assert.Equal(2, Session.SavedData.Jobs.Count)
+
+            Session.WhenFileDialog(BackupFile)
+            Session.ClickTool("Restore")
+
+            Assert.Equal({"Customers to CSV"}, Session.SavedData.Jobs.Select(Function(J) J.JobName))
+            Assert.Equal({"Customers to CSV"}, SharedCode.AppDataSet.Jobs.Select(Function(J) J.JobName))
+            Assert.Equal(1, Session.Main.TreeView1.Nodes(0).Nodes.Count)
+            Assert.Empty(Session.Messages)
         End Using
     End Sub
 

@@ -11,7 +11,8 @@ Imports System.Windows.Forms
 '''   --setting=Name=Value  sets the program's My.Settings value once its first window shows (Mono
 '''                     reads no user-scoped setting from the .exe.config)
 '''   --click=Name      clicks the menu item or control of that name, in the order given, as soon as
-'''                     an open window shows it
+'''                     an open window shows it (also on tool strips inside the window's panels)
+'''   --answer=Text     answers the message boxes that have a button of that text with it
 ''' </summary>
 Public Class ProgramRunner
     Inherits MarshalByRefObject
@@ -34,6 +35,7 @@ Public Class ProgramRunner
         End If
         Dim Settings As String()() = Options.Where(Function(O) O.StartsWith("--setting=")).Select(Function(O) O.Substring(10).Split({"="c}, 2)).ToArray
         Dim Clicks As New Queue(Of String)(Options.Where(Function(O) O.StartsWith("--click=")).Select(Function(O) O.Substring(8)))
+        Dim Answers() As String = Options.Where(Function(O) O.StartsWith("--answer=")).Select(Function(O) O.Substring(9)).ToArray
         Dim Answered As New List(Of Form)
         Dim Closer As New Threading.Thread(
             Sub()
@@ -52,7 +54,7 @@ Public Class ProgramRunner
                         End If
                         If Clicks.Count > 0 AndAlso OpenForm.Visible Then
                             Dim Item As Object = OpenForm.Controls.Find(Clicks.Peek, True).FirstOrDefault
-                            For Each Strip As ToolStrip In OpenForm.Controls.OfType(Of ToolStrip)
+                            For Each Strip As ToolStrip In Strips(OpenForm)
                                 If Item Is Nothing Then Item = FindItem(Strip.Items, Clicks.Peek)
                             Next
                             If If(TryCast(Item, ToolStripItem)?.Available, TryCast(Item, Control)?.Visible) Then
@@ -64,7 +66,8 @@ Public Class ProgramRunner
                             Answered.Add(OpenForm)
                             Dim Text As String = OpenForm.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(OpenForm)
                             Console.WriteLine(Text.Replace(vbCr, " ").Replace(vbLf, " "))
-                            OpenForm.BeginInvoke(New Action(AddressOf OpenForm.Close))
+                            Dim Button As Button = OpenForm.Controls.OfType(Of Button).FirstOrDefault(Function(B) Answers.Contains(B.Text.Replace("&", "")))
+                            OpenForm.BeginInvoke(New Action(Sub() If Button IsNot Nothing Then Button.PerformClick() Else OpenForm.Close()))
                         End If
                     Next
                 Loop
@@ -73,6 +76,11 @@ Public Class ProgramRunner
         Closer.Start()
         AppDomain.CurrentDomain.ExecuteAssembly(ExePath, Args)
     End Sub
+
+    ''' <summary>The tool strips on a window, in its panels too.</summary>
+    Private Shared Function Strips(ByVal Parent As Control) As IEnumerable(Of ToolStrip)
+        Return Parent.Controls.Cast(Of Control).SelectMany(Function(C) If(TypeOf C Is ToolStrip, {CType(C, ToolStrip)}, Strips(C)))
+    End Function
 
     ''' <summary>The menu or tool item of that name, in the items or their drop-downs; Nothing when none.</summary>
     Private Shared Function FindItem(ByVal Items As ToolStripItemCollection, ByVal Name As String) As ToolStripItem
