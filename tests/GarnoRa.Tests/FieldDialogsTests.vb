@@ -305,4 +305,113 @@ Public Class FieldDialogsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A database job's fields, from the job details page's field link (MariaDB on 127.0.0.1):
+    ''' Match maps the Sage fields to the table's columns of the same names; OK refuses a column too
+    ''' small for its Sage field and, once that row is deleted, saves the mappings.
+    ''' </summary>
+    <Fact>
+    Public Sub DatabaseFieldsAreMatchedToTheTablesColumns()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim Table As DataDataSet.TableMappingRow = UseDatabaseTable(30)
+            Dim User As New UserActions
+            User.WhenOpen(Of SelectExportFieldsDB)(
+                Sub(f)
+                    UserActions.ClickOn(f, "UltraButton1")
+                    Dim Rows = f.UltraGrid1.Rows.Cast(Of UltraGridRow).ToList
+                    Assert.Equal({"ACCOUNT_REF", "NAME"}, Rows.Select(Function(R) CStr(R.Cells("DbField").Value)))
+                    UserActions.ClickOn(f, "Button2")
+                    Assert.Equal(DialogResult.None, f.DialogResult)
+                    Assert.Equal("", Rows(0).Cells("DbField").ToolTipText)
+                    Assert.Equal("Database field is too small to accept the sage data, the sage field size is:60 and your databse field size is:30", Rows(1).Cells("DbField").ToolTipText)
+                    UserActions.ClickCell(f.UltraGrid1, Rows(1), "Delete", True)
+                    UserActions.ClickOn(f, "Button2")
+                End Sub)
+            User.Run(Sub() Main.EditFieldMapping(Table.TableMappingID))
+
+            Dim Saved As New DataDataSet
+            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
+            Assert.Equal({"ACCOUNT_REF=ACCOUNT_REF"}, Saved.FieldMapping.Select(Function(M) M.FieldName & "=" & M.DbField))
+            Assert.Empty(User.Messages)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Database options, from the Options button of the wizard's database page: Clear And Fill
+    ''' needs no key fields (their list is disabled), the other modes do; finishing the wizard
+    ''' saves the mode and the key field.
+    ''' </summary>
+    <Fact>
+    Public Sub DatabaseOptionsSetTheUpdateModeAndItsKeyFields()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim Table As DataDataSet.TableMappingRow = UseDatabaseTable(60)
+            For Each Field In Table.GetFieldMappingRows
+                Field.DbField = Field.FieldName
+            Next
+            Dim User As New UserActions
+            User.WhenOpen(Of JobWizard)(
+                Sub(f)
+                    UserActions.ClickOn(f, "BtnNext")
+                    Dim Tables As UltraGrid = UserActions.Find(Of UltraGrid)(f, "GridDbFieldMap")
+                    UserActions.ClickCell(Tables, Tables.Rows(0), "Options", True)
+                    UserActions.ClickOn(f, "BtnNext")
+                    UserActions.ClickOn(f, "BtnNext")
+                End Sub)
+            User.WhenOpen(Of DatabaseExportOptions)(
+                Sub(f)
+                    Assert.True(f.UltraCheckEditor1.Enabled)
+                    f.UltraComboEditor1.Value = "4"
+                    Assert.False(f.GrpWhereOptions.Enabled)
+                    f.UltraComboEditor1.Value = "1"
+                    Assert.True(f.GrpWhereOptions.Enabled)
+                    UserActions.Leave(f.UltraComboEditor1)
+                    UserActions.ClickCell(f.UltraGrid1, f.UltraGrid1.Rows(0), "IncludeInWhereSQL")
+                    UserActions.ClickOn(f, "Button2")
+                End Sub)
+            Main.TreeView1.GetNodeByKey("Job_" & Table.JobID).Selected = True
+            User.Run(Sub() UserActions.ClickTool(Main, "EditJob"))
+
+            Dim Saved As New DataDataSet
+            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
+            Assert.Equal(CInt(DatabaseUpdateMode.InsertUpdate), Saved.TableMapping(0).DatabaseUpdateMode)
+            Assert.Equal({"ACCOUNT_REF"}, Saved.FieldMapping.Where(Function(M) M.IncludeInWhereSQL).Select(Function(M) M.FieldName))
+            Assert.Empty(User.Messages)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Makes the demo job a database job: a MySQL connection to MariaDB's exporttest on 127.0.0.1
+    ''' and its table ib_customers (ACCOUNT_REF, and NAME of NameSize characters). Returns the job's table.
+    ''' </summary>
+    Private Shared Function UseDatabaseTable(ByVal NameSize As Integer) As DataDataSet.TableMappingRow
+        Dim Builder As New MySql.Data.MySqlClient.MySqlConnectionStringBuilder With {.Server = "127.0.0.1", .Database = "exporttest", .UserID = "exporter", .Password = "exporter-pw"}
+        Using Connection As New MySql.Data.MySqlClient.MySqlConnection(Builder.ConnectionString)
+            Connection.Open()
+            For Each Sql As String In {"DROP TABLE IF EXISTS ib_customers", "CREATE TABLE ib_customers (ACCOUNT_REF VARCHAR(8) NULL, NAME VARCHAR(" & NameSize & ") NULL)"}
+                Using Command As New MySql.Data.MySqlClient.MySqlCommand(Sql, Connection)
+                    Command.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+        Dim Target = AppDataSet.DatabaseConnections.AddDatabaseConnectionsRow("Export test", "exporttest", "exporter", "exporter-pw", "127.0.0.1", DatabaseType.MySql, 30, 3306)
+        Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
+        Job.ExportTo = ExportTo.Database
+        Job.DbConnectionID = Target.DbConnectionID
+        Dim Table As DataDataSet.TableMappingRow = AppDataSet.TableMapping(0)
+        Table.DbTable = "ib_customers"
+        Return Table
+    End Function
+
 End Class
