@@ -392,6 +392,40 @@ Public Class FieldDialogsTests
     End Sub
 
     ''' <summary>
+    ''' The last export time, from the job details page's link: the date editor starts at the job's
+    ''' time; OK keeps the new time, saves it and shows it on the page.
+    ''' </summary>
+    <Fact>
+    Public Sub LastExportedTimeIsEditedFromTheDetailsPage()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
+            Job.LastExported = New Date(2024, 1, 31, 17, 0, 0).ToString
+            Main.TreeView1.GetNodeByKey("Job_" & Job.JobID).Selected = True
+            Dim Edited As New Date(2024, 3, 1, 9, 30, 0)
+            Dim User As New UserActions
+            User.WhenOpen(Of DateTimeEdit)(
+                Sub(f)
+                    Assert.Equal("Edit: Last Exported", f.Text)
+                    Assert.Equal(New Date(2024, 1, 31, 17, 0, 0), f.UltraDateTimeEditor1.DateTime)
+                    f.UltraDateTimeEditor1.DateTime = Edited
+                    UserActions.ClickOn(f, "UltraButton1")
+                End Sub)
+            User.Run(Sub() Main.EditLastExportedTime(Job.JobID))
+
+            Dim Saved As New DataDataSet
+            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
+            Assert.Equal(Edited, Date.Parse(Saved.Jobs(0).LastExported))
+            Assert.Contains(Edited.ToString, Main.WebBrowser2.DocumentText)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Makes the demo job a database job: a MySQL connection to MariaDB's exporttest on 127.0.0.1
     ''' and its table ib_customers (ACCOUNT_REF, and NAME of NameSize characters). Returns the job's table.
     ''' </summary>

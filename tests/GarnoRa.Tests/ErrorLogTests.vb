@@ -1,0 +1,61 @@
+Imports System.Windows.Forms
+Imports Infragistics.Win.UltraWinGrid
+Imports GarnoRa
+
+''' <summary>A job's error log, opened from the job details page's error count link.</summary>
+Public Class ErrorLogTests
+
+    ''' <summary>
+    ''' The error log lists the job's errors: a text error opens in the error viewer, an error page
+    ''' (a server's answer) in the HTML error viewer with the data that was sent; a dismissed error
+    ''' is gone from the log once OK is pressed, and the job's error count follows.
+    ''' </summary>
+    <Fact>
+    Public Sub ErrorsAreViewedAndDismissed()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
+            Dim Log As New ExportErrors
+            Log.ErrorLogs.AddErrorLogsRow("Write failed", "The disk is full.", "at CsvExporter.Export", False, "KEN001,Kenton Wholesale")
+            Log.ErrorLogs.AddErrorLogsRow("HTTP 500", "<html><body>Server Error</body></html>", "", True, "<Customers/>")
+            SaveErrorLog(Job.JobID, Log)
+            Job.LastRunErrorCount = 2
+            Main.TreeView1.GetNodeByKey("Job_" & Job.JobID).Selected = True
+
+            Dim User As New UserActions
+            User.WhenOpen(Of ErrorLogViewer)(
+                Sub(f)
+                    Assert.Equal(2, f.UltraGrid1.Rows.Count)
+                    UserActions.ClickCell(f.UltraGrid1, f.UltraGrid1.Rows(0), "ViewError", True)
+                    UserActions.ClickCell(f.UltraGrid1, f.UltraGrid1.Rows(1), "ViewError", True)
+                    UserActions.ClickCell(f.UltraGrid1, f.UltraGrid1.Rows(0), "Dismiss", True)
+                    Assert.Equal(1, f.UltraGrid1.Rows.Count)
+                    UserActions.ClickOn(f, "UltraButton1")
+                End Sub)
+            User.WhenOpen(Of ErrorViewer)(
+                Sub(f)
+                    Assert.Equal("Write failed", f.Text)
+                    Assert.Equal(String.Join(vbCrLf & vbCrLf, "Write failed", "KEN001,Kenton Wholesale", "The disk is full.", "at CsvExporter.Export"), f.TextBox1.Text)
+                    UserActions.ClickOn(f, "Button1")
+                End Sub)
+            User.WhenOpen(Of HtmlErrorViewer)(
+                Sub(f)
+                    Assert.Equal("HTTP 500", f.Text)
+                    Assert.Equal("<Customers/>", f.TxtExportData.Text)
+                    UserActions.ClickOn(f, "Button1")
+                End Sub)
+            User.Run(Sub() Main.ViewErrorLog(Job.JobID))
+
+            Assert.Equal({"HTTP 500"}, LoadErrorLog(Job.JobID).ErrorLogs.Select(Function(E) E.ErrorTitle))
+            Assert.Equal(1, Job.LastRunErrorCount)
+            Assert.Equal(Drawing.Color.Red, Main.TreeView1.GetNodeByKey("Job_" & Job.JobID).Override.NodeAppearance.ForeColor)
+            Assert.Empty(User.Messages)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
+End Class
