@@ -178,6 +178,55 @@ Public Class ConnectionsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The Sage folder of a connection: Search lists the Sage folders found and the chosen one's
+    ''' companies are listed; a folder that does not exist empties the list and is marked; a network
+    ''' path warns first, and "don't show this in future" is kept in the settings.
+    ''' </summary>
+    <Fact>
+    Public Sub SageFoldersAreSearchedCheckedAndNetworkPathsWarned()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = OpenMain(Work)
+        Try
+            Dim SageFolder As String = Path.GetDirectoryName(Path.GetDirectoryName(DemoCompanyPath))
+            Dim User As New UserActions
+            User.WhenOpen(Of SageConnections)(
+                Sub(f)
+                    UserActions.ClickOn(f, "UltraButton1")
+                    UserActions.ClickEditorButton(f.SagePath, "Search")
+                    Assert.Equal(SageFolder, f.SagePath.Text)
+                    Assert.Equal("Stationery & Computer Mart UK", CType(f.LstSageCompanys.DataSource, DataTable).Rows(0)("CompanyName"))
+
+                    UserActions.TypeInto(f.SagePath, Path.Combine(Work, "Sage"))
+                    Assert.Null(f.LstSageCompanys.DataSource)
+                    Assert.Equal(Drawing.Color.Pink, f.SagePath.Appearance.BackColor)
+
+                    UserActions.TypeInto(f.SagePath, "\\server\Sage")
+                    Assert.True(GarnoRa.My.MySettings.Default.HideNetworkWarning)
+                    UserActions.TypeInto(f.SagePath, "\\server\Sage\Accounts")
+                    UserActions.ClickOn(f, "Button3")
+                End Sub)
+            User.WhenOpen(Of SageSDOObjects.SearchForSage)(
+                Sub(f)
+                    Assert.Equal({SageFolder}, f.ListView1.Items.Cast(Of ListViewItem).Select(Function(I) I.Text))
+                    UserActions.ClickOn(f, "BtnOK")
+                End Sub)
+            User.WhenOpen(Of NetworkWarning)(
+                Sub(f)
+                    UserActions.ClickCheckBox(f.CheckBox1)
+                    UserActions.ClickOn(f, "OK_Button")
+                End Sub)
+            User.Run(Sub() UserActions.ClickTool(Main, "SageConnections"))
+            Assert.Empty(User.Messages)
+            Assert.Equal(1, AppDataSet.SageConnections.Count)
+        Finally
+            GarnoRa.My.MySettings.Default.HideNetworkWarning = False
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
     ''' <summary>The main window with the demo data file of Work, shown.</summary>
     Friend Shared Function OpenMain(ByVal Work As String) As Form1
         GiveLicence()

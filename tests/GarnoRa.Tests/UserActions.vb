@@ -137,11 +137,15 @@ Public Class UserActions
         Settle()
     End Sub
 
-    ''' <summary>Leaves a box: its bindings write its value back to the data.</summary>
+    ''' <summary>Leaves a box: it is validated (its bindings write its value back to the data).</summary>
     Public Shared Sub Leave(ByVal Box As Control)
+        Dim Raise = Sub(Name As String, Args As EventArgs) GetType(Control).GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {Args.GetType}, Nothing).Invoke(Box, {Args})
+        Raise("OnValidating", New System.ComponentModel.CancelEventArgs)
         For Each Bound As Binding In Box.DataBindings
             Bound.WriteValue()
         Next
+        Raise("OnValidated", EventArgs.Empty)
+        Settle()
     End Sub
 
     ''' <summary>Clicks the menu item or toolbar button of a tool (by its key) on a window's toolbars.</summary>
