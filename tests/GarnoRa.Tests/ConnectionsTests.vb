@@ -227,6 +227,67 @@ Public Class ConnectionsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A Sage connection, database connection or FTP server that a job uses is not deleted: each
+    ''' dialog names the jobs instead; one no job uses is deleted.
+    ''' </summary>
+    <Fact>
+    Public Sub ConnectionsThatJobsUseAreNotDeleted()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = OpenMain(Work)
+        Try
+            Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
+            Job.DbConnectionID = AppDataSet.DatabaseConnections.AddDatabaseConnectionsRow("Export test", "exporttest", "exporter", "exporter-pw", "127.0.0.1", DatabaseType.MySql, 30, 3306).DbConnectionID
+            AppDataSet.DatabaseConnections.AddDatabaseConnectionsRow("Unused", "unused", "", "", "127.0.0.1", DatabaseType.MySql, 30, 3306)
+            Dim Server As DataDataSet.FTPServersRow = AppDataSet.FTPServers.NewFTPServersRow
+            Server.Server = "127.0.0.1"
+            AppDataSet.FTPServers.AddFTPServersRow(Server)
+            Job.FTPConnectionID = Server.FTPConnectionID
+            SaveData()
+            Dim Used As String = "Cannot delete this connection, it is used by the following jobs:" & vbCrLf & vbCrLf & "Customers to CSV"
+            Dim User As New UserActions
+            User.WhenOpen(Of SageConnections)(
+                Sub(f)
+                    f.UltraGrid1.Selected.Rows.Add(f.UltraGrid1.Rows(0))
+                    UserActions.ClickOn(f, "UltraButton2")
+                    Assert.Equal(1, f.UltraGrid1.Rows.Count)
+                    UserActions.ClickOn(f, "Button2")
+                End Sub)
+            User.WhenOpen(Of DatabaseConnections)(
+                Sub(f)
+                    f.UltraGrid1.Selected.Rows.Add(f.UltraGrid1.Rows(0))
+                    UserActions.ClickOn(f, "UltraButton2")
+                    f.UltraGrid1.Selected.Rows.Clear()
+                    f.UltraGrid1.Selected.Rows.Add(f.UltraGrid1.Rows(1))
+                    User.Answer(DialogResult.Yes)
+                    UserActions.ClickOn(f, "UltraButton2")
+                    UserActions.ClickOn(f, "Button2")
+                End Sub)
+            User.WhenOpen(Of FTPServers)(
+                Sub(f)
+                    UserActions.ClickOn(f, "UltraButton2")
+                    UserActions.ClickOn(f, "Button2")
+                End Sub)
+            User.Run(
+                Sub()
+                    UserActions.ClickTool(Main, "SageConnections")
+                    UserActions.ClickTool(Main, "DatabaseConnections")
+                    UserActions.ClickTool(Main, "FTPServers")
+                End Sub)
+
+            Assert.Equal({Used, Used, "You have selected 1 row(s) for deletion." & vbCrLf & "Choose Yes to delete the row(s) or No to exit.", Used}, User.Messages)
+            Dim Saved As New DataDataSet
+            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
+            Assert.Equal(1, Saved.SageConnections.Count)
+            Assert.Equal({"Export test"}, Saved.DatabaseConnections.Select(Function(C) C.ConnectionName))
+            Assert.Equal(1, Saved.FTPServers.Count)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
     ''' <summary>The main window with the demo data file of Work, shown.</summary>
     Friend Shared Function OpenMain(ByVal Work As String) As Form1
         GiveLicence()
