@@ -288,6 +288,59 @@ Public Class ConnectionsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Each connection type asks for its own details. Databases: Access a file (browse button;
+    ''' Mono has no OLE DB to test it with), SQL Server a server and login, MySQL also a port, ODBC
+    ''' only a DSN. FTP servers: FTP port 21 and passive mode, SFTP port 22 and a password or a key
+    ''' file (entering one clears the other).
+    ''' </summary>
+    <Fact>
+    Public Sub EachConnectionTypeAsksForItsOwnDetails()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = OpenMain(Work)
+        Try
+            Dim User As New UserActions
+            User.WhenOpen(Of DatabaseConnections)(
+                Sub(f)
+                    UserActions.ClickOn(f, "UltraButton1")
+                    Dim Shown = Function(Type As String)
+                                    f.DatabaseTypeUltraComboEditor.Value = Type
+                                    Return String.Join(" ", f.DatabaseLabel.Text, f.DatabaseUltraTextEditor.ButtonsRight("Browse").Visible, f.ServerUltraTextEditor.Enabled, f.UsernameUltraTextEditor.Enabled, f.TxtPort.Enabled)
+                                End Function
+                    Assert.Equal("Database File: True False False False", Shown("1"))
+                    Assert.Equal("Database: False True True False", Shown("2"))
+                    Assert.Equal("Database: False True True True", Shown("3"))
+                    Assert.Equal("DSN: False False False False", Shown("4"))
+                    UserActions.ClickOn(f, "Button3")
+                End Sub)
+            User.WhenOpen(Of FTPServers)(
+                Sub(f)
+                    UserActions.ClickOn(f, "UltraButton1")
+                    f.LstType.Value = "SFTP"
+                    Assert.Equal("22 False True", String.Join(" ", f.FtpPort.Value, f.ChkPassive.Enabled, f.Panel1.Visible))
+                    UserActions.TypeInto(f.PasswordUltraTextEditor, "exporter-pw")
+                    UserActions.TypeInto(f.SftpKeyFile, Path.Combine(Work, "id_rsa"))
+                    Assert.Equal("", f.PasswordUltraTextEditor.Text)
+                    UserActions.TypeInto(f.PasswordUltraTextEditor, "exporter-pw")
+                    Assert.Equal("", f.SftpKeyFile.Text)
+                    f.LstType.Value = "FTP"
+                    Assert.Equal("21 True False", String.Join(" ", f.FtpPort.Value, f.ChkPassive.Enabled, f.Panel1.Visible))
+                    UserActions.ClickOn(f, "Button3")
+                End Sub)
+            User.Run(
+                Sub()
+                    UserActions.ClickTool(Main, "DatabaseConnections")
+                    UserActions.ClickTool(Main, "FTPServers")
+                End Sub)
+            Assert.Empty(AppDataSet.DatabaseConnections)
+            Assert.Empty(AppDataSet.FTPServers)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
     ''' <summary>The main window with the demo data file of Work, shown.</summary>
     Friend Shared Function OpenMain(ByVal Work As String) As Form1
         GiveLicence()
