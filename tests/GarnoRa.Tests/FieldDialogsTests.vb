@@ -193,6 +193,67 @@ Public Class FieldDialogsTests
     End Sub
 
     ''' <summary>
+    ''' The rules of filter rows: a table without fields gets no filters; the first row is WHERE and
+    ''' the next AND; each field type has its own operators and default (none for a date and time,
+    ''' so OK refuses the row until one is chosen); "Updated Since Last Export" compares with the
+    ''' job's last export and takes no value.
+    ''' </summary>
+    <Fact>
+    Public Sub FilterRowsFollowTheirFieldsTypes()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
+            Job.LastExported = New Date(2024, 4, 1).ToString
+            Dim Invoices As DataDataSet.TableMappingRow = AppDataSet.TableMapping.AddTableMappingRow(Job, SageTableIDs.Invoices, "", 1, "", 1, False, "", "", True, "")
+            Dim User As New UserActions
+            User.WhenOpen(Of FrmDataFilters)(
+                Sub(f)
+                    UserActions.ClickCell(f.UltraGrid1, Nothing, "FieldName", True)
+                    UserActions.ChooseFromMenu("RECORD_MODIFY_DATE")
+                    Dim Modified As UltraGridRow = f.UltraGrid1.Rows(0)
+                    Assert.Equal(DBNull.Value, Modified.Cells("Operator").Value)
+                    UserActions.ClickOn(f, "UltraButton1")
+                    Assert.Equal(DialogResult.None, f.DialogResult)
+                    Assert.Equal("Required", Modified.Cells("Operator").ToolTipText)
+                    UserActions.ClickCell(f.UltraGrid1, Modified, "Operator", True)
+                    UserActions.ChooseFromMenu("Updated Since Last Export")
+                    Assert.Equal("{lastexported}", Modified.Cells("Value").Value)
+                    Assert.Equal(Activation.Disabled, Modified.Cells("Value").Activation)
+
+                    UserActions.LeaveGrid(f.UltraGrid1)
+                    UserActions.ClickCell(f.UltraGrid1, Nothing, "FieldName", True)
+                    UserActions.ChooseFromMenu("BALANCE")
+                    Dim Balance As UltraGridRow = f.UltraGrid1.Rows(1)
+                    Assert.Equal("AND", Balance.Cells("Clause").Value)
+                    Assert.Equal("{0}={1}", Balance.Cells("Operator").Value)
+                    UserActions.ClickCell(f.UltraGrid1, Balance, "Operator", True)
+                    UserActions.ChooseFromMenu("More Than")
+                    UserActions.TypeIntoCell(f.UltraGrid1, Balance, "Value", "10")
+                    Assert.Equal("SELECT ACCOUNT_REF,NAME FROM SALES_LEDGER WHERE RECORD_MODIFY_DATE>={ts '2024-04-01'} AND BALANCE>10", f.GetSQL.SelectSQL)
+                    UserActions.ClickOn(f, "UltraButton3")
+                    Assert.Equal("1 Results", f.UltraLabel1.Text)
+                    UserActions.LeaveGrid(f.UltraGrid1)
+                    UserActions.ClickOn(f, "UltraButton1")
+                End Sub)
+            User.Run(
+                Sub()
+                    Main.EditFilters(Invoices.TableMappingID)
+                    Main.EditFilters(AppDataSet.TableMapping(0).TableMappingID)
+                End Sub)
+
+            Assert.Equal({"Please select some fields before defining a filter."}, User.Messages)
+            Dim Saved As New DataDataSet
+            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
+            Assert.Equal({"WHERE RECORD_MODIFY_DATE {0}>={{ts '{1}'}} {lastexported}", "AND BALANCE {0}>{1} 10"}, Saved.DataFilters.Select(Function(F) String.Join(" ", F.Clause, F.FieldName, F._Operator, F.Value)))
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Relations, from the job wizard's button for a job of two tables: the parent and child tables
     ''' are picked from the job's tables, their key columns follow (the parent's primary key, the
     ''' same name in the child); merging tables is set; finishing the wizard saves them.
