@@ -175,7 +175,18 @@ Imports System.IO
     End Sub
 
     Public Sub OnLoadCheckForUpdates()
-
+        ' Where the preferences ask for it, the start checks the LiveUpdate server (refreshing the
+        ' updater) and, when it offers a newer build, says so in the prompt unless that is turned off.
+        If Not My.Settings.CheckForUpdatesOnStartUp Then Exit Sub
+        Dim f As New CheckForUpdates(New HostAppDetails With {.BuildNumber = My.Application.Info.Version.ToString(), .LiveUpdateKey = My.Settings.LiveUpdateKey})
+        f.CheckForLiveUpdates()
+        If f.UpdatesAvalible AndAlso Not My.Settings.SuppressLiveUpdatePrompt Then
+            Dim Prompt As New LiveUpdatePrompt
+            Prompt.ShowDialog(Me)
+            Prompt.Dispose()
+            My.Settings.Save()
+        End If
+        f.Dispose()
     End Sub
 
     Public Sub CheckForUpdates()

@@ -11,7 +11,8 @@ Imports System.Windows.Forms
 '''   --setting=Name=Value  sets the program's My.Settings value once its first window shows (Mono
 '''                     reads no user-scoped setting from the .exe.config)
 '''   --click=Name      clicks the menu item or control of that name, in the order given, as soon as
-'''                     an open window shows it (also on tool strips inside the window's panels)
+'''                     an open window that takes input (none under a modal dialog) shows it, also
+'''                     on tool strips inside the window's panels
 '''   --answer=Text     answers the message boxes that have a button of that text with it
 ''' </summary>
 Public Class ProgramRunner
@@ -46,13 +47,14 @@ Public Class ProgramRunner
                         If Settings IsNot Nothing AndAlso OpenForm.Visible Then
                             OpenForm.Invoke(New Action(
                                 Sub()
+                                    Dim ProgramSettings = CType(Program.GetTypes.First(Function(T) T.Name = "MySettings").GetProperty("Default").GetValue(Nothing), Configuration.SettingsBase)
                                     For Each Setting As String() In Settings
-                                        CType(Program.GetTypes.First(Function(T) T.Name = "MySettings").GetProperty("Default").GetValue(Nothing), Configuration.SettingsBase)(Setting(0)) = Setting(1)
+                                        ProgramSettings(Setting(0)) = Convert.ChangeType(Setting(1), ProgramSettings.Properties(Setting(0)).PropertyType)
                                     Next
                                 End Sub))
                             Settings = Nothing
                         End If
-                        If Clicks.Count > 0 AndAlso OpenForm.Visible Then
+                        If Clicks.Count > 0 AndAlso OpenForm.Visible AndAlso OpenForm.Enabled Then
                             Dim Item As Object = OpenForm.Controls.Find(Clicks.Peek, True).FirstOrDefault
                             For Each Strip As ToolStrip In Strips(OpenForm)
                                 If Item Is Nothing Then Item = FindItem(Strip.Items, Clicks.Peek)
