@@ -252,6 +252,36 @@ Public Class JobsTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The job details page's check boxes (page script calls Form1's Toggle methods): each change is
+    ''' saved; a disabled job is struck through in the tree and stays selected.
+    ''' </summary>
+    <Fact>
+    Public Sub TheDetailsPageTogglesAreSaved()
+        Using Session As New MainWindowSession
+            Dim Job As DataDataSet.JobsRow = Session.DemoJob
+            Dim Table As DataDataSet.TableMappingRow = Job.GetTableMappingRows.Single
+            Session.SelectNode("Job_" & Job.JobID)
+            Session.Run(
+                Sub()
+                    Session.Main.ToggleJobEnabled(Job.JobID, False)
+                    Session.Main.ToggleJobPreview(Job.JobID, True)
+                    Session.Main.TogglePublishNewUpdatedImagesOnly(Job.JobID, True)
+                    Session.Main.ToggleRestrictImagesWithWebPublish(Job.JobID, True)
+                    Session.Main.ToggleTableEnabled(Table.TableMappingID, False)
+                    Session.Main.ToggleExportUpdatedDataOnly(Table.TableMappingID, True)
+                End Sub)
+
+            Dim Saved As DataDataSet.JobsRow = Session.SavedData.Jobs.Single
+            Assert.Equal({False, True, True, True}, {Saved.JobEnabled, Saved.ShowExportPreview, Saved.PublishNewUpdatedImagesOnly, Saved.RestrictImagesWithWebPublishFlag})
+            Assert.Equal({False, True}, {Saved.GetTableMappingRows.Single.IsEnabled, Saved.GetTableMappingRows.Single.ExportUpdatedDataOnly})
+            Dim Node = Session.Main.TreeView1.GetNodeByKey("Job_" & Job.JobID)
+            Assert.Equal(Infragistics.Win.DefaultableBoolean.True, Node.Override.NodeAppearance.FontData.Strikeout)
+            Assert.True(Node.Selected)
+            Assert.Empty(Session.Messages)
+        End Using
+    End Sub
+
     ''' <summary>Drags the node of one key onto the node of another: the press selects it, the drop lands on the other's middle.</summary>
     Private Sub Drag(ByVal Session As MainWindowSession, ByVal FromKey As String, ByVal ToKey As String)
         Dim View As TreeView = Session.Main.TreeView1.Controls.OfType(Of TreeView).Single

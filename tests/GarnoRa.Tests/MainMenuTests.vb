@@ -44,6 +44,30 @@ Public Class MainMenuTests
     End Sub
 
     ''' <summary>
+    ''' The check for updates that a page offers (HtmlCheckForUpdates) opens Check for Updates; with
+    ''' the LiveUpdate server out of reach it says so, in a message and in the window.
+    ''' </summary>
+    <Fact>
+    Public Sub HtmlCheckForUpdatesTellsWhenTheServerIsOutOfReach()
+        Dim Url As Object = GarnoRa.My.MySettings.Default("SageExporter_LiveUpdateServer_LiveUpdate")
+        Using Session As New MainWindowSession
+            ' A port where nothing listens: nothing is fetched, so nothing is written beside the test host.
+            GarnoRa.My.MySettings.Default("SageExporter_LiveUpdateServer_LiveUpdate") = "http://127.0.0.1:1/LiveUpdate.asmx"
+            Dim Shown As String = Nothing
+            Session.WhenOpen(Of GarnoRa.CheckForUpdates)(
+                Sub(F)
+                    Shown = F.Label1.Text
+                    F.Button1.PerformClick()
+                End Sub)
+            Session.Run(AddressOf Session.Main.HtmlCheckForUpdates)
+
+            Assert.Single(Session.Messages)
+            Assert.StartsWith("Error connecting to server." & vbCrLf & vbCrLf & "ERROR:" & vbCrLf & Session.Messages(0), Shown)
+        End Using
+        GarnoRa.My.MySettings.Default("SageExporter_LiveUpdateServer_LiveUpdate") = Url
+    End Sub
+
+    ''' <summary>
     ''' Runs the copied program through ProgramRunner with the LiveUpdate stand-in on a free port
     ''' (pointed at through the program's .exe.config), offering build 99.0.0.0 of the product "SE"
     ''' and an updater; fails when the program has not ended after two minutes (a window the clicks
