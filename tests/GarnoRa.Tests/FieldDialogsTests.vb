@@ -68,6 +68,51 @@ Public Class FieldDialogsTests
     End Sub
 
     ''' <summary>
+    ''' A table without fields is offered the commonly used ones. Opened from the job details page,
+    ''' the Fields dialog can be cancelled, which undoes its changes; there OK keeps them.
+    ''' </summary>
+    <Fact>
+    Public Sub CommonFieldsAreOfferedWhenNoneAreChosen()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim Table As DataDataSet.TableMappingRow = AppDataSet.TableMapping(0)
+            For Each Field In Table.GetFieldMappingRows
+                Field.Delete()
+            Next
+            SaveData()
+            Dim Common As String() = {"ACCOUNT_REF", "ADDRESS_1", "CONTACT_NAME", "NAME"}
+            Dim Ticked = Function(f As SelectExportFields) f.UltraGrid1.Rows.Cast(Of UltraGridRow).Where(Function(R) CBool(R.Cells("Selected").Value)).Select(Function(R) CStr(R.Cells("NameOdbc").Value)).ToArray
+            Dim User As New UserActions
+            User.Answer(DialogResult.Yes)
+            User.WhenOpen(Of SelectExportFields)(
+                Sub(f)
+                    Assert.Equal(Common, Ticked(f))
+                    UserActions.ClickOn(f, "Button3")
+                End Sub)
+            User.Run(Sub() Main.EditFieldMapping(Table.TableMappingID))
+            Assert.Empty(Table.GetFieldMappingRows)
+
+            User.Answer(DialogResult.Yes)
+            User.WhenOpen(Of SelectExportFields)(
+                Sub(f)
+                    Assert.Equal(Common, Ticked(f))
+                    UserActions.ClickOn(f, "Button2")
+                End Sub)
+            User.Run(Sub() Main.EditFieldMapping(Table.TableMappingID))
+            Dim Saved As New DataDataSet
+            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
+            Assert.Equal(Common, Saved.FieldMapping.Select(Function(M) M.FieldName).OrderBy(Function(N) N))
+            Dim Offer As String = "As there are no fields selected yet would you like the most commonly used fields selected as a starting point"
+            Assert.Equal({Offer, Offer}, User.Messages)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Custom fields, from the Fields dialog that the job details page's field link opens: a fixed
     ''' value typed in, an expression picked from the list (typed as text); OK saves them.
     ''' </summary>

@@ -37,6 +37,8 @@ Public Class UserActions
         Dim Timer As New Timer With {.Interval = 50}
         AddHandler Timer.Tick,
             Sub()
+                ' A window waits while a message box is open (one its Load shows, say).
+                Dim Boxes As Boolean = Application.OpenForms.Cast(Of Form).Any(Function(F) F.GetType.Name = "MessageBoxForm" AndAlso F.Visible)
                 For Each F As Form In Application.OpenForms.Cast(Of Form).ToArray
                     If Before.Contains(F) Then Continue For
                     If Date.Now > Deadline Then F.Close()
@@ -47,7 +49,7 @@ Public Class UserActions
                         Dim Result As DialogResult = If(Answers.Count > 0, Answers.Dequeue, DialogResult.None)
                         Dim Button As Button = F.Controls.OfType(Of Button).FirstOrDefault(Function(B) Result <> DialogResult.None AndAlso (B.DialogResult = Result OrElse String.Equals(B.Text.Replace("&", ""), Result.ToString, StringComparison.OrdinalIgnoreCase)))
                         F.BeginInvoke(New Action(Sub() If Button IsNot Nothing Then Button.PerformClick() Else F.Close()))
-                    ElseIf Steps.Count > 0 AndAlso Steps.Peek.Key Is F.GetType Then
+                    ElseIf Not Boxes AndAlso Steps.Count > 0 AndAlso Steps.Peek.Key Is F.GetType Then
                         Handled.Add(F)
                         Dim StepToDo As Action(Of Form) = Steps.Dequeue.Value
                         F.BeginInvoke(New Action(
