@@ -498,6 +498,61 @@ Public Class FieldDialogsTests
     End Sub
 
     ''' <summary>
+    ''' The options follow the job: an FTP job's file is named by its format, so its name field is
+    ''' off; relations need two tables; Sage data older than version 15 cannot export updated
+    ''' records only, so a database job's table has that option off.
+    ''' </summary>
+    <Fact>
+    Public Sub OptionsFollowTheJobsTargetAndSageVersion()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
+            Job.ExportTo = ExportTo.FTP
+            Main.TreeView1.GetNodeByKey("Job_" & Job.JobID).Selected = True
+            Dim User As New UserActions
+            User.WhenOpen(Of JobWizard)(
+                Sub(f)
+                    UserActions.ClickOn(f, "BtnNext")
+                    Dim Tables As UltraGrid = UserActions.Find(Of UltraGrid)(f, "GridSelectedSageFields")
+                    UserActions.ClickCell(Tables, Tables.Rows(0), "Options", True)
+                    UserActions.ClickOn(f, "Button1")
+                    UserActions.ClickOn(f, "BtnCancel")
+                End Sub)
+            User.WhenOpen(Of ExportOptions)(
+                Sub(f)
+                    Assert.Equal(".", f.LblFileExtension.Text)
+                    Assert.False(f.FileNameExpressionUltraTextEditor.Enabled)
+                    UserActions.ClickOn(f, "Button3")
+                End Sub)
+            User.Run(Sub() UserActions.ClickTool(Main, "EditJob"))
+            Assert.Equal({"Cannot set relationships when there are less that two enabled tables"}, User.Messages)
+
+            Dim Table As DataDataSet.TableMappingRow = UseDatabaseTable(60)
+            Table.ExportUpdatedDataOnly = True
+            AppDataSet.SageConnections(0).SageVersion = 14
+            User.WhenOpen(Of JobWizard)(
+                Sub(f)
+                    UserActions.ClickOn(f, "BtnNext")
+                    Dim Tables As UltraGrid = UserActions.Find(Of UltraGrid)(f, "GridDbFieldMap")
+                    UserActions.ClickCell(Tables, Tables.Rows(0), "Options", True)
+                    UserActions.ClickOn(f, "BtnCancel")
+                End Sub)
+            User.WhenOpen(Of DatabaseExportOptions)(
+                Sub(f)
+                    Assert.False(f.UltraCheckEditor1.Enabled Or f.UltraCheckEditor1.Checked)
+                    Assert.False(Table.ExportUpdatedDataOnly)
+                    UserActions.ClickOn(f, "Button2")
+                End Sub)
+            User.Run(Sub() UserActions.ClickTool(Main, "EditJob"))
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The last export time, from the job details page's link: the date editor starts at the job's
     ''' time; OK keeps the new time, saves it and shows it on the page.
     ''' </summary>
