@@ -58,4 +58,49 @@ Public Class ErrorLogTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Dismissing the selected errors asks first (No keeps them); Cancel keeps every error in the
+    ''' log, dismissed or not, and the job's error count as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub DismissAsksFirstAndCancelKeepsTheLog()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
+            Dim Log As New ExportErrors
+            Log.ErrorLogs.AddErrorLogsRow("Write failed", "The disk is full.", "", False, "")
+            Log.ErrorLogs.AddErrorLogsRow("Write failed again", "The disk is still full.", "", False, "")
+            SaveErrorLog(Job.JobID, Log)
+            Job.LastRunErrorCount = 2
+            Main.TreeView1.GetNodeByKey("Job_" & Job.JobID).Selected = True
+
+            Dim User As New UserActions
+            User.WhenOpen(Of ErrorLogViewer)(
+                Sub(f)
+                    Assert.False(f.btnDismiss.Enabled)
+                    f.UltraGrid1.Selected.Rows.Add(f.UltraGrid1.Rows(0))
+                    f.UltraGrid1.Selected.Rows.Add(f.UltraGrid1.Rows(1))
+                    Assert.True(f.btnDismiss.Enabled)
+                    User.Answer(DialogResult.No)
+                    UserActions.ClickOn(f, "btnDismiss")
+                    Assert.Equal(2, f.UltraGrid1.Rows.Count)
+                    User.Answer(DialogResult.Yes)
+                    UserActions.ClickOn(f, "btnDismiss")
+                    Assert.Equal(0, f.UltraGrid1.Rows.Count)
+                    UserActions.ClickOn(f, "UltraButton2")
+                End Sub)
+            User.Run(Sub() Main.ViewErrorLog(Job.JobID))
+
+            Dim Question As String = "Are you sure you want to dismiss the selected errors?"
+            Assert.Equal({Question, Question}, User.Messages)
+            Assert.Equal(2, LoadErrorLog(Job.JobID).ErrorLogs.Count)
+            Assert.Equal(2, Job.LastRunErrorCount)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
 End Class
