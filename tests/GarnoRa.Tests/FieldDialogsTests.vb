@@ -68,6 +68,39 @@ Public Class FieldDialogsTests
     End Sub
 
     ''' <summary>
+    ''' Filter By Selection, on a previewed record's cell (right click): adds the filter "that
+    ''' field equals this value", and the preview then finds only that record.
+    ''' </summary>
+    <Fact>
+    Public Sub APreviewedValueBecomesAFilter()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim User As New UserActions
+            User.WhenOpen(Of FrmDataFilters)(
+                Sub(f)
+                    UserActions.ClickOn(f, "UltraButton3")
+                    Assert.Equal("4 Results", f.UltraLabel1.Text)
+                    Dim Kendal As UltraGridRow = f.UltraGrid2.Rows.Cast(Of UltraGridRow).Single(Function(R) CStr(R.Cells("ACCOUNT_REF").Value) = "KEN001")
+                    UserActions.RightClickCell(f.UltraGrid2, Kendal, "NAME")
+                    UserActions.ChooseFromMenu("Filter By Selection")
+                    Dim Filter As UltraGridRow = f.UltraGrid1.Rows.Cast(Of UltraGridRow).Single
+                    Assert.Equal({"WHERE", "NAME", "{0}='{1}'", "Kendal Print Works"}, {"Clause", "FieldName", "Operator", "Value"}.Select(Function(K) Filter.Cells(K).Value))
+                    UserActions.ClickOn(f, "UltraButton3")
+                    Assert.Equal("1 Results", f.UltraLabel1.Text)
+                    UserActions.ClickOn(f, "UltraButton2")
+                End Sub)
+            User.Run(Sub() Main.EditFilters(AppDataSet.TableMapping(0).TableMappingID))
+            Assert.Empty(AppDataSet.DataFilters)
+            Assert.Empty(User.Messages)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A table without fields is offered the commonly used ones. Opened from the job details page,
     ''' the Fields dialog can be cancelled, which undoes its changes; there OK keeps them.
     ''' </summary>

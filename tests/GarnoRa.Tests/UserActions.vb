@@ -198,6 +198,16 @@ Public Class UserActions
         ClickView(Grid, If(Row Is Nothing, Shown.FindIndex(Function(R) R.Index = -1), Shown.IndexOf(Row)), Key, If(AtButton, 1, 0))
     End Sub
 
+    ''' <summary>Clicks with the right mouse button in the middle of a grid's cell: its context menu opens there.</summary>
+    Public Shared Sub RightClickCell(ByVal Grid As UltraGrid, ByVal Row As UltraGridRow, ByVal Key As String)
+        Settle()
+        Dim Shown = CType(GetType(UltraGrid).GetField("DisplayRows", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Grid), List(Of UltraGridRow))
+        Dim At As Point = ClickView(Grid, Shown.IndexOf(Row), Key, 0, MouseButtons.Right)
+        Dim View As DataGridView = Grid.Controls.OfType(Of DataGridView).First
+        View.ContextMenuStrip.Show(View, At)
+        Settle()
+    End Sub
+
     ''' <summary>Clicks the check box on the left of a grid column's header.</summary>
     Public Shared Sub ClickHeader(ByVal Grid As UltraGrid, ByVal Key As String)
         Settle()
@@ -231,17 +241,18 @@ Public Class UserActions
     End Sub
 
     ''' <summary>A left click on the grid's view in a cell (row -1: a header): Where -1 its left, 0 its middle, 1 its right edge.</summary>
-    Private Shared Sub ClickView(ByVal Grid As UltraGrid, ByVal RowIndex As Integer, ByVal Key As String, ByVal Where As Integer)
+    Private Shared Function ClickView(ByVal Grid As UltraGrid, ByVal RowIndex As Integer, ByVal Key As String, ByVal Where As Integer, Optional ByVal Button As MouseButtons = MouseButtons.Left) As Point
         Dim View As DataGridView = Grid.Controls.OfType(Of DataGridView).First
         Dim Bounds As Rectangle = View.GetCellDisplayRectangle(View.Columns(Key).Index, RowIndex, False)
         Assert.True(Bounds.Width > 0, "The cell is not shown.")
         Dim X As Integer = If(Where < 0, Bounds.Left + 6, If(Where > 0, Bounds.Right - 4, Bounds.Left + Bounds.Width \ 2))
-        Dim Press As New MouseEventArgs(MouseButtons.Left, 1, X, Bounds.Top + Bounds.Height \ 2, 0)
+        Dim Press As New MouseEventArgs(Button, 1, X, Bounds.Top + Bounds.Height \ 2, 0)
         For Each Name As String In {"OnMouseDown", "OnMouseUp", "OnClick", "OnMouseClick"}
             Dim Method As MethodInfo = GetType(DataGridView).GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {If(Name = "OnClick", GetType(EventArgs), GetType(MouseEventArgs))}, Nothing)
             Method.Invoke(View, {Press})
         Next
         Settle()
-    End Sub
+        Return Press.Location
+    End Function
 
 End Class
