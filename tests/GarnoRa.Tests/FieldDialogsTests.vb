@@ -101,6 +101,42 @@ Public Class FieldDialogsTests
     End Sub
 
     ''' <summary>
+    ''' Custom fields in the filter preview: a fixed value (a text date shown in its chosen format),
+    ''' today's date in its format, the job's last export, and an expression computed from the
+    ''' record's fields.
+    ''' </summary>
+    <Fact>
+    Public Sub CustomFieldsAreFilledInThePreview()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim Table As DataDataSet.TableMappingRow = AppDataSet.TableMapping(0)
+            AppDataSet.Jobs(0).LastExported = New Date(2024, 4, 1).ToString
+            AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Opened", "2024-03-01", "String", "DateTime:D", False)
+            AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Exported", "{CurrentDate}", "String", "DateTime:d", True)
+            AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Since", "{LastExported}", "String", "None", True)
+            AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Label", "ACCOUNT_REF + ' - ' + NAME", "String", "None", True)
+            Dim User As New UserActions
+            User.WhenOpen(Of FrmDataFilters)(
+                Sub(f)
+                    UserActions.ClickOn(f, "UltraButton3")
+                    Dim Kendal As DataRow = CType(f.UltraGrid2.DataSource, DataTable).Select("ACCOUNT_REF='KEN001'").Single
+                    Assert.Equal(New Date(2024, 3, 1).ToString("D"), Kendal("Opened"))
+                    Assert.Equal(Date.Today.ToString("d"), Kendal("Exported"))
+                    Assert.Equal("2024-04-01", Kendal("Since"))
+                    Assert.Equal("KEN001 - Kendal Print Works", Kendal("Label"))
+                    UserActions.ClickOn(f, "UltraButton2")
+                End Sub)
+            User.Run(Sub() Main.EditFilters(Table.TableMappingID))
+            Assert.Empty(User.Messages)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A table without fields is offered the commonly used ones. Opened from the job details page,
     ''' the Fields dialog can be cancelled, which undoes its changes; there OK keeps them.
     ''' </summary>
