@@ -223,6 +223,46 @@ Public Class FieldDialogsTests
     End Sub
 
     ''' <summary>
+    ''' Only a text custom field takes a format (another type's is reset to None and locked); the
+    ''' Delete button removes a custom field.
+    ''' </summary>
+    <Fact>
+    Public Sub OnlyTextCustomFieldsAreFormattedAndDeleteRemovesOne()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim Table As DataDataSet.TableMappingRow = AppDataSet.TableMapping(0)
+            AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Count", "1", "Int32", "Double:c", False)
+            AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Opened", "2024-03-01", "String", "DateTime:D", False)
+            Dim User As New UserActions
+            User.WhenOpen(Of SelectExportFields)(
+                Sub(f)
+                    UserActions.ClickOn(f, "UltraButton1")
+                    UserActions.ClickOn(f, "Button2")
+                End Sub)
+            User.WhenOpen(Of CustomFields)(
+                Sub(f)
+                    Dim Count As UltraGridRow = f.UltraGrid1.Rows(0)
+                    Assert.Equal({"None", "Disabled"}, {CStr(Count.Cells("DataFormat").Value), Count.Cells("DataFormat").Activation.ToString})
+                    Dim Opened As UltraGridRow = f.UltraGrid1.Rows(1)
+                    Assert.Equal({"DateTime:D", "AllowEdit"}, {CStr(Opened.Cells("DataFormat").Value), Opened.Cells("DataFormat").Activation.ToString})
+                    UserActions.ClickCell(f.UltraGrid1, Opened, "Delete", True)
+                    UserActions.ClickOn(f, "Button2")
+                End Sub)
+            User.Run(Sub() Main.EditFieldMapping(Table.TableMappingID))
+
+            Dim Saved As New DataDataSet
+            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
+            Assert.Equal({"Count Int32 None"}, Saved.CustomFields.Select(Function(C) String.Join(" ", C.FieldName, C.DataType, C.DataFormat)))
+            Assert.Empty(User.Messages)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Column order, from the Fields dialog: the mapped fields and custom fields are listed, the
     ''' slider moves the chosen one (to the top here); OK keeps the order on the job's table.
     ''' </summary>
