@@ -68,120 +68,6 @@ Public Class FieldDialogsTests
     End Sub
 
     ''' <summary>
-    ''' Filter By Selection, on a previewed record's cell (right click): adds the filter "that
-    ''' field equals this value", and the preview then finds only that record.
-    ''' </summary>
-    <Fact>
-    Public Sub APreviewedValueBecomesAFilter()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
-            Dim User As New UserActions
-            User.WhenOpen(Of FrmDataFilters)(
-                Sub(f)
-                    UserActions.ClickOn(f, "UltraButton3")
-                    Assert.Equal("4 Results", f.UltraLabel1.Text)
-                    Dim Kendal As UltraGridRow = f.UltraGrid2.Rows.Cast(Of UltraGridRow).Single(Function(R) CStr(R.Cells("ACCOUNT_REF").Value) = "KEN001")
-                    UserActions.RightClickCell(f.UltraGrid2, Kendal, "NAME")
-                    UserActions.ChooseFromMenu("Filter By Selection")
-                    Dim Filter As UltraGridRow = f.UltraGrid1.Rows.Cast(Of UltraGridRow).Single
-                    Assert.Equal({"WHERE", "NAME", "{0}='{1}'", "Kendal Print Works"}, {"Clause", "FieldName", "Operator", "Value"}.Select(Function(K) Filter.Cells(K).Value))
-                    UserActions.ClickOn(f, "UltraButton3")
-                    Assert.Equal("1 Results", f.UltraLabel1.Text)
-                    UserActions.ClickOn(f, "UltraButton2")
-                End Sub)
-            User.Run(Sub() Main.EditFilters(AppDataSet.TableMapping(0).TableMappingID))
-            Assert.Empty(AppDataSet.DataFilters)
-            Assert.Empty(User.Messages)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' Custom fields in the filter preview: a fixed value (a text date shown in its chosen format),
-    ''' today's date in its format, the job's last export, and an expression computed from the
-    ''' record's fields.
-    ''' </summary>
-    <Fact>
-    Public Sub CustomFieldsAreFilledInThePreview()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
-            Dim Table As DataDataSet.TableMappingRow = AppDataSet.TableMapping(0)
-            AppDataSet.Jobs(0).LastExported = New Date(2024, 4, 1).ToString
-            AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Opened", "2024-03-01", "String", "DateTime:D", False)
-            AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Exported", "{CurrentDate}", "String", "DateTime:d", True)
-            AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Since", "{LastExported}", "String", "None", True)
-            AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Label", "ACCOUNT_REF + ' - ' + NAME", "String", "None", True)
-            Dim User As New UserActions
-            User.WhenOpen(Of FrmDataFilters)(
-                Sub(f)
-                    UserActions.ClickOn(f, "UltraButton3")
-                    Dim Kendal As DataRow = CType(f.UltraGrid2.DataSource, DataTable).Select("ACCOUNT_REF='KEN001'").Single
-                    Assert.Equal(New Date(2024, 3, 1).ToString("D"), Kendal("Opened"))
-                    Assert.Equal(Date.Today.ToString("d"), Kendal("Exported"))
-                    Assert.Equal("2024-04-01", Kendal("Since"))
-                    Assert.Equal("KEN001 - Kendal Print Works", Kendal("Label"))
-                    UserActions.ClickOn(f, "UltraButton2")
-                End Sub)
-            User.Run(Sub() Main.EditFilters(Table.TableMappingID))
-            Assert.Empty(User.Messages)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' A table without fields is offered the commonly used ones. Opened from the job details page,
-    ''' the Fields dialog can be cancelled, which undoes its changes; there OK keeps them.
-    ''' </summary>
-    <Fact>
-    Public Sub CommonFieldsAreOfferedWhenNoneAreChosen()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
-            Dim Table As DataDataSet.TableMappingRow = AppDataSet.TableMapping(0)
-            For Each Field In Table.GetFieldMappingRows
-                Field.Delete()
-            Next
-            SaveData()
-            Dim Common As String() = {"ACCOUNT_REF", "ADDRESS_1", "CONTACT_NAME", "NAME"}
-            Dim Ticked = Function(f As SelectExportFields) f.UltraGrid1.Rows.Cast(Of UltraGridRow).Where(Function(R) CBool(R.Cells("Selected").Value)).Select(Function(R) CStr(R.Cells("NameOdbc").Value)).ToArray
-            Dim User As New UserActions
-            User.Answer(DialogResult.Yes)
-            User.WhenOpen(Of SelectExportFields)(
-                Sub(f)
-                    Assert.Equal(Common, Ticked(f))
-                    UserActions.ClickOn(f, "Button3")
-                End Sub)
-            User.Run(Sub() Main.EditFieldMapping(Table.TableMappingID))
-            Assert.Empty(Table.GetFieldMappingRows)
-
-            User.Answer(DialogResult.Yes)
-            User.WhenOpen(Of SelectExportFields)(
-                Sub(f)
-                    Assert.Equal(Common, Ticked(f))
-                    UserActions.ClickOn(f, "Button2")
-                End Sub)
-            User.Run(Sub() Main.EditFieldMapping(Table.TableMappingID))
-            Dim Saved As New DataDataSet
-            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
-            Assert.Equal(Common, Saved.FieldMapping.Select(Function(M) M.FieldName).OrderBy(Function(N) N))
-            Dim Offer As String = "As there are no fields selected yet would you like the most commonly used fields selected as a starting point"
-            Assert.Equal({Offer, Offer}, User.Messages)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
-    End Sub
-
-    ''' <summary>
     ''' Custom fields, from the Fields dialog that the job details page's field link opens: a fixed
     ''' value typed in, an expression picked from the list (typed as text); OK saves them.
     ''' </summary>
@@ -214,46 +100,6 @@ Public Class FieldDialogsTests
             Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
             Dim Fields = Saved.CustomFields.Where(Function(C) C.TableMappingID = TableMappingID).Select(Function(C) String.Join("|", C.FieldName, C.Value, C.DataType, C.IsExpression))
             Assert.Equal({"Source|Sage|String|False", "Exported|{CurrentDate}|String|True"}, Fields)
-            Assert.Empty(User.Messages)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' Only a text custom field takes a format (another type's is reset to None and locked); the
-    ''' Delete button removes a custom field.
-    ''' </summary>
-    <Fact>
-    Public Sub OnlyTextCustomFieldsAreFormattedAndDeleteRemovesOne()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
-            Dim Table As DataDataSet.TableMappingRow = AppDataSet.TableMapping(0)
-            AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Count", "1", "Int32", "Double:c", False)
-            AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Opened", "2024-03-01", "String", "DateTime:D", False)
-            Dim User As New UserActions
-            User.WhenOpen(Of SelectExportFields)(
-                Sub(f)
-                    UserActions.ClickOn(f, "UltraButton1")
-                    UserActions.ClickOn(f, "Button2")
-                End Sub)
-            User.WhenOpen(Of CustomFields)(
-                Sub(f)
-                    Dim Count As UltraGridRow = f.UltraGrid1.Rows(0)
-                    Assert.Equal({"None", "Disabled"}, {CStr(Count.Cells("DataFormat").Value), Count.Cells("DataFormat").Activation.ToString})
-                    Dim Opened As UltraGridRow = f.UltraGrid1.Rows(1)
-                    Assert.Equal({"DateTime:D", "AllowEdit"}, {CStr(Opened.Cells("DataFormat").Value), Opened.Cells("DataFormat").Activation.ToString})
-                    UserActions.ClickCell(f.UltraGrid1, Opened, "Delete", True)
-                    UserActions.ClickOn(f, "Button2")
-                End Sub)
-            User.Run(Sub() Main.EditFieldMapping(Table.TableMappingID))
-
-            Dim Saved As New DataDataSet
-            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
-            Assert.Equal({"Count Int32 None"}, Saved.CustomFields.Select(Function(C) String.Join(" ", C.FieldName, C.DataType, C.DataFormat)))
             Assert.Empty(User.Messages)
         Finally
             Main.Close()
@@ -339,67 +185,6 @@ Public Class FieldDialogsTests
             Assert.Equal({"WHERE", "ACCOUNT_REF", "{0} LIKE '{1}%'", "K"}, {Filter.Clause, Filter.FieldName, Filter._Operator, Filter.Value})
             Assert.Equal(TableMappingID, Filter.TableMappingID)
             Assert.Empty(User.Messages)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' The rules of filter rows: a table without fields gets no filters; the first row is WHERE and
-    ''' the next AND; each field type has its own operators and default (none for a date and time,
-    ''' so OK refuses the row until one is chosen); "Updated Since Last Export" compares with the
-    ''' job's last export and takes no value.
-    ''' </summary>
-    <Fact>
-    Public Sub FilterRowsFollowTheirFieldsTypes()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
-            Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
-            Job.LastExported = New Date(2024, 4, 1).ToString
-            Dim Invoices As DataDataSet.TableMappingRow = AppDataSet.TableMapping.AddTableMappingRow(Job, SageTableIDs.Invoices, "", 1, "", 1, False, "", "", True, "")
-            Dim User As New UserActions
-            User.WhenOpen(Of FrmDataFilters)(
-                Sub(f)
-                    UserActions.ClickCell(f.UltraGrid1, Nothing, "FieldName", True)
-                    UserActions.ChooseFromMenu("RECORD_MODIFY_DATE")
-                    Dim Modified As UltraGridRow = f.UltraGrid1.Rows(0)
-                    Assert.Equal(DBNull.Value, Modified.Cells("Operator").Value)
-                    UserActions.ClickOn(f, "UltraButton1")
-                    Assert.Equal(DialogResult.None, f.DialogResult)
-                    Assert.Equal("Required", Modified.Cells("Operator").ToolTipText)
-                    UserActions.ClickCell(f.UltraGrid1, Modified, "Operator", True)
-                    UserActions.ChooseFromMenu("Updated Since Last Export")
-                    Assert.Equal("{lastexported}", Modified.Cells("Value").Value)
-                    Assert.Equal(Activation.Disabled, Modified.Cells("Value").Activation)
-
-                    UserActions.LeaveGrid(f.UltraGrid1)
-                    UserActions.ClickCell(f.UltraGrid1, Nothing, "FieldName", True)
-                    UserActions.ChooseFromMenu("BALANCE")
-                    Dim Balance As UltraGridRow = f.UltraGrid1.Rows(1)
-                    Assert.Equal("AND", Balance.Cells("Clause").Value)
-                    Assert.Equal("{0}={1}", Balance.Cells("Operator").Value)
-                    UserActions.ClickCell(f.UltraGrid1, Balance, "Operator", True)
-                    UserActions.ChooseFromMenu("More Than")
-                    UserActions.TypeIntoCell(f.UltraGrid1, Balance, "Value", "10")
-                    Assert.Equal("SELECT ACCOUNT_REF,NAME FROM SALES_LEDGER WHERE RECORD_MODIFY_DATE>={ts '2024-04-01'} AND BALANCE>10", f.GetSQL.SelectSQL)
-                    UserActions.ClickOn(f, "UltraButton3")
-                    Assert.Equal("1 Results", f.UltraLabel1.Text)
-                    UserActions.LeaveGrid(f.UltraGrid1)
-                    UserActions.ClickOn(f, "UltraButton1")
-                End Sub)
-            User.Run(
-                Sub()
-                    Main.EditFilters(Invoices.TableMappingID)
-                    Main.EditFilters(AppDataSet.TableMapping(0).TableMappingID)
-                End Sub)
-
-            Assert.Equal({"Please select some fields before defining a filter."}, User.Messages)
-            Dim Saved As New DataDataSet
-            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
-            Assert.Equal({"WHERE RECORD_MODIFY_DATE {0}>={{ts '{1}'}} {lastexported}", "AND BALANCE {0}>{1} 10"}, Saved.DataFilters.Select(Function(F) String.Join(" ", F.Clause, F.FieldName, F._Operator, F.Value)))
         Finally
             Main.Close()
             Main.Dispose()
@@ -607,6 +392,255 @@ Public Class FieldDialogsTests
     End Sub
 
     ''' <summary>
+    ''' The last export time, from the job details page's link: the date editor starts at the job's
+    ''' time; OK keeps the new time, saves it and shows it on the page.
+    ''' </summary>
+    <Fact>
+    Public Sub LastExportedTimeIsEditedFromTheDetailsPage()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
+            Job.LastExported = New Date(2024, 1, 31, 17, 0, 0).ToString
+            Main.TreeView1.GetNodeByKey("Job_" & Job.JobID).Selected = True
+            Dim Edited As New Date(2024, 3, 1, 9, 30, 0)
+            Dim User As New UserActions
+            User.WhenOpen(Of DateTimeEdit)(
+                Sub(f)
+                    Assert.Equal("Edit: Last Exported", f.Text)
+                    Assert.Equal(New Date(2024, 1, 31, 17, 0, 0), f.UltraDateTimeEditor1.DateTime)
+                    f.UltraDateTimeEditor1.DateTime = Edited
+                    UserActions.ClickOn(f, "UltraButton1")
+                End Sub)
+            User.Run(Sub() Main.EditLastExportedTime(Job.JobID))
+
+            Dim Saved As New DataDataSet
+            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
+            Assert.Equal(Edited, Date.Parse(Saved.Jobs(0).LastExported))
+            Assert.Contains(Edited.ToString, Main.WebBrowser2.DocumentText)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A table without fields is offered the commonly used ones. Opened from the job details page,
+    ''' the Fields dialog can be cancelled, which undoes its changes; there OK keeps them.
+    ''' </summary>
+    <Fact>
+    Public Sub CommonFieldsAreOfferedWhenNoneAreChosen()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim Table As DataDataSet.TableMappingRow = AppDataSet.TableMapping(0)
+            For Each Field In Table.GetFieldMappingRows
+                Field.Delete()
+            Next
+            SaveData()
+            Dim Common As String() = {"ACCOUNT_REF", "ADDRESS_1", "CONTACT_NAME", "NAME"}
+            Dim Ticked = Function(f As SelectExportFields) f.UltraGrid1.Rows.Cast(Of UltraGridRow).Where(Function(R) CBool(R.Cells("Selected").Value)).Select(Function(R) CStr(R.Cells("NameOdbc").Value)).ToArray
+            Dim User As New UserActions
+            User.Answer(DialogResult.Yes)
+            User.WhenOpen(Of SelectExportFields)(
+                Sub(f)
+                    Assert.Equal(Common, Ticked(f))
+                    UserActions.ClickOn(f, "Button3")
+                End Sub)
+            User.Run(Sub() Main.EditFieldMapping(Table.TableMappingID))
+            Assert.Empty(Table.GetFieldMappingRows)
+
+            User.Answer(DialogResult.Yes)
+            User.WhenOpen(Of SelectExportFields)(
+                Sub(f)
+                    Assert.Equal(Common, Ticked(f))
+                    UserActions.ClickOn(f, "Button2")
+                End Sub)
+            User.Run(Sub() Main.EditFieldMapping(Table.TableMappingID))
+            Dim Saved As New DataDataSet
+            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
+            Assert.Equal(Common, Saved.FieldMapping.Select(Function(M) M.FieldName).OrderBy(Function(N) N))
+            Dim Offer As String = "As there are no fields selected yet would you like the most commonly used fields selected as a starting point"
+            Assert.Equal({Offer, Offer}, User.Messages)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Only a text custom field takes a format (another type's is reset to None and locked); the
+    ''' Delete button removes a custom field.
+    ''' </summary>
+    <Fact>
+    Public Sub OnlyTextCustomFieldsAreFormattedAndDeleteRemovesOne()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim Table As DataDataSet.TableMappingRow = AppDataSet.TableMapping(0)
+            AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Count", "1", "Int32", "Double:c", False)
+            AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Opened", "2024-03-01", "String", "DateTime:D", False)
+            Dim User As New UserActions
+            User.WhenOpen(Of SelectExportFields)(
+                Sub(f)
+                    UserActions.ClickOn(f, "UltraButton1")
+                    UserActions.ClickOn(f, "Button2")
+                End Sub)
+            User.WhenOpen(Of CustomFields)(
+                Sub(f)
+                    Dim Count As UltraGridRow = f.UltraGrid1.Rows(0)
+                    Assert.Equal({"None", "Disabled"}, {CStr(Count.Cells("DataFormat").Value), Count.Cells("DataFormat").Activation.ToString})
+                    Dim Opened As UltraGridRow = f.UltraGrid1.Rows(1)
+                    Assert.Equal({"DateTime:D", "AllowEdit"}, {CStr(Opened.Cells("DataFormat").Value), Opened.Cells("DataFormat").Activation.ToString})
+                    UserActions.ClickCell(f.UltraGrid1, Opened, "Delete", True)
+                    UserActions.ClickOn(f, "Button2")
+                End Sub)
+            User.Run(Sub() Main.EditFieldMapping(Table.TableMappingID))
+
+            Dim Saved As New DataDataSet
+            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
+            Assert.Equal({"Count Int32 None"}, Saved.CustomFields.Select(Function(C) String.Join(" ", C.FieldName, C.DataType, C.DataFormat)))
+            Assert.Empty(User.Messages)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Custom fields in the filter preview: a fixed value (a text date shown in its chosen format),
+    ''' today's date in its format, the job's last export, and an expression computed from the
+    ''' record's fields.
+    ''' </summary>
+    <Fact>
+    Public Sub CustomFieldsAreFilledInThePreview()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim Table As DataDataSet.TableMappingRow = AppDataSet.TableMapping(0)
+            AppDataSet.Jobs(0).LastExported = New Date(2024, 4, 1).ToString
+            AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Opened", "2024-03-01", "String", "DateTime:D", False)
+            AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Exported", "{CurrentDate}", "String", "DateTime:d", True)
+            AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Since", "{LastExported}", "String", "None", True)
+            AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Label", "ACCOUNT_REF + ' - ' + NAME", "String", "None", True)
+            Dim User As New UserActions
+            User.WhenOpen(Of FrmDataFilters)(
+                Sub(f)
+                    UserActions.ClickOn(f, "UltraButton3")
+                    Dim Kendal As DataRow = CType(f.UltraGrid2.DataSource, DataTable).Select("ACCOUNT_REF='KEN001'").Single
+                    Assert.Equal(New Date(2024, 3, 1).ToString("D"), Kendal("Opened"))
+                    Assert.Equal(Date.Today.ToString("d"), Kendal("Exported"))
+                    Assert.Equal("2024-04-01", Kendal("Since"))
+                    Assert.Equal("KEN001 - Kendal Print Works", Kendal("Label"))
+                    UserActions.ClickOn(f, "UltraButton2")
+                End Sub)
+            User.Run(Sub() Main.EditFilters(Table.TableMappingID))
+            Assert.Empty(User.Messages)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The rules of filter rows: a table without fields gets no filters; the first row is WHERE and
+    ''' the next AND; each field type has its own operators and default (none for a date and time,
+    ''' so OK refuses the row until one is chosen); "Updated Since Last Export" compares with the
+    ''' job's last export and takes no value.
+    ''' </summary>
+    <Fact>
+    Public Sub FilterRowsFollowTheirFieldsTypes()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
+            Job.LastExported = New Date(2024, 4, 1).ToString
+            Dim Invoices As DataDataSet.TableMappingRow = AppDataSet.TableMapping.AddTableMappingRow(Job, SageTableIDs.Invoices, "", 1, "", 1, False, "", "", True, "")
+            Dim User As New UserActions
+            User.WhenOpen(Of FrmDataFilters)(
+                Sub(f)
+                    UserActions.ClickCell(f.UltraGrid1, Nothing, "FieldName", True)
+                    UserActions.ChooseFromMenu("RECORD_MODIFY_DATE")
+                    Dim Modified As UltraGridRow = f.UltraGrid1.Rows(0)
+                    Assert.Equal(DBNull.Value, Modified.Cells("Operator").Value)
+                    UserActions.ClickOn(f, "UltraButton1")
+                    Assert.Equal(DialogResult.None, f.DialogResult)
+                    Assert.Equal("Required", Modified.Cells("Operator").ToolTipText)
+                    UserActions.ClickCell(f.UltraGrid1, Modified, "Operator", True)
+                    UserActions.ChooseFromMenu("Updated Since Last Export")
+                    Assert.Equal("{lastexported}", Modified.Cells("Value").Value)
+                    Assert.Equal(Activation.Disabled, Modified.Cells("Value").Activation)
+
+                    UserActions.LeaveGrid(f.UltraGrid1)
+                    UserActions.ClickCell(f.UltraGrid1, Nothing, "FieldName", True)
+                    UserActions.ChooseFromMenu("BALANCE")
+                    Dim Balance As UltraGridRow = f.UltraGrid1.Rows(1)
+                    Assert.Equal("AND", Balance.Cells("Clause").Value)
+                    Assert.Equal("{0}={1}", Balance.Cells("Operator").Value)
+                    UserActions.ClickCell(f.UltraGrid1, Balance, "Operator", True)
+                    UserActions.ChooseFromMenu("More Than")
+                    UserActions.TypeIntoCell(f.UltraGrid1, Balance, "Value", "10")
+                    Assert.Equal("SELECT ACCOUNT_REF,NAME FROM SALES_LEDGER WHERE RECORD_MODIFY_DATE>={ts '2024-04-01'} AND BALANCE>10", f.GetSQL.SelectSQL)
+                    UserActions.ClickOn(f, "UltraButton3")
+                    Assert.Equal("1 Results", f.UltraLabel1.Text)
+                    UserActions.LeaveGrid(f.UltraGrid1)
+                    UserActions.ClickOn(f, "UltraButton1")
+                End Sub)
+            User.Run(
+                Sub()
+                    Main.EditFilters(Invoices.TableMappingID)
+                    Main.EditFilters(AppDataSet.TableMapping(0).TableMappingID)
+                End Sub)
+
+            Assert.Equal({"Please select some fields before defining a filter."}, User.Messages)
+            Dim Saved As New DataDataSet
+            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
+            Assert.Equal({"WHERE RECORD_MODIFY_DATE {0}>={{ts '{1}'}} {lastexported}", "AND BALANCE {0}>{1} 10"}, Saved.DataFilters.Select(Function(F) String.Join(" ", F.Clause, F.FieldName, F._Operator, F.Value)))
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Filter By Selection, on a previewed record's cell (right click): adds the filter "that
+    ''' field equals this value", and the preview then finds only that record.
+    ''' </summary>
+    <Fact>
+    Public Sub APreviewedValueBecomesAFilter()
+        Dim Work As String = NewWorkFolder()
+        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
+        Try
+            Dim User As New UserActions
+            User.WhenOpen(Of FrmDataFilters)(
+                Sub(f)
+                    UserActions.ClickOn(f, "UltraButton3")
+                    Assert.Equal("4 Results", f.UltraLabel1.Text)
+                    Dim Kendal As UltraGridRow = f.UltraGrid2.Rows.Cast(Of UltraGridRow).Single(Function(R) CStr(R.Cells("ACCOUNT_REF").Value) = "KEN001")
+                    UserActions.RightClickCell(f.UltraGrid2, Kendal, "NAME")
+                    UserActions.ChooseFromMenu("Filter By Selection")
+                    Dim Filter As UltraGridRow = f.UltraGrid1.Rows.Cast(Of UltraGridRow).Single
+                    Assert.Equal({"WHERE", "NAME", "{0}='{1}'", "Kendal Print Works"}, {"Clause", "FieldName", "Operator", "Value"}.Select(Function(K) Filter.Cells(K).Value))
+                    UserActions.ClickOn(f, "UltraButton3")
+                    Assert.Equal("1 Results", f.UltraLabel1.Text)
+                    UserActions.ClickOn(f, "UltraButton2")
+                End Sub)
+            User.Run(Sub() Main.EditFilters(AppDataSet.TableMapping(0).TableMappingID))
+            Assert.Empty(AppDataSet.DataFilters)
+            Assert.Empty(User.Messages)
+        Finally
+            Main.Close()
+            Main.Dispose()
+            Directory.Delete(Work, True)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The options follow the job: an FTP job's file is named by its format, so its name field is
     ''' off; relations need two tables; Sage data older than version 15 cannot export updated
     ''' records only, so a database job's table has that option off.
@@ -654,40 +688,6 @@ Public Class FieldDialogsTests
                     UserActions.ClickOn(f, "Button2")
                 End Sub)
             User.Run(Sub() UserActions.ClickTool(Main, "EditJob"))
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' The last export time, from the job details page's link: the date editor starts at the job's
-    ''' time; OK keeps the new time, saves it and shows it on the page.
-    ''' </summary>
-    <Fact>
-    Public Sub LastExportedTimeIsEditedFromTheDetailsPage()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
-            Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
-            Job.LastExported = New Date(2024, 1, 31, 17, 0, 0).ToString
-            Main.TreeView1.GetNodeByKey("Job_" & Job.JobID).Selected = True
-            Dim Edited As New Date(2024, 3, 1, 9, 30, 0)
-            Dim User As New UserActions
-            User.WhenOpen(Of DateTimeEdit)(
-                Sub(f)
-                    Assert.Equal("Edit: Last Exported", f.Text)
-                    Assert.Equal(New Date(2024, 1, 31, 17, 0, 0), f.UltraDateTimeEditor1.DateTime)
-                    f.UltraDateTimeEditor1.DateTime = Edited
-                    UserActions.ClickOn(f, "UltraButton1")
-                End Sub)
-            User.Run(Sub() Main.EditLastExportedTime(Job.JobID))
-
-            Dim Saved As New DataDataSet
-            Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
-            Assert.Equal(Edited, Date.Parse(Saved.Jobs(0).LastExported))
-            Assert.Contains(Edited.ToString, Main.WebBrowser2.DocumentText)
         Finally
             Main.Close()
             Main.Dispose()

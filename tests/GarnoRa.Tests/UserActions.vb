@@ -19,7 +19,7 @@ Public Class UserActions
         Steps.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(F) Act(CType(F, T))))
     End Sub
 
-    ''' <summary>Queues the answer (its button's DialogResult) to the next message box; unanswered ones are closed.</summary>
+    ''' <summary>Queues the answer (the button for that result: Yes, No, OK...) to the next message box; unanswered ones are closed.</summary>
     Public Sub Answer(ByVal Result As DialogResult)
         Answers.Enqueue(Result)
     End Sub
@@ -233,14 +233,14 @@ Public Class UserActions
     End Sub
 
     ''' <summary>Closes the menu or list that is open.</summary>
-    Public Shared Sub Escape()
+    Private Shared Sub Escape()
         Settle()
         Dim Menu As ToolStripDropDown = OpenMenu()
         If Menu IsNot Nothing Then Menu.Close()
         Settle()
     End Sub
 
-    ''' <summary>A left click on the grid's view in a cell (row -1: a header): Where -1 its left, 0 its middle, 1 its right edge.</summary>
+    ''' <summary>A click on the grid's view in a cell (row -1: a header): Where -1 its left, 0 its middle, 1 its right edge.</summary>
     Private Shared Function ClickView(ByVal Grid As UltraGrid, ByVal RowIndex As Integer, ByVal Key As String, ByVal Where As Integer, Optional ByVal Button As MouseButtons = MouseButtons.Left) As Point
         Dim View As DataGridView = Grid.Controls.OfType(Of DataGridView).First
         Dim Bounds As Rectangle = View.GetCellDisplayRectangle(View.Columns(Key).Index, RowIndex, False)
