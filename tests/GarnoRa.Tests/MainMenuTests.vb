@@ -68,6 +68,138 @@ Public Class MainMenuTests
     End Sub
 
     ''' <summary>
+    ''' Preferences: a port that is no number is refused while reports are to be sent; OK saves the
+    ''' settings, Cancel takes back the changes (and every other setting keeps its value).
+    ''' </summary>
+    <Fact>
+    Public Sub PreferencesSaveOnOkAndAreTakenBackOnCancel()
+        Dim Settings As GarnoRa.My.MySettings = GarnoRa.My.MySettings.Default
+        Dim Kept As Object() = {Settings.MaxActiveJobs, Settings.HttpUserAgent, Settings.Notifications, Settings.SmtpPort}
+        Try
+            Using Session As New MainWindowSession
+                Session.WhenOpen(Of Preferences)(
+                    Sub(F)
+                        F.UltraNumericEditor1.Value = 3
+                        ' The boxes of a tab are bound once the tab shows, as when the user opens it.
+                        F.TabControl1.SelectedTab = F.TabControl1.Tabs(1)
+                        Application.DoEvents()
+                        F.UltraTextEditor1.Text = "Exporter Test"
+                        F.TabControl1.SelectedTab = F.TabControl1.Tabs(2)
+                        Application.DoEvents()
+                        F.UltraOptionSet1.CheckedIndex = 1
+                        F.TxtSmtpPort.Text = "port"
+                        F.Button2.PerformClick()
+                        Assert.True(F.Visible)
+                        F.TxtSmtpPort.Text = "2525"
+                        F.Button2.PerformClick()
+                    End Sub)
+                Session.ClickTool("Preferences")
+                Settings.Reload()
+                Assert.Equal(Of Object)({3, "Exporter Test", 1, "2525"}, {Settings.MaxActiveJobs, Settings.HttpUserAgent, Settings.Notifications, Settings.SmtpPort})
+
+                Session.WhenOpen(Of Preferences)(
+                    Sub(F)
+                        F.TabControl1.SelectedTab = F.TabControl1.Tabs(1)
+                        Application.DoEvents()
+                        F.UltraTextEditor1.Text = "Changed"
+                        Assert.Equal("Changed", Settings.HttpUserAgent)
+                        F.Button3.PerformClick()
+                    End Sub)
+                Session.ClickTool("Preferences")
+
+                Assert.Equal("Exporter Test", Settings.HttpUserAgent)
+                Assert.Equal("SE", Settings.LiveUpdateKey)
+                Assert.Equal({"Smtp Port should be a whole number numeric value, 25 is the default for most SMTP Servers."}, Session.Messages)
+            End Using
+        Finally
+            Settings.MaxActiveJobs = Kept(0)
+            Settings.HttpUserAgent = Kept(1)
+            Settings.Notifications = Kept(2)
+            Settings.SmtpPort = Kept(3)
+            Settings.Save()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' About shows the licence handed over (not a trial: no Register) and Move moves the data file,
+    ''' the program going on with it in its new place.
+    ''' </summary>
+    <Fact>
+    Public Sub AboutShowsTheLicenceAndMovesTheDataFile()
+        Using Session As New MainWindowSession
+            Dim OldFile As String = GarnoRa.My.MySettings.Default.DataFilePath
+            Dim NewFile As String = Path.Combine(Session.Work, "Moved.xml")
+            Dim Shown As String() = Nothing
+            Session.WhenOpen(Of AboutBox1)(
+                Sub(F)
+                    Shown = {F.LblRegisteredToName.Text, F.LblRegisteredToCompany.Text, F.LblRegisteredToSerial.Text, F.LblSubscription.Text, F.BtnRegister.Visible.ToString, F.TxtDataFilePath.Text}
+                    F.TxtDataFilePath.Controls.OfType(Of Button).Single(Function(B) B.Text = "Move").PerformClick()
+                    Shown = Shown.Concat({F.TxtDataFilePath.Text}).ToArray
+                    F.OKButton.PerformClick()
+                End Sub)
+            Session.WhenFileDialog(NewFile)
+            Session.ClickTool("About")
+
+            Assert.Equal({"Name: Test User", "Company: Test Company", "Serial: TEST-0001", "Subscription Expires: " & Date.Today.AddYears(1).ToShortDateString, "False", OldFile, NewFile}, Shown)
+            Assert.Equal(NewFile, GarnoRa.My.MySettings.Default.DataFilePath)
+            Assert.False(File.Exists(OldFile))
+            Session.SelectNode("Job_" & Session.DemoJob.JobID)
+            Session.ClickContextTool("CopyJob")
+            Dim Saved As New DataDataSet
+            Saved.ReadXml(NewFile)
+            Assert.Equal({"Customers to CSV", "Customers to CSV (2)"}, Saved.Jobs.Select(Function(J) J.JobName))
+            Assert.Empty(Session.Messages)
+        End Using
+    End Sub
+
+    ''' <summary>Transfer Licence (shown for a licence that is not a trial) is refused by the licensing stand-in; the program goes on.</summary>
+    <Fact>
+    Public Sub TransferLicenceIsRefused()
+        Using Session As New MainWindowSession
+            Session.WhenOpen(Of TransferLicense)(
+                Sub(F)
+                    F.BtnTransfer.PerformClick()
+                    F.UltraButton3.PerformClick()
+                End Sub)
+            Session.ClickTool("TransferLicense")
+
+            Assert.Equal({"Deactivation was refused: there is no licence server to release this licence to."}, Session.Messages)
+            Assert.True(Session.Main.Visible)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Help > Contents opens help.chm beside the program in the help viewer (Mono's: MONO_HELP_VIEWER)
+    ''' and Sage Exporter Online starts what ProductWebSiteURL names; a script stands in for both.
+    ''' </summary>
+    <Fact>
+    Public Sub HelpOpensTheHelpFileAndTheWebSite()
+        Dim Site As String = GarnoRa.My.MySettings.Default.ProductWebSiteURL
+        Using Session As New MainWindowSession
+            Dim Opened As String = Path.Combine(Session.Work, "opened.txt")
+            Dim Viewer As String = Path.Combine(Session.Work, "viewer.sh")
+            File.WriteAllText(Viewer, "#!/bin/sh" & vbLf & "echo ""$0 $@"" >> '" & Opened & "'" & vbLf)
+            Process.Start("chmod", "+x '" & Viewer & "'").WaitForExit()
+            Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", Viewer)
+            GarnoRa.My.MySettings.Default.ProductWebSiteURL = Viewer
+            Try
+                Session.ClickTool("Contents")
+                Session.ClickTool("SageExporterOnline")
+                For Wait As Integer = 1 To 50
+                    If File.Exists(Opened) AndAlso File.ReadAllLines(Opened).Length = 2 Then Exit For
+                    Threading.Thread.Sleep(100)
+                Next
+            Finally
+                Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", Nothing)
+                GarnoRa.My.MySettings.Default.ProductWebSiteURL = Site
+            End Try
+
+            Assert.Equal({Viewer & " " & Path.Combine(Application.StartupPath, "help.chm"), Viewer & " "}, File.ReadAllLines(Opened))
+            Assert.Empty(Session.Messages)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Runs the copied program through ProgramRunner with the LiveUpdate stand-in on a free port
     ''' (pointed at through the program's .exe.config), offering build 99.0.0.0 of the product "SE"
     ''' and an updater; fails when the program has not ended after two minutes (a window the clicks
