@@ -36,6 +36,9 @@ Partial Public Class JobWizard
         ' appear in this view if they carry this JobID, which the AfterRowInsert handler sets.
         BsTableMapping.DataSource = New DataView(AppDataSet.TableMapping, "JobID=" & JobID, "SortOrder", DataViewRowState.CurrentRows)
         JobsBindingSource.DataSource = New DataView(AppDataSet.Jobs, "JobID=" & JobID, "", DataViewRowState.CurrentRows)
+        ' Mono's BindingSource clears a DataView's RowFilter when the view becomes its DataSource.
+        BsTableMapping.Filter = "JobID=" & JobID
+        JobsBindingSource.Filter = "JobID=" & JobID
 
         ' The loading flag is already False when the category value is assigned on the next line.
         FormIsLoading = False

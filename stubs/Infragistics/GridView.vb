@@ -535,7 +535,12 @@ Namespace Infragistics.Win.UltraWinGrid
                     View.CommitEdit(DataGridViewDataErrorContexts.Commit)
                 End If
             End If
-            If row.AddPending Then Return True
+            If row.AddPending Then
+                ' Update commits an added row as well (EndEdit on its item): callers add child rows
+                ' keyed to the new row right after it.
+                If row Is PendingAddRow Then EndAddNew()
+                Return True
+            End If
             Return MyBase.CommitRow(row)
         End Function
 
