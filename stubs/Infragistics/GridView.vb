@@ -815,10 +815,11 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim Width = View.GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, False).Width
             Select Case KindOf(Cell)
                 Case CellKind.Button
-                    If Cell.EffectiveActivation <> Activation.Disabled AndAlso Not Row.IsTemplate Then RaiseEvent ClickCellButton(Me, New CellEventArgs(Cell))
+                    ' A click on a cell's button makes the cell the active one first.
+                    If Cell.EffectiveActivation <> Activation.Disabled AndAlso Not Row.IsTemplate Then ActivateRow(Row, Cell) : RaiseEvent ClickCellButton(Me, New CellEventArgs(Cell))
                 Case CellKind.EditButton
                     If e.X >= Width - GridCell.ButtonWidth Then
-                        If Cell.EffectiveActivation <> Activation.Disabled AndAlso Not Row.IsTemplate Then RaiseEvent ClickCellButton(Me, New CellEventArgs(Cell))
+                        If Cell.EffectiveActivation <> Activation.Disabled AndAlso Not Row.IsTemplate Then ActivateRow(Row, Cell) : RaiseEvent ClickCellButton(Me, New CellEventArgs(Cell))
                     Else
                         BeginEditOnClick(Cell)
                     End If

@@ -282,6 +282,46 @@ Public Class JobsTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Export shows the job in the progress grid ("Demo Jobs - Customers to CSV"); its Cancel
+    ''' button, pressed while the job loads, stops it (no file, LastExported kept) and is disabled.
+    ''' </summary>
+    <Fact>
+    Public Sub CancelInTheProgressGridStopsARunningJob()
+        Using Session As New MainWindowSession
+            Dim Job As DataDataSet.JobsRow = Session.DemoJob
+            Dim Seen As New List(Of String)
+            Dim Pressed As Boolean
+            Dim Press As DataColumnChangeEventHandler =
+                Sub(sender, e)
+                    If Pressed OrElse e.Column.ColumnName <> "Text" OrElse Not CStr(e.ProposedValue).StartsWith("Loading") Then Return
+                    Pressed = True
+                    ' Pressed while the export lets the window handle the user's input.
+                    Session.Main.BeginInvoke(New Action(
+                        Sub()
+                            Dim Row As UltraGridRow = Session.Main.UltraGrid1.Rows(0)
+                            Seen.Add(Row.Cells("JobID").Text)
+                            MainWindowSession.ClickCell(Session.Main.UltraGrid1, Row, "CancelJob")
+                            Seen.Add(Row.Cells("Text").Text)
+                            Seen.Add(Row.Cells("CancelJob").Activation.ToString)
+                        End Sub))
+                End Sub
+            AddHandler SharedCode.JobMonitor.Progress.ColumnChanging, Press
+            Try
+                Session.SelectNode("Job_" & Job.JobID)
+                Session.ClickTool("Export")
+            Finally
+                RemoveHandler SharedCode.JobMonitor.Progress.ColumnChanging, Press
+            End Try
+
+            Assert.Equal({"Demo Jobs - Customers to CSV", "Cancel Pending...", "Disabled"}, Seen)
+            Assert.Empty(Directory.GetFiles(Session.Work, "*.csv"))
+            Assert.Equal("Never", Job.LastExported)
+            Assert.Equal(0, SharedCode.JobMonitor.Progress.Count)
+            Assert.Empty(Session.Messages)
+        End Using
+    End Sub
+
     ''' <summary>Drags the node of one key onto the node of another: the press selects it, the drop lands on the other's middle.</summary>
     Private Sub Drag(ByVal Session As MainWindowSession, ByVal FromKey As String, ByVal ToKey As String)
         Dim View As TreeView = Session.Main.TreeView1.Controls.OfType(Of TreeView).Single
