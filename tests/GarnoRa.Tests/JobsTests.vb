@@ -6,6 +6,90 @@ Imports Infragistics.Win.UltraWinGrid
 ''' <summary>Managing jobs and categories from the main window's menus and tree.</summary>
 Public Class JobsTests
 
+    ''' <summary>
+    ''' New Job (Export Data) in the selected category: the wizard refuses a name that is not
+    ''' file-system safe and one the category already has, then saves the new job with its table
+    ''' and shows it selected in the tree.
+    ''' </summary>
+    <Fact>
+    Public Sub NewJobAddsAnExportDataJobWithASafeUniqueName()
+        Using Session As New MainWindowSession
+            Dim Errors As New List(Of String)
+            Session.SelectNode("Cat_" & Session.DemoJob.CategoryID)
+            Session.WhenOpen(Of NewJob)(
+                Sub(F)
+                    F.UltraOptionSet1.Value = CInt(JobType.ExportData)
+                    F.UltraButton1.PerformClick()
+                End Sub)
+            Session.WhenOpen(Of JobWizard)(
+                Sub(F)
+                    Dim Name = UserActions.Find(Of Infragistics.Win.UltraWinEditors.UltraTextEditor)(F, "JobName")
+                    UserActions.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(F, "LstSageConnections").Value = Session.DemoJob.SageConnectionID
+                    UserActions.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(F, "ExportToComboEditor").Value = CInt(ExportTo.Csv)
+                    For Each Tried As String In {"Suppliers: CSV", "Customers to CSV", "Suppliers to CSV"}
+                        UserActions.TypeInto(Name, Tried)
+                        UserActions.ClickOn(F, "BtnNext")
+                        Errors.Add(F.ErrorProvider1.GetError(Name))
+                        F.ErrorProvider1.SetError(Name, "")
+                    Next
+                    Dim Tables As UltraGrid = UserActions.Find(Of UltraGrid)(F, "GridSelectedSageFields")
+                    UserActions.ClickCell(Tables, Nothing, "TableID", True)
+                    UserActions.ChooseFromMenu("Suppliers")
+                    UserActions.ClickOn(F, "BtnNext")
+                    UserActions.TypeInto(UserActions.Find(Of Infragistics.Win.UltraWinEditors.UltraTextEditor)(F, "TxtCsvSaveIn"), Session.Work)
+                    UserActions.ClickOn(F, "BtnNext")
+                    UserActions.ClickOn(F, "BtnNext")
+                End Sub)
+            Session.ClickTool("NewJob")
+
+            Assert.Equal({"Job name is invalid, it must be file system safe and cannot contain any of the following characters \/:*?""<>|",
+                          "Category ""Demo Jobs"" already contains a job called ""Customers to CSV""", ""}, Errors)
+            Dim Added = Session.SavedData.Jobs.Single(Function(J) J.JobName = "Suppliers to CSV")
+            Assert.Equal(Session.DemoJob.CategoryID, Added.CategoryID)
+            Assert.Equal(CInt(ExportTo.Csv), Added.ExportTo)
+            Assert.Equal(CInt(SageTableIDs.Suppliers), Added.GetTableMappingRows.Single.TableID)
+            Assert.Equal("Job_" & Added.JobID, Session.Main.TreeView1.SelectedNodes(0).Key)
+            Assert.Empty(Session.Messages)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Edit Job (or a double click on the job) opens the wizard on the job: Finish saves the change,
+    ''' Cancel takes it back; a job that is exporting is not opened.
+    ''' </summary>
+    <Fact>
+    Public Sub EditJobSavesOnFinishAndNotWhileTheJobExports()
+        Using Session As New MainWindowSession
+            Dim Job As DataDataSet.JobsRow = Session.DemoJob
+            Dim View As TreeView = Session.Main.TreeView1.Controls.OfType(Of TreeView).Single
+            Session.SelectNode("Job_" & Job.JobID)
+            Session.WhenOpen(Of JobWizard)(
+                Sub(F)
+                    UserActions.TypeInto(UserActions.Find(Of Infragistics.Win.UltraWinEditors.UltraTextEditor)(F, "TxtDescription"), "Every customer.")
+                    For Page As Integer = 1 To 4
+                        UserActions.ClickOn(F, "BtnNext")
+                    Next
+                End Sub)
+            Session.ClickTool("EditJob")
+            Assert.Equal("Every customer.", Session.SavedData.Jobs.Single.Description)
+
+            Session.WhenOpen(Of JobWizard)(
+                Sub(F)
+                    UserActions.TypeInto(UserActions.Find(Of Infragistics.Win.UltraWinEditors.UltraTextEditor)(F, "TxtDescription"), "Not kept.")
+                    UserActions.ClickOn(F, "BtnCancel")
+                End Sub)
+            Session.Run(Sub() MainWindowSession.Raise(View, "OnDoubleClick", EventArgs.Empty))
+            Assert.Equal("Every customer.", Job.Description)
+
+            Dim Progress = SharedCode.JobMonitor.Progress.AddProgressRow(Job.JobID, 0, "Pending...", False)
+            Session.ClickTool("EditJob")
+            Progress.Delete()
+
+            Assert.Equal({"you cannot edit a job while it is currently exporting"}, Session.Messages)
+            Assert.Equal("Every customer.", Session.SavedData.Jobs.Single.Description)
+        End Using
+    End Sub
+
     ''' <summary>Copy Job adds "Customers to CSV (2)" with the job's tables and fields, saved and selected.</summary>
     <Fact>
     Public Sub CopyJobAddsACopyWithItsTablesAndFields()
