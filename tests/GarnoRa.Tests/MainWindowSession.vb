@@ -1,6 +1,5 @@
 Imports System.Windows.Forms
 Imports GarnoRa
-Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' The main window in the test's own process, with a licence handed over and the demo data file
@@ -133,33 +132,6 @@ Public Class MainWindowSession
     ''' <summary>Selects the tree node of that key, as a click on it does.</summary>
     Public Sub SelectNode(ByVal Key As String)
         Run(Sub() Main.TreeView1.GetNodeByKey(Key).Selected = True)
-    End Sub
-
-    ''' <summary>
-    ''' Clicks with the left mouse button on a grid's cell (a row's, or the add-row's when Row is
-    ''' Nothing), on its right edge where a cell's button is.
-    ''' </summary>
-    Public Shared Sub ClickCell(ByVal Grid As UltraGrid, ByVal Row As UltraGridRow, ByVal Key As String)
-        Application.DoEvents()
-        Dim View As DataGridView = Grid.Controls.OfType(Of DataGridView).First
-        Dim Shown = CType(GetType(UltraGrid).GetField("DisplayRows", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Grid), List(Of UltraGridRow))
-        Dim RowIndex As Integer = If(Row Is Nothing, Shown.FindIndex(Function(R) R.Index = -1), Shown.IndexOf(Row))
-        Dim Bounds As Drawing.Rectangle = View.GetCellDisplayRectangle(View.Columns(Key).Index, RowIndex, False)
-        Assert.True(Bounds.Width > 0, "The cell is not shown.")
-        Dim Press As New MouseEventArgs(MouseButtons.Left, 1, Bounds.Right - 4, Bounds.Top + Bounds.Height \ 2, 0)
-        For Each Name As String In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
-            GetType(DataGridView).GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(MouseEventArgs)}, Nothing).Invoke(View, {Press})
-        Next
-        Application.DoEvents()
-    End Sub
-
-    ''' <summary>Types a text into a grid's cell (a row's, or the add-row's when Row is Nothing) and presses Enter.</summary>
-    Public Shared Sub TypeInto(ByVal Grid As UltraGrid, ByVal Row As UltraGridRow, ByVal Key As String, ByVal Text As String)
-        ClickCell(Grid, Row, Key)
-        Dim View As DataGridView = Grid.Controls.OfType(Of DataGridView).First
-        View.EditingControl.Text = Text
-        GetType(DataGridView).GetMethod("ProcessDataGridViewKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(View, {New KeyEventArgs(Keys.Enter)})
-        Application.DoEvents()
     End Sub
 
     Public Shared Function AllControls(ByVal Parent As Control) As List(Of Control)
