@@ -7,6 +7,46 @@ Imports Infragistics.Win.UltraWinGrid
 Public Class JobsTests
 
     ''' <summary>
+    ''' Browsing: a product-image job's details page shows where its images go and one line a
+    ''' thumbnail size (no limit shown as N/A); a job without a Sage connection says to choose one.
+    ''' </summary>
+    <Fact>
+    Public Sub TheDetailsPageOfAnImageJobShowsItsThumbnails()
+        Using Session As New MainWindowSession
+            Dim Data As DataDataSet = SharedCode.AppDataSet
+            Dim Images = Data.Jobs.NewJobsRow
+            Images.CategoryID = Session.DemoJob.CategoryID
+            Images.JobType = JobType.PublishProductImages
+            Images.JobName = "Product images"
+            Images.SageConnectionID = Session.DemoJob.SageConnectionID
+            Images.ExportTo = ExportTo.FTP
+            Images.FtpDirectory = "/shop/images"
+            Data.Jobs.AddJobsRow(Images)
+            Data.ImageThumbnails.AddImageThumbnailsRow(Images, "small", 100, 80, 90)
+            Data.ImageThumbnails.AddImageThumbnailsRow(Images, "large", 0, 95, 0)
+            Dim Lost = Data.Jobs.NewJobsRow
+            Lost.CategoryID = Session.DemoJob.CategoryID
+            Lost.JobName = "No connection"
+            Data.Jobs.AddJobsRow(Lost)
+            SharedCode.SaveData()
+            Session.Run(Sub() Session.Main.SyncTreeNodes())
+
+            Session.SelectNode("Job_" & Images.JobID)
+            Dim Html As String = Session.Main.WebBrowser2.DocumentText
+            Assert.Contains("<td>Export Product Images</td>", Html)
+            Assert.Contains("<tr><td class=""Label"">Remote Directory</td><td>/shop/images</td></tr>", Html)
+            Assert.Contains("<td>small</td><td>100 x 90</td><td>80</td>", Html)
+            Assert.Contains("<td>large</td><td>N/A x N/A</td><td>95</td>", Html)
+            Assert.DoesNotContain("Sage Tables", Html)
+            Assert.DoesNotContain("[", Html)
+
+            Session.SelectNode("Job_" & Lost.JobID)
+            Assert.Equal("<b>No Sage Connection selected, please edit the job and select a connection</b>", Session.Main.WebBrowser2.DocumentText)
+            Assert.Empty(Session.Messages)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' New Job (Export Data) in the selected category: the wizard refuses a name that is not
     ''' file-system safe and one the category already has, then saves the new job with its table
     ''' and shows it selected in the tree.
