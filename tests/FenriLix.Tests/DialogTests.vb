@@ -159,6 +159,8 @@ Public Class DialogTests
             Assert.True(FenriLix.My.MySettings.Default.UseProxy)
             Assert.Equal("proxy.test", FenriLix.My.MySettings.Default.ProxyAddress)
             Assert.Equal(Session.Work, FenriLix.My.MySettings.Default.HistoryLogsPath)
+            ' Settings left at their defaults keep them.
+            Assert.Equal("PI", FenriLix.My.MySettings.Default.LiveUpdateKey)
         End Using
     End Sub
 
