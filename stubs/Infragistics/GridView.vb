@@ -115,6 +115,12 @@ Namespace Infragistics.Win.UltraWinGrid
             ApplyLayout()
         End Sub
 
+        ''' <summary>Focus leaving the grid commits its edits and an added row (UpdateMode OnRowChangeOrLostFocus).</summary>
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            MyBase.OnLeave(e)
+            CommitEdits()
+        End Sub
+
 #Region "Model hooks"
         Friend Overrides Sub OnBeforeBind()
             If View.IsCurrentCellInEditMode Then View.CancelEdit()
@@ -763,7 +769,8 @@ Namespace Infragistics.Win.UltraWinGrid
             If Not CanEdit(cell) Then Return
             If cell.Row.IsTemplate Then
                 If Not StartAddNew() Then Return
-                cell = PendingAddRow.GetCell(cell.Column)
+                ' AfterRowInsert may have committed the new row already (UpdateData); it stays active.
+                cell = If(PendingAddRow, _ActiveRow).GetCell(cell.Column)
             End If
             Dim List = cell.EffectiveValueList
             If List Is Nothing Then Return
