@@ -57,6 +57,9 @@ Public Class JobWizardImages
 
         ' The one-row view makes every bound control edit Job's row in AppDataSet.Jobs.
         JobsBindingSource.DataSource = New DataView(AppDataSet.Jobs, "JobID=" & JobID, "", DataViewRowState.CurrentRows)
+        ' Mono's BindingSource clears a DataView's RowFilter when the view becomes its DataSource.
+        BsThumbnails.Filter = "JobID=" & JobID
+        JobsBindingSource.Filter = "JobID=" & JobID
 
         FormIsLoading = False
 

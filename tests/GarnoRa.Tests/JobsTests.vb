@@ -94,6 +94,66 @@ Public Class JobsTests
     End Sub
 
     ''' <summary>
+    ''' New Job (Publish Product Images) in the selected category: the images wizard goes from its
+    ''' start page to the local directory page, the image options and the thumbnails page (one
+    ''' thumbnail size added on its grid's add-row, no other job's shown), and Finish saves the new
+    ''' job beside the demo job, which stays as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub NewJobAddsAProductImagesJobToALocalDirectory()
+        Using Session As New MainWindowSession
+            Dim Images As String = Path.Combine(Session.Work, "Images")
+            Dim Thumbnails As String = Path.Combine(Session.Work, "Thumbnails")
+            Dim Pages As New List(Of String)
+            Dim ThumbnailsShown As Integer
+            SharedCode.AppDataSet.ImageThumbnails.AddImageThumbnailsRow(Session.DemoJob, "Other", 50, 90, 50)
+            Session.SelectNode("Cat_" & Session.DemoJob.CategoryID)
+            Session.WhenOpen(Of NewJob)(
+                Sub(F)
+                    F.UltraOptionSet1.Value = CInt(JobType.PublishProductImages)
+                    F.UltraButton1.PerformClick()
+                End Sub)
+            Session.WhenOpen(Of JobWizardImages)(
+                Sub(F)
+                    UserActions.TypeInto(UserActions.Find(Of Infragistics.Win.UltraWinEditors.UltraTextEditor)(F, "JobName"), "Product images")
+                    ' The category the wizard put in its box is gone once the name is written (Mono's bindings show
+                    ' the job's row again, which has none yet): the user picks it.
+                    UserActions.TypeInto(UserActions.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(F, "JobCategoryUltraComboEditor"), "Demo Jobs")
+                    UserActions.TypeInto(UserActions.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(F, "LstSageConnections"), "Stationery & Computer Mart UK")
+                    UserActions.TypeInto(UserActions.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(F, "ExportToComboEditor"), "Directory")
+                    UserActions.ClickOn(F, "BtnNext")
+                    Pages.Add(F.Wizard1.Page.Name)
+                    UserActions.TypeInto(UserActions.Find(Of Infragistics.Win.UltraWinEditors.UltraTextEditor)(F, "UltraTextEditor18"), Images)
+                    UserActions.ClickOn(F, "BtnNext")
+                    Pages.Add(F.Wizard1.Page.Name)
+                    UserActions.ClickOn(F, "BtnNext")
+                    Pages.Add(F.Wizard1.Page.Name)
+                    Dim Grid As UltraGrid = UserActions.Find(Of UltraGrid)(F, "GridThumbNails")
+                    UserActions.TypeIntoCell(Grid, Nothing, "DirectoryPath", Thumbnails)
+                    UserActions.LeaveGrid(Grid)
+                    ThumbnailsShown = Grid.Rows.Count
+                    UserActions.ClickOn(F, "BtnNext")
+                    Pages.Add(F.Wizard1.Page.Name)
+                    UserActions.ClickOn(F, "BtnNext")
+                End Sub)
+            Session.ClickTool("NewJob")
+
+            Assert.Equal({"WizardDirectory", "WizardExportOptions", "WizardThumbNails", "WizardFinish"}, Pages)
+            Dim Saved As DataDataSet = Session.SavedData
+            Assert.Equal({"Customers to CSV", "Product images"}, Saved.Jobs.Select(Function(J) J.JobName))
+            Dim Added = Saved.Jobs.Single(Function(J) J.JobName = "Product images")
+            Assert.Equal(Session.DemoJob.CategoryID, Added.CategoryID)
+            Assert.Equal(CInt(JobType.PublishProductImages), Added.JobType)
+            Assert.Equal(CInt(ExportTo.LocalDirectory), Added.ExportTo)
+            Assert.Equal(Images, Added.SaveIn)
+            Assert.Equal(1, ThumbnailsShown)
+            Assert.Equal(Thumbnails, Saved.ImageThumbnails.Single(Function(T) T.JobID = Added.JobID).DirectoryPath)
+            Assert.Equal(CInt(ExportTo.Csv), Saved.Jobs.Single(Function(J) J.JobName = "Customers to CSV").ExportTo)
+            Assert.Empty(Session.Messages)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Edit Job (or a double click on the job) opens the wizard on the job: Finish saves the change,
     ''' Cancel takes it back; a job that is exporting is not opened.
     ''' </summary>
