@@ -62,7 +62,7 @@ Public Class FileExportTests
                 Application.DoEvents()
                 Main.TreeView1.GetNodeByKey("Job_" & GarnoRa.SharedCode.AppDataSet.Jobs(0).JobID).Selected = True
                 Application.DoEvents()
-                Tool(Main, "Export").PerformClick()
+                UserActions.ClickTool(Main, "Export")
                 Application.DoEvents()
             Finally
                 Main.Close()
@@ -70,27 +70,6 @@ Public Class FileExportTests
             End Try
             Return Unexpected.Concat(Boxes.Texts).ToList
         End Using
-    End Function
-
-    ''' <summary>The menu or toolbar item of the main window's tool with this key.</summary>
-    Private Shared Function Tool(ByVal Main As Form, ByVal Key As String) As ToolStripItem
-        Dim Found As ToolStripItem = Nothing
-        Dim Search As Action(Of ToolStripItemCollection) =
-            Sub(Items)
-                For Each Item As ToolStripItem In Items
-                    If Found Is Nothing AndAlso Item.Name = Key Then Found = Item
-                    If TypeOf Item Is ToolStripDropDownItem Then Search(CType(Item, ToolStripDropDownItem).DropDownItems)
-                Next
-            End Sub
-        Dim Strips As New Queue(Of Control)({Main})
-        While Strips.Count > 0
-            Dim Parent = Strips.Dequeue
-            If TypeOf Parent Is ToolStrip Then Search(CType(Parent, ToolStrip).Items)
-            For Each Child As Control In Parent.Controls
-                Strips.Enqueue(Child)
-            Next
-        End While
-        Return Found
     End Function
 
     ''' <summary>The job as the program holds it after the run.</summary>
@@ -489,7 +468,7 @@ Public Class FileExportTests
                 Main.Show()
                 Application.DoEvents()
                 Main.TreeView1.GetNodeByKey("Job_" & RunJob.JobID).Selected = True
-                Tool(Main, "Export").PerformClick()
+                UserActions.ClickTool(Main, "Export")
                 Application.DoEvents()
                 Assert.False(Main.UltraTabControl1.Tabs("Progress").Visible)
             Finally

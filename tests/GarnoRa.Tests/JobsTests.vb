@@ -178,7 +178,7 @@ Public Class JobsTests
                     UserActions.TypeInto(UserActions.Find(Of Infragistics.Win.UltraWinEditors.UltraTextEditor)(F, "TxtDescription"), "Not kept.")
                     UserActions.ClickOn(F, "BtnCancel")
                 End Sub)
-            Session.Run(Sub() MainWindowSession.Raise(View, "OnDoubleClick", EventArgs.Empty))
+            Session.Run(Sub() UserActions.Raise(View, "OnDoubleClick", EventArgs.Empty))
             Assert.Equal("Every customer.", Job.Description)
 
             Dim Progress = SharedCode.JobMonitor.Progress.AddProgressRow(Job.JobID, 0, "Pending...", False)
@@ -215,7 +215,7 @@ Public Class JobsTests
             SharedCode.SaveErrorLog(JobID, New ExportErrors)
             Assert.True(File.Exists(ErrorLogFile(JobID)))
             Session.SelectNode("Job_" & JobID)
-            Session.Answer("Yes")
+            Session.Answer(DialogResult.Yes)
             Session.ClickTool("Delete")
 
             Assert.Equal({"Are you sure you want to delete: ""Customers to CSV"""}, Session.Messages)
@@ -258,10 +258,10 @@ Public Class JobsTests
             SharedCode.SaveData()
             Session.Main.SyncTreeNodes()
             Session.SelectNode("Cat_" & Session.DemoJob.CategoryID)
-            Session.Answer("Yes")
+            Session.Answer(DialogResult.Yes)
             Session.ClickTool("Delete")
             Session.SelectNode("Cat_" & Empty)
-            Session.Answer("Yes")
+            Session.Answer(DialogResult.Yes)
             Session.ClickTool("Delete")
 
             Assert.Equal({"Are you sure you want to delete the selected category?",
@@ -515,8 +515,8 @@ Public Class JobsTests
         Dim Dragged As New DataObject(Session.Main.TreeView1.GetNodeByKey(FromKey))
         Session.Run(
             Sub()
-                MainWindowSession.Raise(View, "OnDragOver", New DragEventArgs(Dragged, 1, Point.X, Point.Y, DragDropEffects.All, DragDropEffects.None))
-                MainWindowSession.Raise(View, "OnDragDrop", New DragEventArgs(Dragged, 1, Point.X, Point.Y, DragDropEffects.All, DragDropEffects.Move))
+                UserActions.Raise(View, "OnDragOver", New DragEventArgs(Dragged, 1, Point.X, Point.Y, DragDropEffects.All, DragDropEffects.None))
+                UserActions.Raise(View, "OnDragDrop", New DragEventArgs(Dragged, 1, Point.X, Point.Y, DragDropEffects.All, DragDropEffects.Move))
             End Sub)
     End Sub
 

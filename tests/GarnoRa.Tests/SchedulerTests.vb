@@ -22,10 +22,9 @@ Public Class SchedulerTests
         Try
             Main.Show()
             Application.DoEvents()
-            WorkThrough(
-                Sub() MenuItem(Main.MainMenuStrip.Items, "Scheduler").PerformClick(),
-                ("Scheduler", Sub(F)
-                    Dim Sc = CType(F, GarnoRa.Scheduler)
+            Dim User As New UserActions
+            User.WhenOpen(Of GarnoRa.Scheduler)(
+                Sub(Sc)
                     JobTree = TreeText(Sc.TreeJobs.Nodes)
                     Sc.TxtPassword.Text = "secret"
                     Sc.TxtConfirnPassword.Text = "secret"
@@ -36,20 +35,24 @@ Public Class SchedulerTests
                     CommandLines.Add(Tasks(TaskName).CommandLine)
                     Sc.UltraOptionSet1.CheckedIndex = 0
                     CommandLines.Add(Tasks(TaskName).CommandLine)
-                    GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Sc.UltraTree1, {EventArgs.Empty})
+                    UserActions.Raise(Sc.UltraTree1, "OnDoubleClick", EventArgs.Empty)
                     Sc.Button3.PerformClick()
                     Sc.OK_Button.PerformClick()
-                End Sub),
-                ("New Task", Sub(F)
+                End Sub)
+            User.WhenOpen("New Task",
+                Sub(F)
                     F.Controls.OfType(Of TextBox)().Single.Text = TaskName
                     F.AcceptButton.PerformClick()
-                End Sub),
-                ("TaskProperties", Sub(F) F.AcceptButton.PerformClick()),
-                ("TaskProperties", Sub(F)
+                End Sub)
+            User.WhenOpen("TaskProperties", Sub(F) F.AcceptButton.PerformClick())
+            User.WhenOpen("TaskProperties",
+                Sub(F)
                     Properties.AddRange(F.Controls.OfType(Of TextBox).Select(Function(T) T.Text))
                     F.CancelButton.PerformClick()
-                End Sub),
-                ("Remove Task", Sub(F) F.AcceptButton.PerformClick()))
+                End Sub)
+            User.Answer(DialogResult.Yes)
+            User.Run(Sub() UserActions.ClickTool(Main, "Scheduler"))
+            Assert.Equal({"Are you sure you want to remove """ & TaskName & """?"}, User.Messages)
             Assert.Equal("Demo Jobs(Customers to CSV)", TreeText(Main.TreeView1.Nodes))
         Finally
             Main.Close()
@@ -61,57 +64,6 @@ Public Class SchedulerTests
         Assert.DoesNotContain(TaskName, Tasks.Cast(Of String))
         Directory.Delete(Work, True)
     End Sub
-
-    ''' <summary>
-    ''' Does Act while the windows it opens are worked through in turn: each step is done on the next
-    ''' window shown whose name or caption is the step's Window.
-    ''' Windows still open after a minute are closed; fails when a step failed or never came.
-    ''' </summary>
-    Private Shared Sub WorkThrough(ByVal Act As Action, ParamArray Steps() As (Window As String, Act As Action(Of Form)))
-        Dim Queue As New Queue(Of (Window As String, Act As Action(Of Form)))(Steps)
-        Dim Failure As Exception = Nothing
-        Dim Before As Form() = Application.OpenForms.Cast(Of Form).ToArray
-        Dim Handled As New List(Of Form)
-        Dim Deadline As Date = Date.Now.AddMinutes(1)
-        Dim Timer As New Timer With {.Interval = 50}
-        AddHandler Timer.Tick,
-            Sub()
-                For Each F As Form In Application.OpenForms.Cast(Of Form).Except(Before).ToArray
-                    If Date.Now > Deadline Then
-                        F.Close()
-                    ElseIf Queue.Count > 0 AndAlso F.Visible AndAlso Not Handled.Contains(F) AndAlso (F.Name = Queue.Peek.Window OrElse F.Text = Queue.Peek.Window) Then
-                        Dim StepToDo As Action(Of Form) = Queue.Dequeue.Act
-                        Handled.Add(F)
-                        F.BeginInvoke(New Action(
-                            Sub()
-                                Try
-                                    StepToDo(F)
-                                Catch ex As Exception
-                                    If Failure Is Nothing Then Failure = ex
-                                    F.Close()
-                                End Try
-                            End Sub))
-                    End If
-                Next
-            End Sub
-        Timer.Start()
-        Try
-            Act()
-        Finally
-            Timer.Dispose()
-        End Try
-        If Failure IsNot Nothing Then Throw New Exception("A step failed", Failure)
-        Assert.Empty(Queue)
-    End Sub
-
-    ''' <summary>The menu item of that name, in the items or their drop-downs; Nothing when none.</summary>
-    Private Shared Function MenuItem(ByVal Items As ToolStripItemCollection, ByVal Name As String) As ToolStripItem
-        For Each Item As ToolStripItem In Items
-            Dim Found As ToolStripItem = If(Item.Name = Name, Item, If(TypeOf Item Is ToolStripDropDownItem, MenuItem(CType(Item, ToolStripDropDownItem).DropDownItems, Name), Nothing))
-            If Found IsNot Nothing Then Return Found
-        Next
-        Return Nothing
-    End Function
 
     ''' <summary>The nodes' texts, each followed by its children's in brackets.</summary>
     Private Shared Function TreeText(ByVal Nodes As Infragistics.Win.UltraWinTree.TreeNodesCollection) As String

@@ -817,7 +817,7 @@ Public Class ServerExportTests
                 Application.DoEvents()
                 Main.TreeView1.GetNodeByKey("Job_" & Data.Jobs(0).JobID).Selected = True
                 Application.DoEvents()
-                ToolItem(Main, "Export").PerformClick()
+                UserActions.ClickTool(Main, "Export")
                 Application.DoEvents()
             Finally
                 Closer.CloseRemaining()
@@ -828,26 +828,6 @@ Public Class ServerExportTests
             Shown.AddRange(Closer.Titles)
         End Using
         Return Shown
-    End Function
-
-    ''' <summary>The first enabled menu item or tool button made for the tool with this key.</summary>
-    Private Shared Function ToolItem(ByVal Main As Control, ByVal Key As String) As ToolStripItem
-        Dim Items As New List(Of ToolStripItem)
-        Dim AddItems As Action(Of ToolStripItemCollection) = Sub(Collection)
-                                                                 For Each Item As ToolStripItem In Collection
-                                                                     Items.Add(Item)
-                                                                     If TypeOf Item Is ToolStripDropDownItem Then AddItems(CType(Item, ToolStripDropDownItem).DropDownItems)
-                                                                 Next
-                                                             End Sub
-        Dim Pending As New Queue(Of Control)({Main})
-        While Pending.Count > 0
-            Dim Current = Pending.Dequeue
-            If TypeOf Current Is ToolStrip Then AddItems(CType(Current, ToolStrip).Items)
-            For Each Child As Control In Current.Controls
-                Pending.Enqueue(Child)
-            Next
-        End While
-        Return Items.First(Function(I) I.Name = Key AndAlso I.Enabled)
     End Function
 
     ''' <summary>The errors the last run of the job logged, as the program's error log viewer loads them.</summary>

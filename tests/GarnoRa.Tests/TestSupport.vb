@@ -148,16 +148,11 @@ Public Class MessageBoxAnswerer
             For Each OpenForm As Form In Application.OpenForms.Cast(Of Form).ToArray
                 If OpenForm.GetType.Name = "MessageBoxForm" AndAlso Not Answered.Contains(OpenForm) Then
                     Answered.Add(OpenForm)
-                    Dim Text As String = OpenForm.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(OpenForm)
+                    Dim Text As String = UserActions.MessageBoxText(OpenForm)
                     SyncLock Texts
                         Texts.Add(Text)
                     End SyncLock
-                    Dim Button As Button = OpenForm.Controls.OfType(Of Button).FirstOrDefault(Function(B) B.DialogResult = Answer)
-                    If Button IsNot Nothing Then
-                        OpenForm.BeginInvoke(New Action(AddressOf Button.PerformClick))
-                    Else
-                        OpenForm.BeginInvoke(New Action(AddressOf OpenForm.Close))
-                    End If
+                    UserActions.AnswerMessageBox(OpenForm, Answer)
                 End If
             Next
         End While

@@ -5,18 +5,38 @@ Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' A user's part in a test of 003 in the test's own process: the windows the program opens (modal
-''' dialogs included) are worked through, in the order queued with WhenOpen, while Run does what
-''' opens them; each message box is answered (Answer) or closed, and its text kept in Messages.
+''' dialogs included) are worked through, in the order queued with WhenOpen (or WhenFileDialog),
+''' while Run does what opens them; each message box is answered (Answer) or closed, and its text
+''' kept in Messages.
 ''' </summary>
 Public Class UserActions
 
     Public ReadOnly Messages As New List(Of String)
-    Private ReadOnly Steps As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private ReadOnly Steps As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
     Private ReadOnly Answers As New Queue(Of DialogResult)
 
     ''' <summary>Queues what to do with the next window of type T once it is shown.</summary>
     Public Sub WhenOpen(Of T As Form)(ByVal Act As Action(Of T))
-        Steps.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(F) Act(CType(F, T))))
+        WhenShown(Function(F) F.GetType Is GetType(T), Sub(F) Act(CType(F, T)))
+    End Sub
+
+    ''' <summary>Queues what to do with the next window shown whose name or caption is Window (one of a type the test cannot name).</summary>
+    Public Sub WhenOpen(ByVal Window As String, ByVal Act As Action(Of Form))
+        WhenShown(Function(F) F.Name = Window OrElse F.Text = Window, Act)
+    End Sub
+
+    ''' <summary>Queues a file name typed into the next open or save file dialog, then Open or Save.</summary>
+    Public Sub WhenFileDialog(ByVal FileName As String)
+        WhenShown(
+            Function(F) F.GetType.FullName = "System.Windows.Forms.CommonDialog+DialogForm",
+            Sub(F)
+                AllControls(F).OfType(Of ComboBox).First(Function(C) C.GetType Is GetType(ComboBox) AndAlso C.DropDownStyle <> ComboBoxStyle.DropDownList).Text = FileName
+                AllControls(F).OfType(Of Button).First(Function(B) B.Text = "Open" OrElse B.Text = "Save").PerformClick()
+            End Sub)
+    End Sub
+
+    Private Sub WhenShown(ByVal IsWindow As Func(Of Form, Boolean), ByVal Act As Action(Of Form))
+        Steps.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(IsWindow, Act))
     End Sub
 
     ''' <summary>Queues the answer (the button for that result: Yes, No, OK...) to the next message box; unanswered ones are closed.</summary>
@@ -45,11 +65,9 @@ Public Class UserActions
                     If Handled.Contains(F) OrElse Not F.Visible Then Continue For
                     If F.GetType.Name = "MessageBoxForm" Then
                         Handled.Add(F)
-                        Messages.Add(CStr(F.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F)))
-                        Dim Result As DialogResult = If(Answers.Count > 0, Answers.Dequeue, DialogResult.None)
-                        Dim Button As Button = F.Controls.OfType(Of Button).FirstOrDefault(Function(B) Result <> DialogResult.None AndAlso (B.DialogResult = Result OrElse String.Equals(B.Text.Replace("&", ""), Result.ToString, StringComparison.OrdinalIgnoreCase)))
-                        F.BeginInvoke(New Action(Sub() If Button IsNot Nothing Then Button.PerformClick() Else F.Close()))
-                    ElseIf Not Boxes AndAlso Steps.Count > 0 AndAlso Steps.Peek.Key Is F.GetType Then
+                        Messages.Add(MessageBoxText(F))
+                        AnswerMessageBox(F, If(Answers.Count > 0, Answers.Dequeue, DialogResult.None))
+                    ElseIf Not Boxes AndAlso Steps.Count > 0 AndAlso Steps.Peek.Key(F) Then
                         Handled.Add(F)
                         Dim StepToDo As Action(Of Form) = Steps.Dequeue.Value
                         F.BeginInvoke(New Action(
@@ -75,8 +93,27 @@ Public Class UserActions
         Finally
             Timer.Dispose()
         End Try
-        If Failure IsNot Nothing Then Throw New Exception("A step failed: " & Failure.Message, Failure)
-        Assert.Empty(Steps)
+        Try
+            If Failure IsNot Nothing Then Throw New Exception("A step failed: " & Failure.Message, Failure)
+            Assert.Empty(Steps)
+        Finally
+            ' What a failed run left queued is not waited for by a later run (a session's close) to fail again.
+            Steps.Clear()
+        End Try
+    End Sub
+
+    ''' <summary>The text of a message box.</summary>
+    Public Shared Function MessageBoxText(ByVal Box As Form) As String
+        Return CStr(Box.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Box))
+    End Function
+
+    ''' <summary>
+    ''' Answers a message box with the button for Result (by its DialogResult, or by its text: Mono's
+    ''' buttons have no DialogResult), or closes it when it has no such button (Result None: always).
+    ''' </summary>
+    Public Shared Sub AnswerMessageBox(ByVal Box As Form, ByVal Result As DialogResult)
+        Dim Button As Button = Box.Controls.OfType(Of Button).FirstOrDefault(Function(B) Result <> DialogResult.None AndAlso (B.DialogResult = Result OrElse String.Equals(B.Text.Replace("&", ""), Result.ToString, StringComparison.OrdinalIgnoreCase)))
+        Box.BeginInvoke(New Action(Sub() If Button IsNot Nothing Then Button.PerformClick() Else Box.Close()))
     End Sub
 
     ''' <summary>Lets the window's queued work (layouts, posted calls) run.</summary>
@@ -135,19 +172,23 @@ Public Class UserActions
 
     ''' <summary>Clicks a check box (it toggles, as a user's click does).</summary>
     Public Shared Sub ClickCheckBox(ByVal Box As CheckBox)
-        GetType(CheckBox).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box, {EventArgs.Empty})
+        Raise(Box, "OnClick", EventArgs.Empty)
         Settle()
     End Sub
 
     ''' <summary>Leaves a box: it is validated (its bindings write its value back to the data).</summary>
     Public Shared Sub Leave(ByVal Box As Control)
-        Dim Raise = Sub(Name As String, Args As EventArgs) GetType(Control).GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {Args.GetType}, Nothing).Invoke(Box, {Args})
-        Raise("OnValidating", New System.ComponentModel.CancelEventArgs)
+        Raise(Box, "OnValidating", New System.ComponentModel.CancelEventArgs)
         For Each Bound As Binding In Box.DataBindings
             Bound.WriteValue()
         Next
-        Raise("OnValidated", EventArgs.Empty)
+        Raise(Box, "OnValidated", EventArgs.Empty)
         Settle()
+    End Sub
+
+    ''' <summary>Calls a control's protected event method (OnDragDrop, OnMouseDown, ...), as Windows Forms does for the user's actions.</summary>
+    Public Shared Sub Raise(ByVal Target As Control, ByVal Method As String, ByVal Args As EventArgs)
+        GetType(Control).GetMethod(Method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {Args.GetType}, Nothing).Invoke(Target, {Args})
     End Sub
 
     ''' <summary>Clicks the menu item or toolbar button of a tool (by its key) on a window's toolbars.</summary>
@@ -161,7 +202,8 @@ Public Class UserActions
         Found.PerformClick()
     End Sub
 
-    Private Shared Function FindItem(ByVal Items As ToolStripItemCollection, ByVal Key As String) As ToolStripItem
+    ''' <summary>The item of that key among the items and their drop-downs; Nothing when none.</summary>
+    Protected Shared Function FindItem(ByVal Items As ToolStripItemCollection, ByVal Key As String) As ToolStripItem
         For Each Item As ToolStripItem In Items
             If Item.Name = Key Then Return Item
             Dim DropDown = TryCast(Item, ToolStripDropDownItem)
