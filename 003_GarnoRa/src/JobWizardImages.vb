@@ -65,6 +65,9 @@ Public Class JobWizardImages
 
         ' CatID defaults to 0 when the caller omits it.
         JobCategoryUltraComboEditor.Value = CategoryID
+        ' Written into the job's row at once: Mono writes a box only when it is left, and shows the
+        ' row again (without the category) as soon as another box writes.
+        JobCategoryUltraComboEditor.DataBindings("Value").WriteValue()
         'only allow if a new record is being created and not just edited
         JobCategoryUltraComboEditor.ReadOnly = IsEdit
         ' A read-only category is drawn as plain text, with no border and no button until the

@@ -116,9 +116,6 @@ Public Class JobsTests
             Session.WhenOpen(Of JobWizardImages)(
                 Sub(F)
                     UserActions.TypeInto(UserActions.Find(Of Infragistics.Win.UltraWinEditors.UltraTextEditor)(F, "JobName"), "Product images")
-                    ' The category the wizard put in its box is gone once the name is written (Mono's bindings show
-                    ' the job's row again, which has none yet): the user picks it.
-                    UserActions.TypeInto(UserActions.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(F, "JobCategoryUltraComboEditor"), "Demo Jobs")
                     UserActions.TypeInto(UserActions.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(F, "LstSageConnections"), "Stationery & Computer Mart UK")
                     UserActions.TypeInto(UserActions.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(F, "ExportToComboEditor"), "Directory")
                     UserActions.ClickOn(F, "BtnNext")
