@@ -43,17 +43,6 @@ Public Class ProgramRunner
                 Do
                     Threading.Thread.Sleep(200)
                     For Each OpenForm As Form In Application.OpenForms.Cast(Of Form).Reverse.ToArray
-                        ' Settings are set once the program runs, so that they load from its own .exe.config.
-                        If Settings IsNot Nothing AndAlso OpenForm.Visible Then
-                            OpenForm.Invoke(New Action(
-                                Sub()
-                                    Dim ProgramSettings = CType(Program.GetTypes.First(Function(T) T.Name = "MySettings").GetProperty("Default").GetValue(Nothing), Configuration.SettingsBase)
-                                    For Each Setting As String() In Settings
-                                        ProgramSettings(Setting(0)) = Convert.ChangeType(Setting(1), ProgramSettings.Properties(Setting(0)).PropertyType)
-                                    Next
-                                End Sub))
-                            Settings = Nothing
-                        End If
                         If Clicks.Count > 0 AndAlso OpenForm.Visible AndAlso OpenForm.Enabled Then
                             Dim Item As Object = OpenForm.Controls.Find(Clicks.Peek, True).FirstOrDefault
                             For Each Strip As ToolStrip In Strips(OpenForm)
@@ -76,6 +65,18 @@ Public Class ProgramRunner
             End Sub)
         Closer.IsBackground = True
         Closer.Start()
+        ' Settings are set once the program runs (its first idle moment, after its main window has
+        ' loaded and before its timers tick), so that they load from its own .exe.config.
+        Dim SetSettings As EventHandler = Nothing
+        SetSettings =
+            Sub()
+                RemoveHandler Application.Idle, SetSettings
+                Dim ProgramSettings = CType(Program.GetTypes.First(Function(T) T.Name = "MySettings").GetProperty("Default").GetValue(Nothing), Configuration.SettingsBase)
+                For Each Setting As String() In Settings
+                    ProgramSettings(Setting(0)) = Convert.ChangeType(Setting(1), ProgramSettings.Properties(Setting(0)).PropertyType)
+                Next
+            End Sub
+        If Settings.Length > 0 Then AddHandler Application.Idle, SetSettings
         AppDomain.CurrentDomain.ExecuteAssembly(ExePath, Args)
     End Sub
 
