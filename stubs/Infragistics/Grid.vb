@@ -950,33 +950,10 @@ Namespace Infragistics.Win.UltraWinGrid
 
 #Region "Rows and cells"
     Public Class RowEnumerator
-        Implements IEnumerator
-        Private ReadOnly Items As UltraGridRow()
-        Private Position As Integer = -1
+        Inherits ItemEnumerator(Of UltraGridRow)
 
         Friend Sub New(items As UltraGridRow())
-            Me.Items = items
-        End Sub
-
-        Public ReadOnly Property Current As UltraGridRow
-            Get
-                Return Items(Position)
-            End Get
-        End Property
-
-        Private ReadOnly Property Current1 As Object Implements IEnumerator.Current
-            Get
-                Return Current
-            End Get
-        End Property
-
-        Public Function MoveNext() As Boolean Implements IEnumerator.MoveNext
-            Position += 1
-            Return Position < Items.Length
-        End Function
-
-        Public Sub Reset() Implements IEnumerator.Reset
-            Position = -1
+            MyBase.New(items)
         End Sub
     End Class
 

@@ -237,17 +237,18 @@ Namespace Infragistics.Win
         End Function
     End Class
 
-    Public Class ValueListItemEnumerator
+    ''' <summary>Walks a copy of a list of items, typed, as the lists' enumerators do.</summary>
+    Public Class ItemEnumerator(Of T)
         Implements IEnumerator
 
-        Private ReadOnly Items As List(Of ValueListItem)
+        Private ReadOnly Items As T()
         Private Position As Integer = -1
 
-        Friend Sub New(items As List(Of ValueListItem))
-            Me.Items = New List(Of ValueListItem)(items)
+        Friend Sub New(items As IEnumerable(Of T))
+            Me.Items = items.ToArray()
         End Sub
 
-        Public ReadOnly Property Current As ValueListItem
+        Public ReadOnly Property Current As T
             Get
                 Return Items(Position)
             End Get
@@ -261,11 +262,19 @@ Namespace Infragistics.Win
 
         Public Function MoveNext() As Boolean Implements IEnumerator.MoveNext
             Position += 1
-            Return Position < Items.Count
+            Return Position < Items.Length
         End Function
 
         Public Sub Reset() Implements IEnumerator.Reset
             Position = -1
+        End Sub
+    End Class
+
+    Public Class ValueListItemEnumerator
+        Inherits ItemEnumerator(Of ValueListItem)
+
+        Friend Sub New(items As List(Of ValueListItem))
+            MyBase.New(items)
         End Sub
     End Class
 
