@@ -2157,7 +2157,8 @@ Namespace Infragistics.Win.UltraWinGrid
                 ElseIf r.Owner.List IsNot Nothing AndAlso Item IsNot Nothing Then
                     r.Owner.List.Remove(Item)
                 End If
-                If Not r.Removed AndAlso (r.Owner.List Is Nothing OrElse Not TypeOf r.Owner.List Is IBindingList) Then
+                ' A bound list may tell of the removal while it still holds the item (an added DataRow under Mono).
+                If Not r.Removed AndAlso (r.Owner.List Is Nothing OrElse Not TypeOf r.Owner.List Is IBindingList OrElse Not r.Owner.List.Contains(Item)) Then
                     r.Owner.Items.Remove(r)
                     OnRowRemoved(r)
                     OnRowsChanged(r.Owner)
