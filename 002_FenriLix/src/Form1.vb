@@ -66,9 +66,11 @@ Public Class Form1
     End Sub
 
     Private Sub EditJobToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditJobToolStripMenuItem.Click, JobsListBox.DoubleClick
-        If SelectedJob() Is Nothing Then Return
+        Dim Job As DataDataSet.JobsRow = SelectedJob()
+        If Job Is Nothing Then Return
+        ' Taken before SaveData, which clears the list's selection.
         SaveData()
-        ShowJobWizard(SelectedJob.JobID)
+        ShowJobWizard(Job.JobID)
     End Sub
 
     ''' <summary>

@@ -42,6 +42,10 @@ Public Class JobWizard
 
 
         BsProductDefaults.DataSource = ProductDefaults
+        ' Mono's BindingSource clears a DataView's RowFilter when the view becomes its DataSource.
+        JobsBindingSource.Filter = "JobID=" & JobID
+        BsCustomDefaultValues.Filter = "JobID=" & JobID
+        BsProductDefaults.Filter = "JobID=" & JobID
 
     End Sub
 

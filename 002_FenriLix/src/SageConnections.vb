@@ -50,6 +50,8 @@ Public Class SageConnections
         UltraGrid1.Rows(UltraGrid1.Rows.Count - 1).Activate()
         UltraGrid1.Selected.Rows.Add(UltraGrid1.ActiveRow)
         SharedCode.AutoSetSageSettings(NewRow)
+        ' Mono's bound boxes do not show the changes made to the current row by themselves.
+        BsSageConnections.ResetBindings(False)
         FillSageCompanyPaths()
     End Sub
     Private Sub SagePath_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles SagePath.Validated
@@ -63,6 +65,8 @@ Public Class SageConnections
         If LstSageCompanys.SelectedItem IsNot Nothing AndAlso UltraGrid1.ActiveRow IsNot Nothing Then
             LstSageCompanys.BackColor = Color.Empty
             TxtSagePath.Text = CStr(LstSageCompanys.Value)
+            ' Mono does not write the read-only bound box's text into the row, so the row gets it here.
+            UltraGrid1.ActiveRow.Cells("SageAccDataPath").Value = TxtSagePath.Text
             UltraGrid1.ActiveRow.Cells("SageCompany").Value = LstSageCompanys.Text
         End If
     End Sub

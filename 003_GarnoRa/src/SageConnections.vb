@@ -71,6 +71,8 @@ Public Class SageConnections
         UltraGrid1.Rows(UltraGrid1.Rows.Count - 1).Activate()
         UltraGrid1.Selected.Rows.Add(UltraGrid1.ActiveRow)
         AutoSetSageSettings(NewRow)
+        ' Mono's bound boxes do not show the changes made to the current row by themselves.
+        BsSageConnections.ResetBindings(False)
         FillSageCompanyPaths()
     End Sub
 
@@ -109,6 +111,8 @@ Public Class SageConnections
             ' Value is the company path and Text the company name, as set by ValueMember and
             ' DisplayMember.
             TxtSagePath.Text = CStr(LstSageCompanys.Value)
+            ' Mono does not write the read-only bound box's text into the row, so the row gets it here.
+            UltraGrid1.ActiveRow.Cells("SageAccDataPath").Value = TxtSagePath.Text
             UltraGrid1.ActiveRow.Cells("SageCompany").Value = LstSageCompanys.Text
             UltraGrid1.ActiveRow.Cells("SageVersion").Value = SageSDOObjects.Shared.GetDataVersion(TxtSagePath.Text)
         End If

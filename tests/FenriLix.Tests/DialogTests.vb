@@ -4,37 +4,42 @@ Imports FenriLix
 Public Class DialogTests
 
     ''' <summary>
-    ''' Sage connections: New finds the demo company and fills the company list; OK tests every
-    ''' connection, refuses a path that does not exist, and saves the connections once all pass.
+    ''' Sage connections: New finds the demo company and fills the company list, and Delete removes
+    ''' the new connection; a company picked from another folder's list is saved once OK has tested
+    ''' every connection: while one fails (its folder gone) the dialog stays open.
     ''' </summary>
     <Fact>
     Public Sub SageConnectionsFindTheDemoCompanyAndRefuseABadPath()
-        Using Session As New ProgramSession
+        Using Session As New ProgramSession(Trial:=False)
+            Session.AddDemoCompany()
+            SaveData()
+            Dim Company As String = Path.Combine(Session.Work, "Other", "Demodata", "Accdata")
+            Directory.CreateDirectory(Company)
             Session.Show()
             Session.WhenOpen(Of SageConnections)(
                 Sub(f)
                     ProgramSession.ClickOn(f, "UltraButton1")
-                    ' Mono's CurrencyManager does not show a changed row in its bound boxes as .NET's
-                    ' does; this is what .NET shows after New.
-                    ShowCurrentRow(f)
-                    f.FillSageCompanyPaths()
                     Assert.EndsWith("Demodata\Accdata", f.TxtSagePath.Text)
                     Assert.Equal("Stationery & Computer Mart UK", CType(f.LstSageCompanys.DataSource, DataTable).Rows(0)("CompanyName"))
+                    Session.Answer("Yes")
+                    ProgramSession.ClickOn(f, "UltraButton2")
+                    Assert.Equal(1, f.UltraGrid1.Rows.Count)
+
                     ProgramSession.ClickOn(f, "UltraButton1")
-                    AppDataSet.SageConnections(1).SageAccDataPath = Path.Combine(Session.Work, "missing")
-                    ShowCurrentRow(f)
+                    TypeInto(f.SagePath, Path.Combine(Session.Work, "Other"))
+                    ClickListItem(f.LstSageCompanys, 0)
+                    Directory.Move(Company, Company & "~")
                     ProgramSession.ClickOn(f, "Button2")
                     Assert.StartsWith("The path to Sage Accounts data does not exist", Session.Messages.Last)
                     Assert.True(f.Visible)
-                    AppDataSet.SageConnections(1).SageAccDataPath = AppDataSet.SageConnections(0).SageAccDataPath
-                    ShowCurrentRow(f)
+                    Directory.Move(Company & "~", Company)
                     ProgramSession.ClickOn(f, "Button2")
                 End Sub)
             Session.Click(Session.Main.SageConnectionsToolStripMenuItem)
 
             AppDataSet = New DataDataSet
             LoadData()
-            Assert.Equal(2, AppDataSet.SageConnections.Count)
+            Assert.Equal(Company, AppDataSet.SageConnections(1).SageAccDataPath)
         End Using
     End Sub
 
@@ -56,9 +61,10 @@ Public Class DialogTests
     End Sub
 
     ''' <summary>
-    ''' New job, Add and update: the start page leads to the defaults page, whose Sage lists are read
-    ''' from the demo company (WaitingOnSage into the DataCache), then the custom defaults grid and
-    ''' Finish; the job is saved with what was entered and its product defaults.
+    ''' New job, Add and update, made after the demo job: the start page leads to the defaults page,
+    ''' whose Sage lists are read from the demo company (WaitingOnSage into the DataCache), then the
+    ''' custom defaults grid and Finish; the job is saved with what was entered and its product
+    ''' defaults, and the demo job stays as it was. Edit Job then opens the job picked in the list.
     ''' </summary>
     <Fact>
     Public Sub JobWizardMakesAnAddAndUpdateJob()
@@ -66,13 +72,16 @@ Public Class DialogTests
             Dim Company As DataDataSet.SageConnectionsRow = Session.AddDemoCompany()
             SaveData()
             Session.Show()
-            Session.WhenOpen(Of JobWizard)(
-                Sub(f)
-                    f.JobName.Text = "Products"
+            Session.Click(Session.Main.CreateDemoJobToolStripMenuItem)
+            Dim FillAndFinish =
+                Sub(f As JobWizard, Name As String)
+                    TypeInto(f.JobName, Name)
                     f.LstSageConnections.Value = Company.SageConnectionID
+                    Leave(f.LstSageConnections)
                     f.UltraComboEditor1.Value = AddUpdateRule.AddAndUpdate
+                    Leave(f.UltraComboEditor1)
                     f.UltraComboEditor3.Value = "STOCK_CODE"
-                    WriteBoxes(f)
+                    Leave(f.UltraComboEditor3)
                     ProgramSession.ClickOn(f, "BtnNext")
                     Assert.Same(f.WizardDefaults, f.Wizard1.Page)
                     Assert.Contains("Paper Products", CType(f.CategoryUltraComboEditor.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) CStr(R("NAME"))))
@@ -81,15 +90,24 @@ Public Class DialogTests
                     Assert.Same(f.WizardCustomDefaults, f.Wizard1.Page)
                     ProgramSession.ClickOn(f, "BtnNext")
                     ProgramSession.ClickOn(f, "BtnNext")
-                End Sub)
+                End Sub
+            Session.WhenOpen(Of JobWizard)(Sub(f) FillAndFinish(f, "Products"))
             Session.Click(Session.Main.NewJobToolStripMenuItem)
+            Session.Main.JobsListBox.SelectedIndex = 1
+            Session.WhenOpen(Of JobWizard)(
+                Sub(f)
+                    Assert.Equal("Products", f.JobName.Text)
+                    FillAndFinish(f, "Stock")
+                End Sub)
+            Session.Click(Session.Main.EditJobToolStripMenuItem)
 
             AppDataSet = New DataDataSet
             LoadData()
-            Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs.Single
-            Assert.Equal("Products", Job.JobName)
+            Assert.Equal({"Demo Job", "Stock"}, AppDataSet.Jobs.Select(Function(J) J.JobName))
+            Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(1)
             Assert.Equal(AddUpdateRule.AddAndUpdate, CType(Job.AddUpdateRule, AddUpdateRule))
             Assert.Single(Job.GetProductDefaultsRows)
+            Assert.NotEqual(Company.SageConnectionID, AppDataSet.Jobs(0).SageConnectionID)
         End Using
     End Sub
 
@@ -203,26 +221,32 @@ Public Class DialogTests
     End Sub
 
     ''' <summary>
-    ''' Writes every bound box of the window into its row, as leaving each box does for a user (Mono
-    ''' does not validate a box whose text a test sets).
+    ''' Leaves a box, as a user moves on from it: it is validated and its bindings write its value
+    ''' into the row (Mono does not validate a box whose value a test sets).
     ''' </summary>
-    Private Shared Sub WriteBoxes(ByVal Window As Control)
-        For Each Box As Control In Window.Controls
-            For Each Bound As Binding In Box.DataBindings
-                Bound.WriteValue()
-            Next
-            WriteBoxes(Box)
+    Private Shared Sub Leave(ByVal Box As Control)
+        Dim Raise = Sub(Method As String, Args As EventArgs) GetType(Control).GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {Args.GetType}, Nothing).Invoke(Box, {Args})
+        Raise("OnValidating", New ComponentModel.CancelEventArgs)
+        For Each Bound As Binding In Box.DataBindings
+            Bound.WriteValue()
         Next
+        Raise("OnValidated", EventArgs.Empty)
     End Sub
 
-    ''' <summary>Reads the current row into every bound box of the window.</summary>
-    Private Shared Sub ShowCurrentRow(ByVal Window As Control)
-        For Each Box As Control In Window.Controls
-            For Each Bound As Binding In Box.DataBindings
-                Bound.ReadValue()
-            Next
-            ShowCurrentRow(Box)
-        Next
+    ''' <summary>
+    ''' Clicks an item (by its position) in an editor's open list: the list selects it and then
+    ''' commits the choice, as Windows Forms does for the user's click.
+    ''' </summary>
+    Private Shared Sub ClickListItem(ByVal Editor As Infragistics.Win.UltraWinEditors.UltraComboEditor, ByVal Index As Integer)
+        Dim List As ComboBox = Editor.Controls.OfType(Of ComboBox).Single
+        List.SelectedIndex = Index
+        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(List, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Types Text into a box and leaves it.</summary>
+    Private Shared Sub TypeInto(ByVal Box As Control, ByVal Text As String)
+        Box.Text = Text
+        Leave(Box)
     End Sub
 
 End Class

@@ -8,46 +8,52 @@ Imports GarnoRa
 Public Class ConnectionsTests
 
     ''' <summary>
-    ''' Sage connections: New finds the demo company and lists the companies of its Sage folder; OK
-    ''' tests every connection, keeps the dialog open while one fails (a path without a company),
-    ''' and once all pass the main window saves them to the data file.
+    ''' Sage connections: New finds the demo company and lists the companies of its Sage folder, and
+    ''' Delete removes the new connection; a company picked from another folder's list is saved once
+    ''' OK has tested every connection: while one fails (its folder gone) the dialog stays open.
     ''' </summary>
     <Fact>
     Public Sub SageConnectionsFindTheDemoCompanyAndRefuseABadPath()
         Dim Work As String = NewWorkFolder()
         Dim Main As Form1 = OpenMain(Work)
+        ' Another company: a copy of the demo company's data in a Sage folder of its own.
+        Dim Company As String = Path.Combine(Work, "Company", "ACCDATA")
+        Directory.CreateDirectory(Company)
+        For Each DataFile As String In Directory.GetFiles(DemoCompanyPath)
+            File.Copy(DataFile, Path.Combine(Company, Path.GetFileName(DataFile)))
+        Next
         Try
             Dim User As New UserActions
             User.WhenOpen(Of SageConnections)(
                 Sub(f)
                     UserActions.ClickOn(f, "UltraButton1")
-                    ' What .NET shows after New (see ShowCurrentRow), and the company list it fills then.
-                    UserActions.ShowCurrentRow(f)
-                    f.FillSageCompanyPaths()
-                    Dim Added As DataDataSet.SageConnectionsRow = AppDataSet.SageConnections(1)
                     ' The path is written the Windows way, as the program writes it.
-                    Assert.Equal(DemoCompanyPath, Added.SageAccDataPath.Replace("\", "/"))
-                    Assert.Equal("manager", Added.UserName)
+                    Assert.Equal(DemoCompanyPath, f.TxtSagePath.Text.Replace("\", "/"))
+                    Assert.Equal("manager", f.TxtUserName.Text)
                     Dim Companies As DataTable = CType(f.LstSageCompanys.DataSource, DataTable)
                     Assert.Equal("Stationery & Computer Mart UK", Companies.Rows(0)("CompanyName"))
 
+                    User.Answer(DialogResult.Yes)
+                    UserActions.ClickOn(f, "UltraButton2")
+                    Assert.Equal(1, f.UltraGrid1.Rows.Count)
+
                     UserActions.ClickOn(f, "UltraButton1")
-                    UserActions.TypeInto(f.TxtSagePath, Work)
+                    UserActions.TypeInto(f.SagePath, Work)
+                    UserActions.ClickListItem(f.LstSageCompanys, 0)
+                    Directory.Move(Company, Company & "~")
                     UserActions.ClickOn(f, "Button2")
                     Assert.True(f.Visible)
                     Assert.Equal(DialogResult.None, f.DialogResult)
-                    Assert.NotEqual("", f.UltraGrid1.Rows(2).Cells("SageCompany").ToolTipText)
-                    Assert.Equal("", f.UltraGrid1.Rows(1).Cells("SageCompany").ToolTipText)
-
-                    User.Answer(DialogResult.Yes)
-                    UserActions.ClickOn(f, "UltraButton2")
+                    Assert.NotEqual("", f.UltraGrid1.Rows(1).Cells("SageCompany").ToolTipText)
+                    Assert.Equal("", f.UltraGrid1.Rows(0).Cells("SageCompany").ToolTipText)
+                    Directory.Move(Company & "~", Company)
                     UserActions.ClickOn(f, "Button2")
                 End Sub)
             User.Run(Sub() UserActions.ClickTool(Main, "SageConnections"))
 
             Dim Saved As New DataDataSet
             Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
-            Assert.Equal({DemoCompanyPath, DemoCompanyPath}, Saved.SageConnections.Select(Function(C) C.SageAccDataPath.Replace("\", "/")))
+            Assert.Equal({DemoCompanyPath, Company}, Saved.SageConnections.Select(Function(C) C.SageAccDataPath.Replace("\", "/")))
             Assert.Equal({"You have selected 1 row(s) for deletion." & vbCrLf & "Choose Yes to delete the row(s) or No to exit."}, User.Messages)
         Finally
             Main.Close()

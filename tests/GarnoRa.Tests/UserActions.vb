@@ -147,6 +147,17 @@ Public Class UserActions
         CType(GetType(Infragistics.Win.UltraWinEditors.EditorButton).GetField("Host", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Found), Button).PerformClick()
     End Sub
 
+    ''' <summary>
+    ''' Clicks an item (by its position) in an editor's open list: the list selects it and then
+    ''' commits the choice, as Windows Forms does for the user's click.
+    ''' </summary>
+    Public Shared Sub ClickListItem(ByVal Editor As Infragistics.Win.UltraWinEditors.UltraComboEditor, ByVal Index As Integer)
+        Dim List As ComboBox = Editor.Controls.OfType(Of ComboBox).Single
+        List.SelectedIndex = Index
+        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(List, {EventArgs.Empty})
+        Settle()
+    End Sub
+
     ''' <summary>Clicks the item (by its text) of the menu or list that is open (a cell's list, a popup menu).</summary>
     Public Shared Sub ChooseFromMenu(ByVal ItemText As String)
         Settle()
