@@ -75,8 +75,9 @@ Partial Class PreviewImage
         '
         'BindingSource1
         '
-        Me.BindingSource1.DataMember = "Images"
+        ' The source comes first: Mono's BindingSource drops a DataMember that was set before it.
         Me.BindingSource1.DataSource = Me.DataSet1
+        Me.BindingSource1.DataMember = "Images"
         '
         'UltraGrid1
         '

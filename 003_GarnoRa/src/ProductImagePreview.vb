@@ -26,7 +26,7 @@ Public Class ProductImagePreview
         Me.BindingSource1.DataSource = Me.ImageList.IMAGES
         Dim MissingImg As Integer = 0
 
-        Dim Dir As String = IO.Path.Combine(SageConnection.SageAccDataPath, "Images")
+        Dim Dir As String = IO.Path.Combine(SageConnection.SageAccDataPath, "IMAGES")
         For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In Me.UltraGrid1.Rows
             Dim imgfile As String = IO.Path.Combine(Dir, row.Cells("WEB_IMAGE_FILE").Value)
             If IO.File.Exists(imgfile) = False Then
@@ -61,7 +61,7 @@ Public Class ProductImagePreview
     End Sub
 
     Private Sub UltraGrid1_ClickCellButton(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles UltraGrid1.ClickCellButton
-        Dim Dir As String = IO.Path.Combine(SageConnection.SageAccDataPath, "Images")
+        Dim Dir As String = IO.Path.Combine(SageConnection.SageAccDataPath, "IMAGES")
         Dir = IO.Path.Combine(Dir, e.Cell.Row.Cells("WEB_IMAGE_FILE").Value)
 
         ' The file is checked again here because it can be removed after Load ran.

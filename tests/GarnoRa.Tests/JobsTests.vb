@@ -94,16 +94,18 @@ Public Class JobsTests
     End Sub
 
     ''' <summary>
-    ''' New Job (Publish Product Images) in the selected category: the images wizard goes from its
-    ''' start page to the local directory page, the image options and the thumbnails page (one
-    ''' thumbnail size added on its grid's add-row, no other job's shown), and Finish saves the new
-    ''' job beside the demo job, which stays as it was.
+    ''' New Job (Publish Product Images) in the selected category, on a Sage connection made from the
+    ''' wizard: the images wizard goes from its start page to the local directory page, the image
+    ''' options and the thumbnails page (one thumbnail size added on its grid's add-row, no other
+    ''' job's shown), and Finish saves the new job beside the demo job, which stays as it was. Its
+    ''' export previews the company's images (one shown at the job's and the thumbnail's sizes) and
+    ''' writes them to both folders.
     ''' </summary>
     <Fact>
     Public Sub NewJobAddsAProductImagesJobToALocalDirectory()
         Using Session As New MainWindowSession
-            Dim Images As String = Path.Combine(Session.Work, "Images")
-            Dim Thumbnails As String = Path.Combine(Session.Work, "Thumbnails")
+            Dim Images As String = Directory.CreateDirectory(Path.Combine(Session.Work, "Images")).FullName
+            Dim Thumbnails As String = Directory.CreateDirectory(Path.Combine(Session.Work, "Thumbnails")).FullName
             Dim Pages As New List(Of String)
             Dim ThumbnailsShown As Integer
             SharedCode.AppDataSet.ImageThumbnails.AddImageThumbnailsRow(Session.DemoJob, "Other", 50, 90, 50)
@@ -116,7 +118,16 @@ Public Class JobsTests
             Session.WhenOpen(Of JobWizardImages)(
                 Sub(F)
                     UserActions.TypeInto(UserActions.Find(Of Infragistics.Win.UltraWinEditors.UltraTextEditor)(F, "JobName"), "Product images")
-                    UserActions.TypeInto(UserActions.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(F, "LstSageConnections"), "Stationery & Computer Mart UK")
+                    Session.WhenOpen(Of SageConnections)(
+                        Sub(Connections)
+                            UserActions.ClickOn(Connections, "UltraButton1")
+                            UserActions.ClickListItem(Connections.LstSageCompanys, 0)
+                            UserActions.ClickOn(Connections, "Button2")
+                        End Sub)
+                    UserActions.ClickOn(F, "UltraButton1")
+                    Dim Connection = UserActions.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(F, "LstSageConnections")
+                    UserActions.ClickListItem(Connection, 1)
+                    UserActions.Leave(Connection)
                     UserActions.TypeInto(UserActions.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(F, "ExportToComboEditor"), "Directory")
                     UserActions.ClickOn(F, "BtnNext")
                     Pages.Add(F.Wizard1.Page.Name)
@@ -146,6 +157,28 @@ Public Class JobsTests
             Assert.Equal(1, ThumbnailsShown)
             Assert.Equal(Thumbnails, Saved.ImageThumbnails.Single(Function(T) T.JobID = Added.JobID).DirectoryPath)
             Assert.Equal(CInt(ExportTo.Csv), Saved.Jobs.Single(Function(J) J.JobName = "Customers to CSV").ExportTo)
+
+            ' Export: the preview finds every image in the company's IMAGES folder, and OK exports them.
+            Dim Statuses As New List(Of Integer)
+            Dim Sizes As New List(Of String)
+            Session.SelectNode("Job_" & Added.JobID)
+            Session.WhenOpen(Of ProductImagePreview)(
+                Sub(F)
+                    Statuses.AddRange(F.UltraGrid1.Rows.Cast(Of UltraGridRow).Select(Function(R) CInt(R.Cells("Status").Value)))
+                    Session.WhenOpen(Of PreviewImage)(
+                        Sub(Preview)
+                            Sizes.AddRange(Preview.UltraGrid1.Rows.Cast(Of UltraGridRow).Select(Function(R) CStr(R.Cells("Description").Value).Split({vbCrLf}, StringSplitOptions.None)(1)))
+                            Preview.Close()
+                        End Sub)
+                    UserActions.ClickCell(F.UltraGrid1, F.UltraGrid1.Rows(0), "Preview", True)
+                    UserActions.ClickOn(F, "UltraButton1")
+                End Sub)
+            Session.ClickTool("Export")
+            Assert.Equal({0, 0, 0}, Statuses)
+            Assert.Equal({"200 x 200", "200 x 200"}, Sizes)
+            For Each Folder In {Images, Thumbnails}
+                Assert.Equal({"ink-colour.jpg", "paper.jpg", "pen-black.png"}, Directory.GetFiles(Folder).Select(Function(File) Path.GetFileName(File)).OrderBy(Function(Name) Name))
+            Next
             Assert.Empty(Session.Messages)
         End Using
     End Sub

@@ -34,7 +34,8 @@ Namespace Exporters
     Public Shared Function GetImage(SourcePath As String, MaxWidth As Integer, MaxHeight As Integer, Commpression As Integer) As MemoryStream
 
       ' FromFile keeps the source file locked until it is disposed below.
-      Dim originalImage As Bitmap = Drawing.Image.FromFile(SourcePath)
+      ' Mono's libgdiplus opens the file itself and takes no Windows path: backslashes become this system's.
+      Dim originalImage As Bitmap = Drawing.Image.FromFile(SourcePath.Replace("\"c, IO.Path.DirectorySeparatorChar))
 
 
       Dim newSize As Size
