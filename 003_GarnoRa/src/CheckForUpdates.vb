@@ -63,7 +63,6 @@ Public Class CheckForUpdates
             Label1.Text = "Error connecting to server." & vbCrLf & vbCrLf & "ERROR:" & vbCrLf & ex.Message
             Button2.Visible = False
             LinkLabel1.Visible = False
-            iUpdatesAvalible = True
             Exit Sub
         Finally
 
@@ -82,7 +81,6 @@ Public Class CheckForUpdates
             Label1.Text = "Error connecting to server." & vbCrLf & vbCrLf & "ERROR:" & vbCrLf & ex.Message
             Button2.Visible = False
             LinkLabel1.Visible = False
-            iUpdatesAvalible = True
             Exit Sub
 
         Finally

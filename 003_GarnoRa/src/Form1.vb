@@ -178,7 +178,7 @@ Imports System.IO
         ' Where the preferences ask for it, the start checks the LiveUpdate server (refreshing the
         ' updater) and, when it offers a newer build, says so in the prompt unless that is turned off.
         If Not My.Settings.CheckForUpdatesOnStartUp Then Exit Sub
-        Dim f As New CheckForUpdates(New HostAppDetails With {.BuildNumber = My.Application.Info.Version.ToString(), .LiveUpdateKey = My.Settings.LiveUpdateKey})
+        Dim f As New CheckForUpdates(LiveUpdateHost())
         f.CheckForLiveUpdates()
         If f.UpdatesAvalible AndAlso Not My.Settings.SuppressLiveUpdatePrompt Then
             Dim Prompt As New LiveUpdatePrompt
@@ -189,7 +189,8 @@ Imports System.IO
         f.Dispose()
     End Sub
 
-    Public Sub CheckForUpdates()
+    ''' <summary>The program's details for the LiveUpdate server, with the proxy of the preferences.</summary>
+    Private Function LiveUpdateHost() As HostAppDetails
         Dim HostApp As New HostAppDetails
         HostApp.BuildNumber = My.Application.Info.Version.ToString()
 
@@ -198,13 +199,18 @@ Imports System.IO
 
         ' Proxy values are copied only when UseProxy is set; otherwise HostApp keeps its defaults.
         If My.Settings.UseProxy Then
+            ' The proxy server is the preferences' Domain box (ProxyDomain), as the HTTP exports read it.
+            HostApp.ProxyAddress = My.Settings.ProxyDomain
             HostApp.ProxyPort = My.Settings.ProxyPort
             HostApp.ProxyUsername = My.Settings.ProxyUserName
             HostApp.ProxyPassword = My.Settings.ProxyPassword
             HostApp.ProxyDomain = My.Settings.ProxyDomain
         End If
+        Return HostApp
+    End Function
 
-        Dim f As New CheckForUpdates(HostApp)
+    Public Sub CheckForUpdates()
+        Dim f As New CheckForUpdates(LiveUpdateHost())
         f.CheckForLiveUpdates()
 
         f.ShowDialog(Me)

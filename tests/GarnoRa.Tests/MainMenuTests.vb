@@ -44,6 +44,61 @@ Public Class MainMenuTests
     End Sub
 
     ''' <summary>
+    ''' The start's check goes through the proxy that the user sets in the preferences (with the
+    ''' check at start); when the proxy gives no answer the error is shown, and no Live Update prompt.
+    ''' </summary>
+    <Fact>
+    Public Sub AtStartTheCheckGoesThroughTheProxyAndAnErrorGivesNoPrompt()
+        Dim Proxy As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        Proxy.Start()
+        ' The proxy reads the request's first line and hangs up.
+        Dim Asked As Task(Of String) = Task.Run(
+            Function()
+                Using Client As Net.Sockets.TcpClient = Proxy.AcceptTcpClient(), Reader As New StreamReader(Client.GetStream)
+                    Return Reader.ReadLine()
+                End Using
+            End Function)
+        Dim Windows As New List(Of String)
+        ' Not a loopback address, which Mono never sends through a proxy.
+        Dim Url As String = "http://" & Net.Dns.GetHostName() & ":1/LiveUpdate.asmx"
+        Using Session As New MainWindowSession
+            Dim Settings As GarnoRa.My.MySettings = GarnoRa.My.MySettings.Default
+            Dim Names As String() = {"CheckForUpdatesOnStartUp", "UseProxy", "ProxyDomain", "ProxyPort", "SageExporter_LiveUpdateServer_LiveUpdate"}
+            Dim Kept As Object() = Names.Select(Function(Name) Settings(Name)).ToArray
+            Settings("SageExporter_LiveUpdateServer_LiveUpdate") = Url
+            Try
+                Session.WhenOpen(Of Preferences)(
+                    Sub(F)
+                        UserActions.ClickCheckBox(F.CheckBox2)
+                        F.TabControl1.SelectedTab = F.TabControl1.Tabs(1)
+                        Application.DoEvents()
+                        UserActions.ClickCheckBox(F.ChkUseProxy)
+                        UserActions.TypeInto(F.TextBox5, "127.0.0.1")
+                        UserActions.TypeInto(F.TextBox4, CStr(CType(Proxy.LocalEndpoint, Net.IPEndPoint).Port))
+                        F.Button2.PerformClick()
+                    End Sub)
+                Session.ClickTool("Preferences")
+                Using Watcher As New WindowWatcher(Sub(Window)
+                                                       Windows.Add(Window.Text)
+                                                       Window.Close()
+                                                   End Sub)
+                    Session.Run(AddressOf Session.Main.OnLoadCheckForUpdates)
+                End Using
+                Assert.True(Asked.Wait(0), "No request reached the proxy.")
+                Assert.StartsWith("POST " & Url & " ", Asked.Result)
+                Assert.Single(Session.Messages)
+                Assert.Empty(Windows)
+            Finally
+                For i As Integer = 0 To Names.Length - 1
+                    Settings(Names(i)) = Kept(i)
+                Next
+                Settings.Save()
+                Proxy.Stop()
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The check for updates that a page offers (HtmlCheckForUpdates) opens Check for Updates; with
     ''' the LiveUpdate server out of reach it says so, in a message and in the window.
     ''' </summary>
