@@ -13,7 +13,7 @@ Public Class ImportTests
     ''' </summary>
     Private Function AddJob(ByVal Session As ProgramSession, ByVal Rule As AddUpdateRule, Optional ByVal MatchBy As String = "STOCK_CODE") As DataDataSet.JobsRow
         Dim Company As DataDataSet.SageConnectionsRow = Session.AddDemoCompany()
-        ProgramSession.Query(Company.SageAccDataPath, "INSERT INTO STOCK (STOCK_CODE, DESCRIPTION, SALES_PRICE, LOCATION, SUPPLIER_PART_NUMBER) VALUES ('PI-OLD1-X', 'Old', 1, 'Shelf 1', 'SP-OLD1')")
+        ProgramSession.Query(Company.SageAccDataPath, "INSERT INTO STOCK (STOCK_CODE, DESCRIPTION, SALES_PRICE, LOCATION, SUPPLIER_PART_NUMBER) VALUES (?, ?, ?, ?, ?)", "PI-OLD1-X", "Old", 1, "Shelf 1", "SP-OLD1")
         Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs.AddJobsRow("Import", Company.SageConnectionID, 0, True, Rule, MatchBy, "PI-", "-X")
         Dim Defaults As DataDataSet.ProductDefaultsRow = AppDataSet.ProductDefaults.NewProductDefaultsRow
         Defaults.JobID = Job.JobID
@@ -42,7 +42,7 @@ Public Class ImportTests
     End Sub
 
     Private Function Stock(ByVal Job As DataDataSet.JobsRow, ByVal Code As String) As DataRow
-        Return ProgramSession.Query(GetSageConnectionInfo(CStr(Job.SageConnectionID)).SageAccDataPath, "SELECT * FROM STOCK WHERE STOCK_CODE = '" & Code & "'").Rows.Cast(Of DataRow).SingleOrDefault
+        Return ProgramSession.Query(GetSageConnectionInfo(CStr(Job.SageConnectionID)).SageAccDataPath, "SELECT * FROM STOCK WHERE STOCK_CODE = ?", Code).Rows.Cast(Of DataRow).SingleOrDefault
     End Function
 
     ''' <summary>

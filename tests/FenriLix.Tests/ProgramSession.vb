@@ -131,11 +131,17 @@ Public Class ProgramSession
         Return Connection
     End Function
 
-    ''' <summary>Runs SQL on the company through its own ODBC connection; a query's rows come back.</summary>
-    Public Shared Function Query(ByVal Company As String, ByVal Sql As String) As DataTable
+    ''' <summary>
+    ''' Runs SQL on the company through its own ODBC connection, with Values in its "?" placeholders
+    ''' in order; a query's rows come back.
+    ''' </summary>
+    Public Shared Function Query(ByVal Company As String, ByVal Sql As String, ParamArray Values() As Object) As DataTable
         Dim Sage As New SageSDOObjects.Sage.SageConnector With {.CompanyPath = Company}
         Dim Result As New DataTable
         Using Command As New Odbc.OdbcCommand(Sql, Sage.ConnectWithODBC(10))
+            For Each Value As Object In Values
+                Command.Parameters.AddWithValue("", Value)
+            Next
             Result.Load(Command.ExecuteReader)
         End Using
         Sage.Dispose()

@@ -5,7 +5,8 @@ Public Class JobRulesTests
 
     ''' <summary>
     ''' Copy Job copies every row that belongs to the job (tables with their fields, filters and
-    ''' custom fields; thumbnails; relations), each pointed at the copy; a second copy is "(3)".
+    ''' custom fields; thumbnails; relations), each pointed at the copy, in the job's category; a
+    ''' second copy is "(3)", and the last copy is selected.
     ''' </summary>
     <Fact>
     Public Sub CopyJobCopiesEveryChildRowUnderAUniqueName()
@@ -26,6 +27,7 @@ Public Class JobRulesTests
             Dim Saved As DataDataSet = Session.SavedData
             Assert.Equal({"Customers to CSV", "Customers to CSV (2)", "Customers to CSV (3)"}, Saved.Jobs.Select(Function(J) J.JobName))
             For Each Copy As DataDataSet.JobsRow In Saved.Jobs
+                Assert.Equal(Job.CategoryID, Copy.CategoryID)
                 Dim CopyTable As DataDataSet.TableMappingRow = Copy.GetTableMappingRows.Single
                 Assert.Equal({"ACCOUNT_REF", "NAME"}, CopyTable.GetFieldMappingRows.Select(Function(F) F.FieldName))
                 Assert.Equal("K", CopyTable.GetDataFiltersRows.Single.Value)
@@ -34,6 +36,8 @@ Public Class JobRulesTests
                 Assert.Equal(CInt(SageTableIDs.Invoices), Copy.GetTableRelationsRows.Single.ChildTable)
             Next
             Assert.Equal(3, Saved.TableMapping.Select(Function(T) T.TableMappingID).Distinct.Count)
+            Assert.Equal("Job_" & Saved.Jobs(2).JobID, Session.Main.TreeView1.SelectedNodes(0).Key)
+            Assert.Empty(Session.Messages)
         End Using
     End Sub
 

@@ -220,23 +220,6 @@ Public Class JobsTests
         End Using
     End Sub
 
-    ''' <summary>Copy Job adds "Customers to CSV (2)" with the job's tables and fields, saved and selected.</summary>
-    <Fact>
-    Public Sub CopyJobAddsACopyWithItsTablesAndFields()
-        Using Session As New MainWindowSession
-            Session.SelectNode("Job_" & Session.DemoJob.JobID)
-            Session.ClickContextTool("CopyJob")
-
-            Dim Copy = Session.SavedData.Jobs.Single(Function(J) J.JobName = "Customers to CSV (2)")
-            Assert.Equal(Session.DemoJob.CategoryID, Copy.CategoryID)
-            Dim Table = Copy.GetTableMappingRows.Single
-            Assert.Equal(CInt(SageTableIDs.Customers), Table.TableID)
-            Assert.Equal({"ACCOUNT_REF", "NAME"}, Table.GetFieldMappingRows.Select(Function(F) F.FieldName))
-            Assert.Equal("Job_" & Copy.JobID, Session.Main.TreeView1.SelectedNodes(0).Key)
-            Assert.Empty(Session.Messages)
-        End Using
-    End Sub
-
     ''' <summary>Delete asks first; Yes removes the job, its tree node and its error log.</summary>
     <Fact>
     Public Sub DeleteRemovesTheJobAndItsErrorLogAfterAsking()

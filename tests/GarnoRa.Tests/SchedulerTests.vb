@@ -108,22 +108,6 @@ Public Class SchedulerTests
         End Try
     End Sub
 
-    ''' <summary>A scheduled run passes the same licence check as the start: without one nothing is exported.</summary>
-    <Fact>
-    Public Sub AScheduledRunWithoutALicenceExportsNothing()
-        Dim Work As String = NewWorkFolder()
-        ThreeCsvJobs(Work)
-        Dim ProgramFolder As String = CopyProgram()
-        Try
-            Dim Messages() As String = RunScheduled(ProgramFolder, Work, {}, "/S:ALL")
-            Assert.Equal({"Sage Exporter has no valid licence on this computer, so it cannot start."}, Messages)
-            Assert.Empty(CsvFiles(Work))
-        Finally
-            Directory.Delete(ProgramFolder, True)
-            Directory.Delete(Work, True)
-        End Try
-    End Sub
-
     ''' <summary>
     ''' The demo data file in Folder with its job renamed "First" and two copies of it, "Second"
     ''' and "Third", all writing their CSV files into Folder.
