@@ -12,7 +12,7 @@ Partial Class JobWizard
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It creates the controls, sets up the data components and the wizard, and lays out each page
-    'in its own procedure (JobWizard.9 to JobWizard.12.Designer.vb).
+    'in its own procedure (JobWizard.9 to JobWizard.17.Designer.vb).
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
