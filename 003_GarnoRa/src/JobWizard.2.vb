@@ -227,4 +227,15 @@ Partial Public Class JobWizard
         Me.DialogResult = DialogResult.OK
     End Sub
 
+    ''' <summary>
+    ''' Cancel drops the edit in progress and closes the wizard with Cancel; the caller then
+    ''' rejects the changes made to the data set.
+    ''' </summary>
+    Private Sub Wizard1_CloseFromCancel(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Wizard1.CloseFromCancel
+        BsTableMapping.CancelEdit()
+        JobsBindingSource.CancelEdit()
+
+        Me.DialogResult = DialogResult.Cancel
+    End Sub
+
 End Class
