@@ -14,15 +14,14 @@ Public Class ConnectionsTests
     ''' </summary>
     <Fact>
     Public Sub SageConnectionsFindTheDemoCompanyAndRefuseABadPath()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = OpenMain(Work)
-        ' Another company: a copy of the demo company's data in a Sage folder of its own.
-        Dim Company As String = Path.Combine(Work, "Company", "ACCDATA")
-        Directory.CreateDirectory(Company)
-        For Each DataFile As String In Directory.GetFiles(DemoCompanyPath)
-            File.Copy(DataFile, Path.Combine(Company, Path.GetFileName(DataFile)))
-        Next
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main, Work As String = Session.Work
+            ' Another company: a copy of the demo company's data in a Sage folder of its own.
+            Dim Company As String = Path.Combine(Work, "Company", "ACCDATA")
+            Directory.CreateDirectory(Company)
+            For Each DataFile As String In Directory.GetFiles(DemoCompanyPath)
+                File.Copy(DataFile, Path.Combine(Company, Path.GetFileName(DataFile)))
+            Next
             Dim User As New UserActions
             User.WhenOpen(Of SageConnections)(
                 Sub(f)
@@ -55,11 +54,7 @@ Public Class ConnectionsTests
             Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
             Assert.Equal({DemoCompanyPath, Company}, Saved.SageConnections.Select(Function(C) C.SageAccDataPath.Replace("\", "/")))
             Assert.Equal({"You have selected 1 row(s) for deletion." & vbCrLf & "Choose Yes to delete the row(s) or No to exit."}, User.Messages)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
     End Sub
 
     ''' <summary>
@@ -69,13 +64,12 @@ Public Class ConnectionsTests
     ''' </summary>
     <Fact>
     Public Sub DatabaseConnectionsTestMariaDbAndAnOdbcDataSource()
-        Dim Work As String = NewWorkFolder()
-        ' A user's ODBC data source (unixODBC reads ODBCINI) on the SQLite3 driver.
-        Dim OdbcIni As String = Path.Combine(Work, "odbc.ini")
-        File.WriteAllText(OdbcIni, "[GarnoRaTest]" & vbLf & "Driver=SQLite3" & vbLf & "Database=" & Path.Combine(Work, "target.db") & vbLf)
-        Environment.SetEnvironmentVariable("ODBCINI", OdbcIni)
-        Dim Main As Form1 = OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main, Work As String = Session.Work
+            ' A user's ODBC data source (unixODBC reads ODBCINI) on the SQLite3 driver.
+            Dim OdbcIni As String = Path.Combine(Work, "odbc.ini")
+            File.WriteAllText(OdbcIni, "[GarnoRaTest]" & vbLf & "Driver=SQLite3" & vbLf & "Database=" & Path.Combine(Work, "target.db") & vbLf)
+            Environment.SetEnvironmentVariable("ODBCINI", OdbcIni)
             Dim User As New UserActions
             User.WhenOpen(Of DatabaseConnections)(
                 Sub(f)
@@ -123,12 +117,8 @@ Public Class ConnectionsTests
             Dim Connection As DataDataSet.DatabaseConnectionsRow = AppDataSet.DatabaseConnections.Single
             Assert.Equal({"exporttest", "exporter", "exporter-pw", "127.0.0.1"}, {Connection.Database, Connection.Username, Connection.Password, Connection.Server})
             Assert.Equal(CInt(DatabaseType.MySql), Connection.DatabaseType)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Environment.SetEnvironmentVariable("ODBCINI", Nothing)
-            Directory.Delete(Work, True)
-        End Try
+        End Using
+        Environment.SetEnvironmentVariable("ODBCINI", Nothing)
     End Sub
 
     ''' <summary>
@@ -138,9 +128,8 @@ Public Class ConnectionsTests
     ''' </summary>
     <Fact>
     Public Sub FtpServersAreKeptAndAJobsUploadFolderCheckedOnTheServer()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main
             Dim User As New UserActions
             User.WhenOpen(Of FTPServers)(
                 Sub(f)
@@ -177,11 +166,7 @@ Public Class ConnectionsTests
                 End Sub)
             User.Run(Sub() UserActions.ClickTool(Main, "EditJob"))
             Assert.Equal({"The folder ""/"" exists on 127.0.0.1.", "The folder ""/no-such-folder"" was not found on 127.0.0.1."}, User.Messages)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
     End Sub
 
     ''' <summary>
@@ -191,9 +176,8 @@ Public Class ConnectionsTests
     ''' </summary>
     <Fact>
     Public Sub SageFoldersAreSearchedCheckedAndNetworkPathsWarned()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main, Work As String = Session.Work
             Dim SageFolder As String = Path.GetDirectoryName(Path.GetDirectoryName(DemoCompanyPath))
             Dim User As New UserActions
             User.WhenOpen(Of SageConnections)(
@@ -225,12 +209,8 @@ Public Class ConnectionsTests
             User.Run(Sub() UserActions.ClickTool(Main, "SageConnections"))
             Assert.Empty(User.Messages)
             Assert.Equal(1, AppDataSet.SageConnections.Count)
-        Finally
-            GarnoRa.My.MySettings.Default.HideNetworkWarning = False
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
+        GarnoRa.My.MySettings.Default.HideNetworkWarning = False
     End Sub
 
     ''' <summary>
@@ -239,9 +219,8 @@ Public Class ConnectionsTests
     ''' </summary>
     <Fact>
     Public Sub ConnectionsThatJobsUseAreNotDeleted()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main
             Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
             Job.DbConnectionID = AppDataSet.DatabaseConnections.AddDatabaseConnectionsRow("Export test", "exporttest", "exporter", "exporter-pw", "127.0.0.1", DatabaseType.MySql, 30, 3306).DbConnectionID
             AppDataSet.DatabaseConnections.AddDatabaseConnectionsRow("Unused", "unused", "", "", "127.0.0.1", DatabaseType.MySql, 30, 3306)
@@ -287,11 +266,7 @@ Public Class ConnectionsTests
             Assert.Equal(1, Saved.SageConnections.Count)
             Assert.Equal({"Export test"}, Saved.DatabaseConnections.Select(Function(C) C.ConnectionName))
             Assert.Equal(1, Saved.FTPServers.Count)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
     End Sub
 
     ''' <summary>
@@ -302,9 +277,8 @@ Public Class ConnectionsTests
     ''' </summary>
     <Fact>
     Public Sub EachConnectionTypeAsksForItsOwnDetails()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main, Work As String = Session.Work
             Dim User As New UserActions
             User.WhenOpen(Of DatabaseConnections)(
                 Sub(f)
@@ -340,23 +314,7 @@ Public Class ConnectionsTests
                 End Sub)
             Assert.Empty(AppDataSet.DatabaseConnections)
             Assert.Empty(AppDataSet.FTPServers)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
     End Sub
-
-    ''' <summary>The main window with the demo data file of Work, shown.</summary>
-    Friend Shared Function OpenMain(ByVal Work As String) As Form1
-        GiveLicence()
-        UseDemoDataFile(Work)
-        Dim Main As New Form1
-        BrowserPage.Keep(Main.WebBrowser1)
-        BrowserPage.Keep(Main.WebBrowser2)
-        Main.Show()
-        UserActions.Settle()
-        Return Main
-    End Function
 
 End Class

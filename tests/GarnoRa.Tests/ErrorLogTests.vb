@@ -12,9 +12,8 @@ Public Class ErrorLogTests
     ''' </summary>
     <Fact>
     Public Sub ErrorsAreViewedAndDismissed()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main
             Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
             Dim Log As New ExportErrors
             Log.ErrorLogs.AddErrorLogsRow("Write failed", "The disk is full.", "at CsvExporter.Export", False, "KEN001,Kenton Wholesale")
@@ -51,11 +50,7 @@ Public Class ErrorLogTests
             Assert.Equal(1, Job.LastRunErrorCount)
             Assert.Equal(Drawing.Color.Red, Main.TreeView1.GetNodeByKey("Job_" & Job.JobID).Override.NodeAppearance.ForeColor)
             Assert.Empty(User.Messages)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
     End Sub
 
     ''' <summary>
@@ -64,9 +59,8 @@ Public Class ErrorLogTests
     ''' </summary>
     <Fact>
     Public Sub DismissAsksFirstAndCancelKeepsTheLog()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main
             Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
             Dim Log As New ExportErrors
             Log.ErrorLogs.AddErrorLogsRow("Write failed", "The disk is full.", "", False, "")
@@ -96,11 +90,7 @@ Public Class ErrorLogTests
             Assert.Equal({Question, Question}, User.Messages)
             Assert.Equal(2, LoadErrorLog(Job.JobID).ErrorLogs.Count)
             Assert.Equal(2, Job.LastRunErrorCount)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
     End Sub
 
 End Class

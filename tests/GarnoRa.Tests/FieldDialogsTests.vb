@@ -16,9 +16,8 @@ Public Class FieldDialogsTests
     ''' </summary>
     <Fact>
     Public Sub FieldsAreTickedOneByOneOrAllFromTheHeader()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main
             Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
             Dim TableMappingID As Integer = AppDataSet.TableMapping(0).TableMappingID
             Dim Mapped = Function() AppDataSet.FieldMapping.Where(Function(M) M.RowState <> DataRowState.Deleted AndAlso M.TableMappingID = TableMappingID).Select(Function(M) M.FieldName).OrderBy(Function(N) N).ToArray
@@ -60,11 +59,7 @@ Public Class FieldDialogsTests
             Dim Field As DataDataSet.FieldMappingRow = Saved.FieldMapping.Single
             Assert.Equal({"ACCOUNT_REF", "Account"}, {Field.FieldName, Field.ExportAlias})
             Assert.Empty(User.Messages)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
     End Sub
 
     ''' <summary>
@@ -73,9 +68,8 @@ Public Class FieldDialogsTests
     ''' </summary>
     <Fact>
     Public Sub CustomFieldsTakeFixedValuesAndExpressions()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main
             Dim TableMappingID As Integer = AppDataSet.TableMapping(0).TableMappingID
             Dim User As New UserActions
             User.WhenOpen(Of SelectExportFields)(
@@ -101,11 +95,7 @@ Public Class FieldDialogsTests
             Dim Fields = Saved.CustomFields.Where(Function(C) C.TableMappingID = TableMappingID).Select(Function(C) String.Join("|", C.FieldName, C.Value, C.DataType, C.IsExpression))
             Assert.Equal({"Source|Sage|String|False", "Exported|{CurrentDate}|String|True"}, Fields)
             Assert.Empty(User.Messages)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
     End Sub
 
     ''' <summary>
@@ -114,9 +104,8 @@ Public Class FieldDialogsTests
     ''' </summary>
     <Fact>
     Public Sub ColumnOrderMovesAColumnWithTheSlider()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main
             Dim Table As DataDataSet.TableMappingRow = AppDataSet.TableMapping(0)
             AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Source", "Sage", "String", "None", False)
             Dim User As New UserActions
@@ -140,11 +129,7 @@ Public Class FieldDialogsTests
             Dim Saved As New DataDataSet
             Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
             Assert.Equal("Source,ACCOUNT_REF,NAME", Saved.TableMapping(0).ColumnOrder)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
     End Sub
 
     ''' <summary>
@@ -154,9 +139,8 @@ Public Class FieldDialogsTests
     ''' </summary>
     <Fact>
     Public Sub DataFiltersPreviewTheRecordsTheyLeave()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main
             Dim TableMappingID As Integer = AppDataSet.TableMapping(0).TableMappingID
             Dim User As New UserActions
             User.WhenOpen(Of FrmDataFilters)(
@@ -185,11 +169,7 @@ Public Class FieldDialogsTests
             Assert.Equal({"WHERE", "ACCOUNT_REF", "{0} LIKE '{1}%'", "K"}, {Filter.Clause, Filter.FieldName, Filter._Operator, Filter.Value})
             Assert.Equal(TableMappingID, Filter.TableMappingID)
             Assert.Empty(User.Messages)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
     End Sub
 
     ''' <summary>
@@ -199,9 +179,8 @@ Public Class FieldDialogsTests
     ''' </summary>
     <Fact>
     Public Sub RelationsLinkTheJobsTablesByTheirKeys()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main
             Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
             Dim Invoices As DataDataSet.TableMappingRow = AppDataSet.TableMapping.NewTableMappingRow
             Invoices.JobID = Job.JobID
@@ -245,11 +224,7 @@ Public Class FieldDialogsTests
             Assert.Equal({"ACCOUNT_REF", "ACCOUNT_REF"}, {Relation.ParentColumn, Relation.ChildColumn})
             Assert.True(Saved.Jobs(0).UseJoins)
             Assert.Empty(User.Messages)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
     End Sub
 
     ''' <summary>
@@ -259,9 +234,8 @@ Public Class FieldDialogsTests
     ''' </summary>
     <Fact>
     Public Sub ExportOptionsBuildASafeFileName()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main
             Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
             Dim User As New UserActions
             User.WhenOpen(Of JobWizard)(
@@ -298,11 +272,7 @@ Public Class FieldDialogsTests
             Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
             Assert.Equal({"Customers_{date}", "Clients"}, {Saved.TableMapping(0).FileNameExpression, Saved.TableMapping(0).ExportAlias})
             Assert.Empty(User.Messages)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
     End Sub
 
     ''' <summary>
@@ -312,9 +282,8 @@ Public Class FieldDialogsTests
     ''' </summary>
     <Fact>
     Public Sub DatabaseFieldsAreMatchedToTheTablesColumns()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main
             Dim Table As DataDataSet.TableMappingRow = UseDatabaseTable(30)
             Dim User As New UserActions
             User.WhenOpen(Of SelectExportFieldsDB)(
@@ -335,11 +304,7 @@ Public Class FieldDialogsTests
             Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
             Assert.Equal({"ACCOUNT_REF=ACCOUNT_REF"}, Saved.FieldMapping.Select(Function(M) M.FieldName & "=" & M.DbField))
             Assert.Empty(User.Messages)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
     End Sub
 
     ''' <summary>
@@ -349,9 +314,8 @@ Public Class FieldDialogsTests
     ''' </summary>
     <Fact>
     Public Sub DatabaseOptionsSetTheUpdateModeAndItsKeyFields()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main
             Dim Table As DataDataSet.TableMappingRow = UseDatabaseTable(60)
             For Each Field In Table.GetFieldMappingRows
                 Field.DbField = Field.FieldName
@@ -384,11 +348,7 @@ Public Class FieldDialogsTests
             Assert.Equal(CInt(DatabaseUpdateMode.InsertUpdate), Saved.TableMapping(0).DatabaseUpdateMode)
             Assert.Equal({"ACCOUNT_REF"}, Saved.FieldMapping.Where(Function(M) M.IncludeInWhereSQL).Select(Function(M) M.FieldName))
             Assert.Empty(User.Messages)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
     End Sub
 
     ''' <summary>
@@ -397,9 +357,8 @@ Public Class FieldDialogsTests
     ''' </summary>
     <Fact>
     Public Sub LastExportedTimeIsEditedFromTheDetailsPage()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main
             Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
             Job.LastExported = New Date(2024, 1, 31, 17, 0, 0).ToString
             Main.TreeView1.GetNodeByKey("Job_" & Job.JobID).Selected = True
@@ -418,11 +377,7 @@ Public Class FieldDialogsTests
             Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
             Assert.Equal(Edited, Date.Parse(Saved.Jobs(0).LastExported))
             Assert.Contains(Edited.ToString, Main.WebBrowser2.DocumentText)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
     End Sub
 
     ''' <summary>
@@ -431,9 +386,8 @@ Public Class FieldDialogsTests
     ''' </summary>
     <Fact>
     Public Sub CommonFieldsAreOfferedWhenNoneAreChosen()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main
             Dim Table As DataDataSet.TableMappingRow = AppDataSet.TableMapping(0)
             For Each Field In Table.GetFieldMappingRows
                 Field.Delete()
@@ -463,11 +417,7 @@ Public Class FieldDialogsTests
             Assert.Equal(Common, Saved.FieldMapping.Select(Function(M) M.FieldName).OrderBy(Function(N) N))
             Dim Offer As String = "As there are no fields selected yet would you like the most commonly used fields selected as a starting point"
             Assert.Equal({Offer, Offer}, User.Messages)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
     End Sub
 
     ''' <summary>
@@ -476,9 +426,8 @@ Public Class FieldDialogsTests
     ''' </summary>
     <Fact>
     Public Sub OnlyTextCustomFieldsAreFormattedAndDeleteRemovesOne()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main
             Dim Table As DataDataSet.TableMappingRow = AppDataSet.TableMapping(0)
             AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Count", "1", "Int32", "Double:c", False)
             AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Opened", "2024-03-01", "String", "DateTime:D", False)
@@ -503,11 +452,7 @@ Public Class FieldDialogsTests
             Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
             Assert.Equal({"Count Int32 None"}, Saved.CustomFields.Select(Function(C) String.Join(" ", C.FieldName, C.DataType, C.DataFormat)))
             Assert.Empty(User.Messages)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
     End Sub
 
     ''' <summary>
@@ -517,9 +462,8 @@ Public Class FieldDialogsTests
     ''' </summary>
     <Fact>
     Public Sub CustomFieldsAreFilledInThePreview()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main
             Dim Table As DataDataSet.TableMappingRow = AppDataSet.TableMapping(0)
             AppDataSet.Jobs(0).LastExported = New Date(2024, 4, 1).ToString
             AppDataSet.CustomFields.AddCustomFieldsRow(Table, "Opened", "2024-03-01", "String", "DateTime:D", False)
@@ -539,11 +483,7 @@ Public Class FieldDialogsTests
                 End Sub)
             User.Run(Sub() Main.EditFilters(Table.TableMappingID))
             Assert.Empty(User.Messages)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
     End Sub
 
     ''' <summary>
@@ -554,9 +494,8 @@ Public Class FieldDialogsTests
     ''' </summary>
     <Fact>
     Public Sub FilterRowsFollowTheirFieldsTypes()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main
             Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
             Job.LastExported = New Date(2024, 4, 1).ToString
             Dim Invoices As DataDataSet.TableMappingRow = AppDataSet.TableMapping.AddTableMappingRow(Job, SageTableIDs.Invoices, "", 1, "", 1, False, "", "", True, "")
@@ -600,11 +539,7 @@ Public Class FieldDialogsTests
             Dim Saved As New DataDataSet
             Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
             Assert.Equal({"WHERE RECORD_MODIFY_DATE {0}>={{ts '{1}'}} {lastexported}", "AND BALANCE {0}>{1} 10"}, Saved.DataFilters.Select(Function(F) String.Join(" ", F.Clause, F.FieldName, F._Operator, F.Value)))
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
     End Sub
 
     ''' <summary>
@@ -613,9 +548,8 @@ Public Class FieldDialogsTests
     ''' </summary>
     <Fact>
     Public Sub APreviewedValueBecomesAFilter()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main
             Dim User As New UserActions
             User.WhenOpen(Of FrmDataFilters)(
                 Sub(f)
@@ -633,11 +567,7 @@ Public Class FieldDialogsTests
             User.Run(Sub() Main.EditFilters(AppDataSet.TableMapping(0).TableMappingID))
             Assert.Empty(AppDataSet.DataFilters)
             Assert.Empty(User.Messages)
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
     End Sub
 
     ''' <summary>
@@ -647,9 +577,8 @@ Public Class FieldDialogsTests
     ''' </summary>
     <Fact>
     Public Sub OptionsFollowTheJobsTargetAndSageVersion()
-        Dim Work As String = NewWorkFolder()
-        Dim Main As Form1 = ConnectionsTests.OpenMain(Work)
-        Try
+        Using Session As New MainWindowSession
+            Dim Main As Form1 = Session.Main
             Dim Job As DataDataSet.JobsRow = AppDataSet.Jobs(0)
             Job.ExportTo = ExportTo.FTP
             Main.TreeView1.GetNodeByKey("Job_" & Job.JobID).Selected = True
@@ -688,11 +617,7 @@ Public Class FieldDialogsTests
                     UserActions.ClickOn(f, "Button2")
                 End Sub)
             User.Run(Sub() UserActions.ClickTool(Main, "EditJob"))
-        Finally
-            Main.Close()
-            Main.Dispose()
-            Directory.Delete(Work, True)
-        End Try
+        End Using
     End Sub
 
     ''' <summary>

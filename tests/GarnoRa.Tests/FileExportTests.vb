@@ -54,9 +54,7 @@ Public Class FileExportTests
                                                    Window.Close()
                                                End Sub
         Using Boxes As New MessageBoxAnswerer, Windows As New WindowWatcher(OnWindow)
-            Dim Main As New GarnoRa.Form1
-            BrowserPage.Keep(Main.WebBrowser1)
-            BrowserPage.Keep(Main.WebBrowser2)
+            Dim Main As GarnoRa.Form1 = NewMainWindow()
             Try
                 Main.Show()
                 Application.DoEvents()
@@ -394,9 +392,7 @@ Public Class FileExportTests
                                                Rows = CType(Preview.TabControl1.TabPages(0).Controls(0), Infragistics.Win.UltraWinGrid.UltraGrid).Rows.Count
                                                Preview.BtnOK.PerformClick()
                                            End Sub), Boxes As New MessageBoxAnswerer
-            Dim Main As New GarnoRa.Form1
-            BrowserPage.Keep(Main.WebBrowser1)
-            BrowserPage.Keep(Main.WebBrowser2)
+            Dim Main As GarnoRa.Form1 = NewMainWindow()
             Try
                 Main.Show()
                 Application.DoEvents()
@@ -455,9 +451,7 @@ Public Class FileExportTests
         Dim Progress As New List(Of String)
         Dim Shown As Boolean
         Using Boxes As New MessageBoxAnswerer
-            Dim Main As New GarnoRa.Form1
-            BrowserPage.Keep(Main.WebBrowser1)
-            BrowserPage.Keep(Main.WebBrowser2)
+            Dim Main As GarnoRa.Form1 = NewMainWindow()
             Dim Watch As GarnoRa.JobStatus.ProgressRowChangeEventHandler =
                 Sub(Sender, e)
                     If e.Row.RowState <> DataRowState.Detached AndAlso Not Progress.Contains(e.Row.Text) Then Progress.Add(e.Row.Text)

@@ -21,9 +21,7 @@ Public Class MainWindowSession
         GiveLicence()
         Data = UseDemoDataFile(Work)
         SharedCode.JobMonitor.Progress.Clear()
-        Main = New Form1
-        BrowserPage.Keep(Main.WebBrowser1)
-        BrowserPage.Keep(Main.WebBrowser2)
+        Main = NewMainWindow()
         Run(AddressOf Main.Show)
     End Sub
 

@@ -16,9 +16,7 @@ Public Class SchedulerTests
         Dim TaskName As String = "Exports " & Guid.NewGuid.ToString("N")
         Dim Tasks As New Edanmo.TaskScheduler.TaskCollection
         Dim JobTree As String = Nothing, CommandLines As New List(Of String), Properties As New List(Of String)
-        Dim Main As New GarnoRa.Form1
-        BrowserPage.Keep(Main.WebBrowser1)
-        BrowserPage.Keep(Main.WebBrowser2)
+        Dim Main As GarnoRa.Form1 = NewMainWindow()
         Try
             Main.Show()
             Application.DoEvents()

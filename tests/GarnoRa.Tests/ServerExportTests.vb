@@ -816,9 +816,7 @@ Public Class ServerExportTests
         GarnoRa.SharedCode.JobMonitor.Progress.Clear()
         Dim Shown As New List(Of String)
         Using Boxes As New MessageBoxAnswerer, Closer As New WindowCloser("ErrorViewer", "HtmlErrorViewer")
-            Dim Main As New GarnoRa.Form1
-            BrowserPage.Keep(Main.WebBrowser1)
-            BrowserPage.Keep(Main.WebBrowser2)
+            Dim Main As GarnoRa.Form1 = NewMainWindow()
             Try
                 Main.Show()
                 Application.DoEvents()

@@ -27,9 +27,7 @@ Public Class StartTests
         Dim Work As String = NewWorkFolder()
         Dim Data = UseDemoDataFile(Work)
         Using Boxes As New MessageBoxAnswerer
-            Dim Main As New GarnoRa.Form1
-            BrowserPage.Keep(Main.WebBrowser1)
-            BrowserPage.Keep(Main.WebBrowser2)
+            Dim Main As GarnoRa.Form1 = NewMainWindow()
             Try
                 Main.Show()
                 Application.DoEvents()

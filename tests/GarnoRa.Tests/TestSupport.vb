@@ -84,6 +84,14 @@ Public Module TestSupport
         Return Data
     End Function
 
+    ''' <summary>The program's main window, not shown yet, its two pages kept (BrowserPage).</summary>
+    Public Function NewMainWindow() As GarnoRa.Form1
+        Dim Main As New GarnoRa.Form1
+        BrowserPage.Keep(Main.WebBrowser1)
+        BrowserPage.Keep(Main.WebBrowser2)
+        Return Main
+    End Function
+
     ''' <summary>
     ''' Copies the built program (GarnoRa.exe, its .config, the libraries, the demo data script)
     ''' and ProgramRunner.exe into a new temporary folder, so that what the program writes beside
