@@ -550,7 +550,7 @@ Namespace Infragistics.Win.UltraWinEditors
                 For Each Row In CType(List, IEnumerable)
                     Dim DataValue = If(ValueProp Is Nothing, Row, ValueProp.GetValue(Row))
                     Dim Text = If(TextProp Is Nothing, If(ValueProp Is Nothing, Row, DataValue), TextProp.GetValue(Row))
-                    Dim Item As New ValueListItem(DataValue, If(Text Is Nothing OrElse TypeOf Text Is DBNull, "", Text.ToString())) With {.Tag = Row}
+                    Dim Item As New ValueListItem(DataValue, If(Text Is Nothing OrElse TypeOf Text Is DBNull, "", Text.ToString()))
                     RaiseEvent InitializeDataItem(Me, New InitializeDataItemEventArgs(Item))
                     NewItems.Add(Item)
                 Next

@@ -213,12 +213,10 @@ Namespace Infragistics.Win.UltraWinGrid
 
     Public Class InitializeRowEventArgs
         Inherits EventArgs
-        Public Sub New(row As UltraGridRow, reInitialize As Boolean)
+        Public Sub New(row As UltraGridRow)
             Me.Row = row
-            Me.ReInitialize = reInitialize
         End Sub
         Public ReadOnly Property Row As UltraGridRow
-        Public ReadOnly Property ReInitialize As Boolean
     End Class
 
     Public Class InitializeTemplateAddRowEventArgs
@@ -231,10 +229,6 @@ Namespace Infragistics.Win.UltraWinGrid
 
     Public Class InitializeLayoutEventArgs
         Inherits EventArgs
-        Public Sub New(layout As UltraGridLayout)
-            Me.Layout = layout
-        End Sub
-        Public ReadOnly Property Layout As UltraGridLayout
     End Class
 
     Public Class AfterSelectChangeEventArgs
@@ -1897,14 +1891,14 @@ Namespace Infragistics.Win.UltraWinGrid
             For Each r In _Rows.Items
                 r.ResetChildBands()
             Next
-            RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(_Layout))
+            RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs)
             _Rows.Reconcile(True)
             SortRows(_Rows)
             AttachRows(_Rows)
             ApplyFilter(_Rows, False)
             OnBound()
             For Each r In _Rows.Items.ToArray()
-                RaiseInitializeRow(r, False)
+                RaiseInitializeRow(r)
             Next
             OnTemplateRowNeeded()
         End Sub
@@ -1992,7 +1986,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If Not Users.Contains(rows) Then Users.Add(rows)
             If rows.ParentRow IsNot Nothing Then
                 For Each r In rows.Reconcile(True)
-                    RaiseInitializeRow(r, False)
+                    RaiseInitializeRow(r)
                 Next
             End If
         End Sub
@@ -2037,16 +2031,16 @@ Namespace Infragistics.Win.UltraWinGrid
                     Case ListChangedType.ItemChanged
                         If async Then
                             For Each r In RowSet.Reconcile(False)
-                                RaiseInitializeRow(r, False)
+                                RaiseInitializeRow(r)
                             Next
                             OnRowsChanged(RowSet)
                             For Each r In RowSet.Items.ToArray()
-                                RaiseInitializeRow(r, True)
+                                RaiseInitializeRow(r)
                             Next
                         ElseIf e.NewIndex >= 0 AndAlso e.NewIndex < list.Count Then
                             Dim Row = RowSet.FindByItem(list(e.NewIndex))
                             If Row IsNot Nothing Then
-                                RaiseInitializeRow(Row, True)
+                                RaiseInitializeRow(Row)
                                 Repaint()
                             End If
                         End If
@@ -2063,22 +2057,22 @@ Namespace Infragistics.Win.UltraWinGrid
                         ApplyFilter(RowSet, False)
                         OnRowsChanged(RowSet)
                         For Each r In Created
-                            RaiseInitializeRow(r, False)
+                            RaiseInitializeRow(r)
                         Next
                         If async Then
                             For Each r In RowSet.Items.ToArray()
-                                If Not Created.Contains(r) Then RaiseInitializeRow(r, True)
+                                If Not Created.Contains(r) Then RaiseInitializeRow(r)
                             Next
                         End If
                 End Select
             Next
         End Sub
 
-        Friend Sub RaiseInitializeRow(row As UltraGridRow, reInitialize As Boolean)
+        Friend Sub RaiseInitializeRow(row As UltraGridRow)
             If row.InInitializeRow OrElse row.Removed Then Return
             row.InInitializeRow = True
             Try
-                RaiseEvent InitializeRow(Me, New InitializeRowEventArgs(row, reInitialize))
+                RaiseEvent InitializeRow(Me, New InitializeRowEventArgs(row))
             Finally
                 row.InInitializeRow = False
             End Try
@@ -2259,7 +2253,6 @@ Namespace Infragistics.Win.UltraWinGrid
                     Dim A = r.GetCell(r.Band.Columns(Member)).AppearanceIfSet
                     If A IsNot Nothing Then Item.Appearance = A
                 End If
-                Item.Tag = r
                 Items.Add(Item)
             Next
             Return Items

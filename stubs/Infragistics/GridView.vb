@@ -574,7 +574,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim Row = Root.FindByItem(Item)
             If Row Is Nothing Then
                 For Each r In Root.Reconcile(False)
-                    RaiseInitializeRow(r, False)
+                    RaiseInitializeRow(r)
                 Next
                 Row = Root.FindByItem(Item)
             End If

@@ -1,6 +1,6 @@
 ' Stand-in for Infragistics.Win.UltraWinProgressBar, Infragistics.Win.UltraWinMaskedEdit and
 ' Infragistics.Win.AppStyling (Infragistics NetAdvantage for Windows Forms): the progress bar is a WinForms
-' ProgressBar; StyleManager.Load takes an application style library stream and keeps it, without restyling.
+' ProgressBar; StyleManager.Load reads an application style library stream, without restyling.
 
 Namespace Infragistics.Win.UltraWinProgressBar
 
@@ -31,17 +31,13 @@ Namespace Infragistics.Win.AppStyling
         Private Sub New()
         End Sub
 
-        ''' <summary>The bytes of the last style library loaded; Nothing before any.</summary>
-        Public Shared ReadOnly Property StyleLibrary As Byte()
-
         ''' <summary>Reads the style library from the stream; False when there is none (a missing resource).</summary>
         Public Shared Function Load(stream As IO.Stream) As Boolean
             If stream Is Nothing Then Return False
             Using Copy As New IO.MemoryStream()
                 stream.CopyTo(Copy)
-                _StyleLibrary = Copy.ToArray()
+                Return Copy.Length > 0
             End Using
-            Return _StyleLibrary.Length > 0
         End Function
     End Class
 

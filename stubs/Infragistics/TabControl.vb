@@ -95,10 +95,6 @@ Namespace Infragistics.Win.UltraWinTabControl
             End Get
         End Property
 
-        Public Function IndexOf(tab As UltraTab) As Integer
-            Return Tabs.IndexOf(tab)
-        End Function
-
         Default Public ReadOnly Property Item(key As String) As UltraTab
             Get
                 For Each Entry In Tabs

@@ -46,12 +46,6 @@ Namespace Infragistics.Win.UltraWinTree
 
     Public Class BeforeCheckEventArgs
         Inherits CancelEventArgs
-        Public Sub New(node As UltraTreeNode, newValue As CheckState)
-            TreeNode = node
-            Me.NewValue = newValue
-        End Sub
-        Public ReadOnly Property TreeNode As UltraTreeNode
-        Public ReadOnly Property NewValue As CheckState
     End Class
 
     Public Class SelectEventArgs
@@ -644,7 +638,7 @@ Namespace Infragistics.Win.UltraWinTree
 
         Private Sub View_BeforeCheck(sender As Object, e As TreeViewCancelEventArgs)
             If Not EventsOn Then Return
-            Dim Args As New BeforeCheckEventArgs(CType(e.Node.Tag, UltraTreeNode), If(e.Node.Checked, CheckState.Unchecked, CheckState.Checked))
+            Dim Args As New BeforeCheckEventArgs
             RaiseEvent BeforeCheck(Me, Args)
             e.Cancel = Args.Cancel
         End Sub

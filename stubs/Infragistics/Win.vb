@@ -213,9 +213,6 @@ Namespace Infragistics.Win
             End Set
         End Property
 
-        ''' <summary>Tag kept for the owner (a bound list row, for example).</summary>
-        Public Property Tag As Object
-
         Public Overrides Function ToString() As String
             Return DisplayText
         End Function
@@ -310,11 +307,6 @@ Namespace Infragistics.Win
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
 
-        Public Sub Remove(item As ValueListItem)
-            Items.Remove(item)
-            RaiseEvent Changed(Me, EventArgs.Empty)
-        End Sub
-
         Public ReadOnly Property Count As Integer
             Get
                 Return Items.Count
@@ -374,7 +366,6 @@ Namespace Infragistics.Win
 
         Public ReadOnly Property Id As Integer
         Public Property Key As String
-        Public Property SortStyle As ValueListSortStyle
 
         Public ReadOnly Property ValueListItems As ValueListItemsCollection
             Get
@@ -457,16 +448,6 @@ Namespace Infragistics.Win
             Dim Element = Me
             While Element IsNot Nothing
                 If Element.Context IsNot Nothing AndAlso (type Is Nothing OrElse type.IsInstanceOfType(Element.Context)) Then Return Element.Context
-                Element = Element.Parent
-            End While
-            Return Nothing
-        End Function
-
-        ''' <summary>The nearest ancestor (or this) of the given element type; Nothing if none.</summary>
-        Public Function GetAncestor(type As Type) As UIElement
-            Dim Element = Me
-            While Element IsNot Nothing
-                If type.IsInstanceOfType(Element) Then Return Element
                 Element = Element.Parent
             End While
             Return Nothing
