@@ -14,6 +14,8 @@ Public Class SageConnections
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' Commits values still being typed in the editors, so each row is tested with what is on
         ' screen.
+        ' Mono does not write the read-only bound box's text into the row, so the row gets it here.
+        If UltraGrid1.ActiveRow IsNot Nothing Then UltraGrid1.ActiveRow.Cells("SageAccDataPath").Value = TxtSagePath.Text
         BsSageConnections.EndEdit()
         'Test That all the users work.
         Dim AllPassed As Boolean = True

@@ -18,6 +18,8 @@ Public Class SageConnections
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' Commits pending edits in the bound editors to the current row before its cells are read
         ' below.
+        ' Mono does not write the read-only bound box's text into the row, so the row gets it here.
+        If UltraGrid1.ActiveRow IsNot Nothing Then UltraGrid1.ActiveRow.Cells("SageAccDataPath").Value = TxtSagePath.Text
         BsSageConnections.EndEdit()
         Dim Valid As Boolean = True
         Me.Cursor = Cursors.WaitCursor

@@ -458,8 +458,7 @@ Namespace Infragistics.Win.UltraWinEditors
                 Return _Value
             End Get
             Set(value As Object)
-                SetValue(value)
-                ShowValue()
+                SetValue(value, True)
             End Set
         End Property
 
@@ -469,11 +468,10 @@ Namespace Infragistics.Win.UltraWinEditors
             End Get
             Set(value As Integer)
                 If value < 0 Then
-                    SetValue(Nothing)
+                    SetValue(Nothing, True)
                 Else
-                    SetValue(_Items(value).DataValue)
+                    SetValue(_Items(value).DataValue, True)
                 End If
-                ShowValue()
             End Set
         End Property
 
@@ -491,23 +489,21 @@ Namespace Infragistics.Win.UltraWinEditors
             Set(value As String)
                 Dim Index = _Items.IndexOfText(If(value, ""))
                 If Index >= 0 Then
-                    SetValue(_Items(Index).DataValue)
+                    SetValue(_Items(Index).DataValue, True)
                 ElseIf _DropDownStyle = DropDownStyle.DropDownList OrElse String.IsNullOrEmpty(value) Then
-                    SetValue(Nothing)
+                    SetValue(Nothing, True)
                 Else
-                    SetValue(value)
+                    SetValue(value, True)
                 End If
-                ShowValue()
             End Set
         End Property
 
-        Private Sub SetValue(value As Object)
-            If ValueListItem.ValuesEqual(_Value, value) Then
-                _Value = value
-                Return
-            End If
+        ''' <summary>Takes the value; Show shows it first, so a ValueChanged handler reads it in SelectedItem and Text.</summary>
+        Private Sub SetValue(value As Object, Optional Show As Boolean = False)
+            Dim Changed As Boolean = Not ValueListItem.ValuesEqual(_Value, value)
             _Value = value
-            RaiseEvent ValueChanged(Me, EventArgs.Empty)
+            If Show Then ShowValue()
+            If Changed Then RaiseEvent ValueChanged(Me, EventArgs.Empty)
         End Sub
 
         ''' <summary>Selects the item of the current value, or shows the value as text when no item has it.</summary>
@@ -620,8 +616,7 @@ Namespace Infragistics.Win.UltraWinEditors
         Private Sub Combo_Validating(sender As Object, e As CancelEventArgs) Handles Combo.Validating
             ' LimitToList: text that names no item goes back to the selected item's text.
             If LimitToList AndAlso Combo.DropDownStyle = ComboBoxStyle.DropDown AndAlso Combo.Text <> "" AndAlso _Items.IndexOfText(Combo.Text) < 0 Then
-                SetValue(If(Combo.SelectedItem Is Nothing, Nothing, CType(Combo.SelectedItem, ValueListItem).DataValue))
-                ShowValue()
+                SetValue(If(Combo.SelectedItem Is Nothing, Nothing, CType(Combo.SelectedItem, ValueListItem).DataValue), True)
             End If
         End Sub
 

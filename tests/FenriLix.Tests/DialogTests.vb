@@ -6,7 +6,8 @@ Public Class DialogTests
     ''' <summary>
     ''' Sage connections: New finds the demo company and fills the company list, and Delete removes
     ''' the new connection; a company picked from another folder's list is saved once OK has tested
-    ''' every connection: while one fails (its folder gone) the dialog stays open.
+    ''' every connection: while one fails (its folder gone, or a Sage folder that does not exist
+    ''' typed) the dialog stays open. A New after the pick takes the demo company's name.
     ''' </summary>
     <Fact>
     Public Sub SageConnectionsFindTheDemoCompanyAndRefuseABadPath()
@@ -15,6 +16,7 @@ Public Class DialogTests
             SaveData()
             Dim Company As String = Path.Combine(Session.Work, "Other", "Demodata", "Accdata")
             Directory.CreateDirectory(Company)
+            ProgramSession.Query(Company, "UPDATE SETUP SET COMPANY_NAME = ?", "Other Company")
             Session.Show()
             Session.WhenOpen(Of SageConnections)(
                 Sub(f)
@@ -33,6 +35,16 @@ Public Class DialogTests
                     Assert.StartsWith("The path to Sage Accounts data does not exist", Session.Messages.Last)
                     Assert.True(f.Visible)
                     Directory.Move(Company & "~", Company)
+
+                    ProgramSession.ClickOn(f, "UltraButton1")
+                    Assert.Equal("Stationery & Computer Mart UK", f.UltraGrid1.ActiveRow.Cells("SageCompany").Value)
+                    Dim SageFolder As String = f.SagePath.Text
+                    TypeInto(f.SagePath, Path.Combine(Session.Work, "Missing"))
+                    ProgramSession.ClickOn(f, "Button2")
+                    Assert.StartsWith("The path to Sage Accounts data is not defined", Session.Messages.Last)
+                    Assert.True(f.Visible)
+                    TypeInto(f.SagePath, SageFolder)
+                    ClickListItem(f.LstSageCompanys, 0)
                     ProgramSession.ClickOn(f, "Button2")
                 End Sub)
             Session.Click(Session.Main.SageConnectionsToolStripMenuItem)
@@ -40,6 +52,7 @@ Public Class DialogTests
             AppDataSet = New DataDataSet
             LoadData()
             Assert.Equal(Company, AppDataSet.SageConnections(1).SageAccDataPath)
+            Assert.Equal({"Stationery & Computer Mart UK", "Other Company", "Stationery & Computer Mart UK"}, AppDataSet.SageConnections.Select(Function(C) C.SageCompany))
         End Using
     End Sub
 

@@ -10,7 +10,8 @@ Public Class ConnectionsTests
     ''' <summary>
     ''' Sage connections: New finds the demo company and lists the companies of its Sage folder, and
     ''' Delete removes the new connection; a company picked from another folder's list is saved once
-    ''' OK has tested every connection: while one fails (its folder gone) the dialog stays open.
+    ''' OK has tested every connection: while one fails (its folder gone, or a Sage folder that does
+    ''' not exist typed) the dialog stays open. A New after the pick takes no company name from it.
     ''' </summary>
     <Fact>
     Public Sub SageConnectionsFindTheDemoCompanyAndRefuseABadPath()
@@ -22,6 +23,10 @@ Public Class ConnectionsTests
             For Each DataFile As String In Directory.GetFiles(DemoCompanyPath)
                 File.Copy(DataFile, Path.Combine(Company, Path.GetFileName(DataFile)))
             Next
+            Using Sage As New SageSDOObjects.Sage.SageConnector With {.CompanyPath = Company}, Rename As New Odbc.OdbcCommand("UPDATE SETUP SET COMPANY_NAME = ?", Sage.ConnectWithODBC(10))
+                Rename.Parameters.AddWithValue("", "Other Company")
+                Rename.ExecuteNonQuery()
+            End Using
             Dim User As New UserActions
             User.WhenOpen(Of SageConnections)(
                 Sub(f)
@@ -46,13 +51,24 @@ Public Class ConnectionsTests
                     Assert.NotEqual("", f.UltraGrid1.Rows(1).Cells("SageCompany").ToolTipText)
                     Assert.Equal("", f.UltraGrid1.Rows(0).Cells("SageCompany").ToolTipText)
                     Directory.Move(Company & "~", Company)
+
+                    UserActions.ClickOn(f, "UltraButton1")
+                    Assert.Equal(DBNull.Value, f.UltraGrid1.ActiveRow.Cells("SageCompany").Value)
+                    Dim SageFolder As String = f.SagePath.Text
+                    UserActions.TypeInto(f.SagePath, Path.Combine(Work, "Missing"))
+                    UserActions.ClickOn(f, "Button2")
+                    Assert.Equal(DialogResult.None, f.DialogResult)
+                    Assert.NotEqual("", f.UltraGrid1.Rows(2).Cells("SageCompany").ToolTipText)
+                    UserActions.TypeInto(f.SagePath, SageFolder)
+                    UserActions.ClickListItem(f.LstSageCompanys, 0)
                     UserActions.ClickOn(f, "Button2")
                 End Sub)
             User.Run(Sub() UserActions.ClickTool(Main, "SageConnections"))
 
             Dim Saved As New DataDataSet
             Saved.ReadXml(GarnoRa.My.MySettings.Default.DataFilePath)
-            Assert.Equal({DemoCompanyPath, Company}, Saved.SageConnections.Select(Function(C) C.SageAccDataPath.Replace("\", "/")))
+            Assert.Equal({DemoCompanyPath, Company, DemoCompanyPath}, Saved.SageConnections.Select(Function(C) C.SageAccDataPath.Replace("\", "/")))
+            Assert.Equal({"Stationery & Computer Mart UK", "Other Company", "Stationery & Computer Mart UK"}, Saved.SageConnections.Select(Function(C) C.SageCompany))
             Assert.Equal({"You have selected 1 row(s) for deletion." & vbCrLf & "Choose Yes to delete the row(s) or No to exit."}, User.Messages)
         End Using
     End Sub
