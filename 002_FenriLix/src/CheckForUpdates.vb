@@ -27,6 +27,8 @@ Public Class CheckForUpdates
 
     Private ProductDownloadURL As String = ""
 
+    Private UpdateClient As WebClient
+
     Sub New(ByVal AppInfo As HostAppDetails)
         AppDetails = AppInfo
         ' This call is required by the Windows Form Designer.
@@ -73,9 +75,10 @@ Public Class CheckForUpdates
 
             If bLiveUpdateUpdateAvalible Then
                 Dim LiveUpdateBuf As Byte() = Server.DownloadLiveUpdateFiles()
-                Dim fs As System.IO.FileStream = System.IO.File.Create(mLiveUpdateFilePath)
-                fs.Write(LiveUpdateBuf, 0, LiveUpdateBuf.Length)
-                fs.Close()
+                Using fs As System.IO.FileStream = System.IO.File.Create(mLiveUpdateFilePath)
+                    fs.Write(LiveUpdateBuf, 0, LiveUpdateBuf.Length)
+                    fs.Close()
+                End Using
             End If
 
         Catch ex As Exception
@@ -84,9 +87,8 @@ Public Class CheckForUpdates
             Button2.Visible = False
             LinkLabel1.Visible = False
             iUpdatesAvalible = True
-            Exit Sub
-        Finally
             Server.Dispose()
+            Exit Sub
         End Try
 
 
@@ -115,7 +117,7 @@ Public Class CheckForUpdates
         End Try
 
 
-        If CLng(LatestBuildNuber.Replace(".", "")) > CLng(AppDetails.BuildNumber.Replace(".", "")) Then
+        If CompareBuildNumbers(LatestBuildNuber, AppDetails.BuildNumber) > 0 Then
 
             'The build number online is greater than the build we are currently running (allow user to update)
             Label1.Text = "Updates are avalible, click the Update Now button to download " & LatestBuildNuber
@@ -136,6 +138,17 @@ Public Class CheckForUpdates
 
     End Sub
 
+    Private Function CompareBuildNumbers(ByVal a As String, ByVal b As String) As Integer
+        Dim pa As String() = a.Split("."c)
+        Dim pb As String() = b.Split("."c)
+        For i As Integer = 0 To Math.Max(pa.Length, pb.Length) - 1
+            Dim va As Long = If(i < pa.Length, CLng(pa(i)), 0L)
+            Dim vb As Long = If(i < pb.Length, CLng(pb(i)), 0L)
+            If va <> vb Then Return va.CompareTo(vb)
+        Next
+        Return 0
+    End Function
+
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
 
         Process.Start(AppDetails.ProductHistoryUrl)
@@ -144,6 +157,7 @@ Public Class CheckForUpdates
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
+        If UpdateClient IsNot Nothing Then UpdateClient.CancelAsync()
         Close()
     End Sub
 
@@ -163,6 +177,7 @@ Public Class CheckForUpdates
         Button1.Text = "Cancel"
 
         Dim wc As New WebClient
+        UpdateClient = wc
 
         AddHandler wc.DownloadDataCompleted, AddressOf DownloadComplete
         AddHandler wc.DownloadProgressChanged, AddressOf DownloadProgressCallback
@@ -189,9 +204,17 @@ Public Class CheckForUpdates
 
     Private Sub DownloadComplete(ByVal sender As Object, ByVal e As System.Net.DownloadDataCompletedEventArgs)
 
-        If Not e.Cancelled Then
+        Dim wc As WebClient = DirectCast(sender, WebClient)
+        RemoveHandler wc.DownloadDataCompleted, AddressOf DownloadComplete
+        RemoveHandler wc.DownloadProgressChanged, AddressOf DownloadProgressCallback
+        wc.Dispose()
+        UpdateClient = Nothing
 
-            Dim TempPath As String = System.IO.Path.GetTempFileName.Replace(".tmp", "")
+        If Not e.Cancelled AndAlso e.Error Is Nothing Then
+
+            Dim TempFile As String = System.IO.Path.GetTempFileName
+            Dim TempPath As String = TempFile.Replace(".tmp", "")
+            System.IO.File.Delete(TempFile)
 
             Dim AdditonalComponetsPath As String = System.IO.Path.Combine(TempPath, "Additional Components")
             System.IO.Directory.CreateDirectory(AdditonalComponetsPath)
@@ -223,6 +246,8 @@ Public Class CheckForUpdates
             Me.Close()
             Application.Exit()
 
+        ElseIf Not e.Cancelled Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly, "Error")
         End If
 
     End Sub
