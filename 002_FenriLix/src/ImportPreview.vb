@@ -350,6 +350,7 @@ Public Class ImportPreview
                 ImportTable.AcceptChanges()
 
                 'remove any columns not mapped
+                Dim RenameTo As New Dictionary(Of DataColumn, String)
                 For colOrd As Integer = ImportTable.Columns.Count - 1 To 0 Step -1
 
                     Dim AppColOrd As FenriLix.DataDataSet.CsvMappingRow()
@@ -359,14 +360,20 @@ Public Class ImportPreview
 
                     ' The loop runs from the last column down, so RemoveAt does not shift the
                     ' columns still to be visited. Unmapped columns are dropped, and mapped ones
-                    ' are renamed to their SageField.
+                    ' are renamed to their SageField once the loop ends.
                     If AppColOrd.Length = 0 Then
                         ImportTable.Columns.RemoveAt(colOrd)
                     Else
                         'Rename column to reflect sage field name
-                        If ImportTable.Columns(colOrd).ColumnName <> AppColOrd(0).SageField Then ImportTable.Columns(colOrd).ColumnName = AppColOrd(0).SageField
+                        If ImportTable.Columns(colOrd).ColumnName <> AppColOrd(0).SageField Then
+                            RenameTo.Add(ImportTable.Columns(colOrd), AppColOrd(0).SageField)
+                            ImportTable.Columns(colOrd).ColumnName = Guid.NewGuid.ToString
+                        End If
                     End If
 
+                Next
+                For Each kv As KeyValuePair(Of DataColumn, String) In RenameTo
+                    kv.Key.ColumnName = kv.Value
                 Next
 
                 'remove any mapping rows left behind
