@@ -337,7 +337,7 @@ Partial Class JobWizard
         Me.JobName.Size = New System.Drawing.Size(228, 22)
         Me.JobName.TabIndex = 1
         Me.UltraValidator1.GetValidationSettings(Me.JobName).DataType = GetType(String)
-        Me.UltraValidator1.GetValidationSettings(Me.JobName).EmptyValueCriteria = Infragistics.Win.Misc.EmptyValueCriteria.OnlyNull
+        Me.UltraValidator1.GetValidationSettings(Me.JobName).EmptyValueCriteria = Infragistics.Win.Misc.EmptyValueCriteria.NullOrEmptyString
         Me.UltraValidator1.GetValidationSettings(Me.JobName).IsRequired = True
         Me.UltraValidator1.GetValidationSettings(Me.JobName).NotificationSettings.Caption = "Job Name"
         Me.UltraValidator1.GetValidationSettings(Me.JobName).NotificationSettings.Text = "Required"
