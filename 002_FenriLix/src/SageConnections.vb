@@ -29,6 +29,7 @@ Public Class SageConnections
             Else
                 AllPassed = False
                 Row.Appearance.Image = My.Resources._Error
+                Sage.Dispose()
                 Exit For
             End If
             Sage.Dispose()
