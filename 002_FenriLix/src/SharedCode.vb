@@ -88,13 +88,16 @@ Module SharedCode
 
         Dim DataDir As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "NorvaTor\Product Importer")
 
-        If Not IO.Directory.Exists(DataDir) Then IO.Directory.CreateDirectory(DataDir)
-        ' The file gets the encrypted passwords because they are still the current values at this
-        ' point.
-        AppDataSet.WriteXml(IO.Path.Combine(DataDir, "Data.xml"))
-        ' Brings the in-memory passwords back to plain text, so connections made after saving keep
-        ' working.
-        AppDataSet.RejectChanges()
+        Try
+            If Not IO.Directory.Exists(DataDir) Then IO.Directory.CreateDirectory(DataDir)
+            ' The file gets the encrypted passwords because they are still the current values at this
+            ' point.
+            AppDataSet.WriteXml(IO.Path.Combine(DataDir, "Data.xml"))
+        Finally
+            ' Brings the in-memory passwords back to plain text, so connections made after saving keep
+            ' working.
+            AppDataSet.RejectChanges()
+        End Try
     End Sub
 
 
@@ -361,11 +364,13 @@ Module SharedCode
             key = key.OpenSubKey("Software\Microsoft\Shared Tools\MSInfo")
             If Not key Is Nothing Then
                 oResult = key.GetValue("Path")
+                key.Close()
             End If
             If oResult Is Nothing Then
                 key = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Shared Tools Location")
                 If Not key Is Nothing Then
                     oResult = key.GetValue("MSInfo")
+                    key.Close()
                     If Not oResult Is Nothing Then
                         strPath = IO.Path.Combine(oResult.ToString(), "MSInfo32.exe")
                     End If
