@@ -5,6 +5,7 @@ Public Class CheckForUpdates
     Dim AppDetails As HostAppDetails
     Dim ProductDownloadURL As String = ""
     Private iUpdatesAvalible As Boolean
+    Private UpdateClient As WebClient
 
     Sub New(ByVal AppInfo As HostAppDetails)
 
@@ -53,9 +54,10 @@ Public Class CheckForUpdates
 
             If Success Then
                 Dim bArray As Byte() = l.DownloadLiveUpdateFiles()
-                Dim fs As FileStream = File.Create(LiveUpdateEXE)
-                fs.Write(bArray, 0, bArray.Length)
-                fs.Close()
+                Using fs As FileStream = File.Create(LiveUpdateEXE)
+                    fs.Write(bArray, 0, bArray.Length)
+                    fs.Close()
+                End Using
             End If
 
         Catch ex As Exception
@@ -63,11 +65,8 @@ Public Class CheckForUpdates
             Label1.Text = "Error connecting to server." & vbCrLf & vbCrLf & "ERROR:" & vbCrLf & ex.Message
             Button2.Visible = False
             LinkLabel1.Visible = False
-            Exit Sub
-        Finally
-
             l.Dispose()
-
+            Exit Sub
         End Try
 
         Dim LatestVersion As String = ""
@@ -89,7 +88,7 @@ Public Class CheckForUpdates
 
         End Try
 
-        If CLng(LatestVersion.Replace(".", "")) > CLng(AppDetails.BuildNumber.Replace(".", "")) Then
+        If IsNewerVersion(LatestVersion, AppDetails.BuildNumber) Then
             Label1.Text = "Updates are avalible, click the Update Now button to download " & LatestVersion
             iUpdatesAvalible = True
         Else
@@ -100,11 +99,23 @@ Public Class CheckForUpdates
         End If
     End Sub
 
+    Private Function IsNewerVersion(ByVal Latest As String, ByVal Current As String) As Boolean
+        Dim pl As String() = Latest.Split("."c)
+        Dim pc As String() = Current.Split("."c)
+        For i As Integer = 0 To Math.Max(pl.Length, pc.Length) - 1
+            Dim vl As Long = If(i < pl.Length, CLng(pl(i)), 0)
+            Dim vc As Long = If(i < pc.Length, CLng(pc(i)), 0)
+            If vl <> vc Then Return vl > vc
+        Next
+        Return False
+    End Function
+
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         Process.Start(AppDetails.ProductHistoryUrl)
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If UpdateClient IsNot Nothing Then UpdateClient.CancelAsync()
         Me.Close()
     End Sub
 
@@ -121,6 +132,7 @@ Public Class CheckForUpdates
         Button1.Text = "Cancel"
 
         Dim wclient As New WebClient
+        UpdateClient = wclient
 
         AddHandler wclient.DownloadDataCompleted, AddressOf DownloadComplete
         AddHandler wclient.DownloadProgressChanged, AddressOf DownloadProgressCallback
@@ -144,7 +156,11 @@ Public Class CheckForUpdates
         Application.DoEvents()
     End Sub
     Private Sub DownloadComplete(ByVal sender As Object, ByVal e As DownloadDataCompletedEventArgs)
-        If Not e.Cancelled Then
+        UpdateClient.Dispose()
+        UpdateClient = Nothing
+        If e.Error IsNot Nothing AndAlso Not e.Cancelled Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Exclamation, "Error")
+        ElseIf Not e.Cancelled Then
             Dim DestFile As String = Path.Combine(Path.GetTempPath, "Exporter.exe")
             My.Computer.FileSystem.WriteAllBytes(DestFile, e.Result, False)
 
