@@ -60,8 +60,8 @@ Public Class ColumnOrder
         Dim MissingFields = AvailableFields.Where(Function(items) SelectedFields.Contains(items) = False)
         Dim OrderedColumns = SelectedFields.Union(MissingFields)
 
+        Me.UltraTree1.Nodes.Clear()
         If OrderedColumns.Count > 0 Then
-            Me.UltraTree1.Nodes.Clear()
             For Each Field In OrderedColumns
                 Me.UltraTree1.Nodes.Add(Field, Field)
             Next
