@@ -170,7 +170,7 @@ Partial Public Class DataDataSet
                         Return True
                         
                     End If
-                    Return Ftp.Connect()
+                    Return False
                     
                 Case "SFTP"
                     
@@ -207,7 +207,7 @@ Partial Public Class DataDataSet
                         Return True
                         
                     End If
-                    Return Ftp.Connect()
+                    Return False
                     
                 Case "SFTP"
                     
@@ -250,6 +250,7 @@ Partial Public Class DataDataSet
                     Ghandle = SFtp.OpenDir(RemotePath)
                                 
                     If Ghandle IsNot Nothing Then
+                        SFtp.CloseHandle(Ghandle)
                         Return True
                     End If
                     
@@ -268,8 +269,9 @@ Partial Public Class DataDataSet
                     If Ftp IsNot Nothing Then
                         If Not Ftp.Disconnect() Then
                             LastErrorText = Ftp.LastErrorText
+                            Return False
                         End If
-                        Return False
+                        Return True
                     End If
                     Return True
                 Case "SFTP"

@@ -126,6 +126,11 @@ Namespace Chilkat
             End Try
         End Function
 
+        ''' <summary>Lets go of a handle from OpenDir; the stand-in's handles are folder paths and hold nothing.</summary>
+        Public Function CloseHandle(ByVal handle As String) As Boolean
+            Return True
+        End Function
+
         Public Sub Disconnect()
             If Client IsNot Nothing Then
                 Client.Dispose()
