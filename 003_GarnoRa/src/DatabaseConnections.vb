@@ -164,7 +164,12 @@ Public Class DatabaseConnections
                 mcb.Password = PasswordUltraTextEditor.Text
                 ' MySQL is the only type with the port field enabled, and its value is passed as
                 ' the port.
-                mcb.Port = CUInt(TxtPort.Text)
+                Try
+                    mcb.Port = CUInt(TxtPort.Text)
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, "Test Connection")
+                    Exit Sub
+                End Try
                 Dim mcn As New MySqlConnection(mcb.ConnectionString)
                 Try
                     mcn.Open()
