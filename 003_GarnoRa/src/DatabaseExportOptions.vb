@@ -1,12 +1,14 @@
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinEditors
 Imports system.windows.forms
+Imports System.Collections.Generic
 Public Class DatabaseExportOptions
     Dim SageSchema As SageSchema
 #Region " Windows Form Designer generated code "
     Dim TableInfo As DataDataSet.TableMappingRow
     Dim SageTableInfo As SageSchema.SageTablesRow
     Dim SageConnectionInfo As DataDataSet.SageConnectionsRow
+    Dim WhereFieldsSnapshot As New Dictionary(Of DataRow, Object())
     Public Sub New(ByVal ObjSageSchema As SageSchema, ByVal ObjTableInfo As DataDataSet.TableMappingRow)
         MyBase.New()
         Me.SageSchema = ObjSageSchema
@@ -22,7 +24,11 @@ Public Class DatabaseExportOptions
         ' Rebinding to filtered views of the shared AppDataSet means edits go to that table's
         ' shared rows, not to the designer's DataDataSet.
         BsTables.DataSource = New DataView(SharedCode.AppDataSet.TableMapping, "TableMappingID=" & TableInfo.TableMappingID, "", DataViewRowState.CurrentRows)
-        BsWhereFields.DataSource = New DataView(SharedCode.AppDataSet.FieldMapping, "TableMappingID=" & TableInfo.TableMappingID, "", DataViewRowState.CurrentRows)
+        Dim WhereView As New DataView(SharedCode.AppDataSet.FieldMapping, "TableMappingID=" & TableInfo.TableMappingID, "", DataViewRowState.CurrentRows)
+        BsWhereFields.DataSource = WhereView
+        For Each Drv As DataRowView In WhereView
+            WhereFieldsSnapshot(Drv.Row) = Drv.Row.ItemArray
+        Next
         ' Mono's BindingSource clears a DataView's RowFilter when the view becomes its DataSource.
         BsTables.Filter = "TableMappingID=" & TableInfo.TableMappingID
         BsWhereFields.Filter = "TableMappingID=" & TableInfo.TableMappingID
@@ -51,6 +57,12 @@ Public Class DatabaseExportOptions
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         BsTables.CancelEdit()
         BsWhereFields.CancelEdit()
+        For Each Entry As KeyValuePair(Of DataRow, Object()) In WhereFieldsSnapshot
+            If Entry.Key.RowState = DataRowState.Detached OrElse Entry.Key.RowState = DataRowState.Deleted Then Continue For
+            For i As Integer = 0 To Entry.Value.Length - 1
+                If Not Entry.Key.Table.Columns(i).ReadOnly AndAlso Not Object.Equals(Entry.Key(i), Entry.Value(i)) Then Entry.Key(i) = Entry.Value(i)
+            Next
+        Next
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub
