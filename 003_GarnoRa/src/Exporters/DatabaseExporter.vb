@@ -56,6 +56,10 @@ Public Class DatabaseExporter
         End Get
     End Property
 
+    Private Function ParamToken(ByVal Name As String) As String
+        Return Name.Replace(" ", "_")
+    End Function
+
     Public ReadOnly Property DatabaseType As DatabaseType
         Get
             Return CType(_ConnectionInfo.DatabaseType, DatabaseType)
@@ -214,7 +218,7 @@ Public Class DatabaseExporter
                 Case GarnoRa.DatabaseType.Odbc
                     where.Add(OpenDelim + f.DbField + CloseDelim + "=?")
                 Case Else
-                    where.Add(OpenDelim + f.DbField + CloseDelim + "=@WP_" + f.DbField)
+                    where.Add(OpenDelim + f.DbField + CloseDelim + "=@WP_" + ParamToken(f.DbField))
             End Select
         Next
 
@@ -239,7 +243,7 @@ Public Class DatabaseExporter
             ' Each parameter's DbType comes from the schema field matched by TableID and NameOdbc.
             ' A mapping with no schema entry throws on (0).
             Dim sr As SageSchema.SageFieldsRow = SageSchema.SageFields.Select("TableID=" & ExportTable.TableID & " AND NameOdbc='" & f.FieldName & "'")(0)
-            AddParameter(cmd, "@WP_" + f.DbField, GetDbType(sr.DataType))
+            AddParameter(cmd, "@WP_" + ParamToken(f.DbField), GetDbType(sr.DataType))
         Next
 
         Return cmd
@@ -263,7 +267,7 @@ Public Class DatabaseExporter
                 Case GarnoRa.DatabaseType.Odbc
                     vals.Add("?")
                 Case Else
-                    vals.Add("@" + f.DbField)
+                    vals.Add("@" + ParamToken(f.DbField))
             End Select
         Next
         sb += OpenDelim + String.Join(CloseDelim + "," + OpenDelim, cols.ToArray()) + CloseDelim + ")"
@@ -284,7 +288,7 @@ Public Class DatabaseExporter
 
         For Each f In Fields
             Dim sr As SageSchema.SageFieldsRow = SageSchema.SageFields.Select("TableID=" & ExportTable.TableID & " AND NameOdbc='" & f.FieldName & "'")(0)
-            AddParameter(cmd, "@" + f.DbField, GetDbType(sr.DataType))
+            AddParameter(cmd, "@" + ParamToken(f.DbField), GetDbType(sr.DataType))
         Next
 
         Return cmd
@@ -305,7 +309,7 @@ Public Class DatabaseExporter
                 Case GarnoRa.DatabaseType.Odbc
                     update.Add(OpenDelim + f.DbField + CloseDelim + "=?")
                 Case Else
-                    update.Add(OpenDelim + f.DbField + CloseDelim + "=@" + f.DbField)
+                    update.Add(OpenDelim + f.DbField + CloseDelim + "=@" + ParamToken(f.DbField))
             End Select
 
         Next
@@ -318,7 +322,7 @@ Public Class DatabaseExporter
                 Case Else
                     ' The "@WP_" prefix keeps a where parameter apart from the SET parameter of
                     ' the same field, since a field can be both updated and used as a key.
-                    where.Add(OpenDelim + f.DbField + CloseDelim + "=@WP_" + f.DbField)
+                    where.Add(OpenDelim + f.DbField + CloseDelim + "=@WP_" + ParamToken(f.DbField))
             End Select
 
         Next
@@ -349,12 +353,12 @@ Public Class DatabaseExporter
         ' binds "?" by position and ignores the names.
         For Each f In Fields
             Dim sr As SageSchema.SageFieldsRow = SageSchema.SageFields.Select("TableID=" & ExportTable.TableID & " AND NameOdbc='" & f.FieldName & "'")(0)
-            AddParameter(cmd, "@" + f.DbField, GetDbType(sr.DataType))
+            AddParameter(cmd, "@" + ParamToken(f.DbField), GetDbType(sr.DataType))
         Next
 
         For Each f In WhereFields
             Dim srw As SageSchema.SageFieldsRow = SageSchema.SageFields.Select("TableID=" & ExportTable.TableID & " AND NameOdbc='" & f.FieldName & "'")(0)
-            AddParameter(cmd, "@WP_" + f.DbField, GetDbType(srw.DataType))
+            AddParameter(cmd, "@WP_" + ParamToken(f.DbField), GetDbType(srw.DataType))
         Next
 
         Return cmd
@@ -383,10 +387,9 @@ Public Class DatabaseExporter
                 FieldName = FieldName.Substring(1)
             End If
 
-            ' Looks up the mapping by DbField within this table mapping, so every parameter name
-            ' must strip down to a mapped DbField; a name with no match makes Select return
-            ' nothing and indexing (0) throws.
-            Dim fm = CType(AppDataSet.FieldMapping.Select("TableMappingID=" + CStr(ExportTable.TableMappingID) + " AND DbField='" + FieldName + "'")(0), DataDataSet.FieldMappingRow)
+            ' Looks up the mapping within this table mapping whose DbField gives this parameter
+            ' name; a name with no match leaves fm as Nothing and reading it throws.
+            Dim fm = CType(Array.Find(AppDataSet.FieldMapping.Select("TableMappingID=" + CStr(ExportTable.TableMappingID)), Function(r As DataRow) ParamToken(CType(r, DataDataSet.FieldMappingRow).DbField) = FieldName), DataDataSet.FieldMappingRow)
 
             Select Case DatabaseType
                 Case GarnoRa.DatabaseType.Access
@@ -459,6 +462,7 @@ Public Class DatabaseExporter
                     ' Export Data
                     Connection = GetConnection()
                     Connection.Open()
+                    Try
 
                     For Each ExportTable In ExportTables
                         ' Select(...)(0) throws if the mapped TableID has no schema table.
@@ -551,6 +555,9 @@ Public Class DatabaseExporter
                         Next
 
                     Next
+                    Finally
+                        If Connection.State = ConnectionState.Open Then Connection.Close()
+                    End Try
 
                 End If
 
