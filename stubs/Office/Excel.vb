@@ -17,6 +17,9 @@ Namespace Excel
 
         Public Property Visible() As Boolean
 
+        ''' <summary>Whether Quit would ask to save; the stand-in never asks.</summary>
+        Public Property DisplayAlerts() As Boolean = True
+
         Public ReadOnly Property Workbooks() As Workbooks
             Get
                 Return _workbooks

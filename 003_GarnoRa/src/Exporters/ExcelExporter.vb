@@ -135,6 +135,7 @@ Namespace Exporters
                             ' tables instead of restarting at 0 for each one.
                             Dim CurrentRow As Integer = 0 'Persistent line for Joined data and Separated Worksheets
 
+                            Try
                             'Create Object
                             objExcel = CreateObject("Excel.Application")
                             objExcel.Visible = False 'TRUE When debugging
@@ -148,8 +149,9 @@ Namespace Exporters
                                 End SyncLock
                                 Application.DoEvents()
                                 ' Workbook now refers to this second workbook. The one added above
-                                ' stays open in the Excel instance.
+                                ' is closed first.
                                 If Job.SeparateFiles Then
+                                    Workbook.Close(False)
                                     Workbook = objExcel.Workbooks.Add
                                 End If
 
@@ -168,8 +170,8 @@ Namespace Exporters
                                             ' Excel stores it as text and keeps the zero instead
                                             ' of converting it to 123. Any value starting with "0"
                                             ' and longer than one character gets this treatment,
-                                            ' including "0.5".
-                                            If IsNumeric(TempRowCol) AndAlso TempRowCol.StartsWith("0") AndAlso TempRowCol.Length > 1 Then
+                                            ' except a decimal fraction such as "0.5".
+                                            If IsNumeric(TempRowCol) AndAlso TempRowCol.StartsWith("0") AndAlso TempRowCol.Length > 1 AndAlso Not TempRowCol.StartsWith("0" & Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator) Then
                                                 ' Data row index 0 goes to worksheet row 2, because
                                                 ' row 1 holds the headers and Excel rows and columns
                                                 ' are 1-based.
@@ -249,7 +251,7 @@ Namespace Exporters
                                         For Each objRow As DataRow In SageData.Tables(ExportTableName).Rows
                                             For intColumnCount As Integer = 0 To .Columns.Count - 1
                                                 Dim TempRowCol As String = "" & objRow(.Columns(intColumnCount).ColumnName)
-                                                If IsNumeric(TempRowCol) AndAlso TempRowCol.StartsWith("0") AndAlso TempRowCol.Length > 1 Then
+                                                If IsNumeric(TempRowCol) AndAlso TempRowCol.StartsWith("0") AndAlso TempRowCol.Length > 1 AndAlso Not TempRowCol.StartsWith("0" & Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator) Then
                                                     Worksheet.Cells(.Rows.IndexOf(objRow) + 2, intColumnCount + 1).Value = CStr("'" & objRow(.Columns(intColumnCount).ColumnName))
                                                 Else
                                                     Worksheet.Cells(.Rows.IndexOf(objRow) + 2, intColumnCount + 1).Value = CStr("" & objRow(.Columns(intColumnCount).ColumnName))
@@ -329,6 +331,17 @@ Namespace Exporters
                                     End Try
                                 End If
                             End If
+                            Catch
+                                ' Unsaved workbooks are discarded without a prompt so the hidden
+                                ' instance can exit before the exception is passed on.
+                                If objExcel IsNot Nothing Then
+                                    objExcel.DisplayAlerts = False
+                                    objExcel.Quit()
+                                    ReleaseComObject(objExcel)
+                                    objExcel = Nothing
+                                End If
+                                Throw
+                            End Try
                         End If
                     End If
                 End If
