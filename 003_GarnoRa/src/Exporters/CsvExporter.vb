@@ -91,6 +91,7 @@ Public Class CsvExporter
                     ' export does not wait on it.
                     Dim Worker As New Threading.Thread(Sub()
                                                            ExportProcess.Start()
+                                                           ExportProcess.Dispose()
                                                        End Sub)
                     Worker.Start()
                 End If
@@ -150,6 +151,7 @@ Public Class CsvExporter
                         ExportProcess.StartInfo.FileName = FileName
                         Dim Worker As New Threading.Thread(Sub()
                                                                ExportProcess.Start()
+                                                               ExportProcess.Dispose()
                                                            End Sub)
                         Worker.Start()
                     End If

@@ -78,7 +78,13 @@ Public Class ExtensionExporter : Inherits BaseExporter
                                     P.StartInfo.FileName = FileName
                                     ' Starting the file's program on its own thread keeps the
                                     ' export from waiting on the launch.
-                                    Dim StartProgramThread As New Thread(Sub() P.Start)
+                                    Dim StartProgramThread As New Thread(Sub()
+                                                                             Try
+                                                                                 P.Start()
+                                                                             Finally
+                                                                                 P.Dispose()
+                                                                             End Try
+                                                                         End Sub)
                                     StartProgramThread.Start()
                                 End If
                             End If

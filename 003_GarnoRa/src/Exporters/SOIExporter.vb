@@ -103,7 +103,10 @@ Namespace Exporters
                         'Now open the XML file
                         Dim pr As New Process()
                         pr.StartInfo.FileName = FileName
-                        Dim t1 As New Thread(AddressOf pr.Start)
+                        Dim t1 As New Thread(Sub()
+                                                 pr.Start()
+                                                 pr.Dispose()
+                                             End Sub)
                         t1.Start()
                     End If
                 End If

@@ -116,7 +116,10 @@ Namespace Exporters
                 If HasUI And Job.OpenFileAfterExport Then
                     Dim proc As New System.Diagnostics.Process
                     proc.StartInfo.FileName = OutputFile
-                    Dim t As New System.Threading.Thread(Sub() proc.Start())
+                    Dim t As New System.Threading.Thread(Sub()
+                                                             proc.Start()
+                                                             proc.Dispose()
+                                                         End Sub)
                     t.Start()
                 End If
             End If
