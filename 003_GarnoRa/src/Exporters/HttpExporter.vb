@@ -26,6 +26,7 @@ Public Class HttpExporter
     ''' </summary>
     Public Overrides Sub Export()
         LogBuilder.AppendLine("Job """ & Job.JobName & """ HttpExporter Export()")
+        Dim http As Chilkat.Http = Nothing
         ' Cancel is checked before and after fetching data, so a cancel during the fetch stops
         ' before any request is built.
         If Not ProgressRow.Cancel Then
@@ -68,7 +69,7 @@ Public Class HttpExporter
                     Dim Tables As Integer = 0
                     Dim RecordsDone As Integer = 0
 
-                    Dim http = New Chilkat.Http()
+                    http = New Chilkat.Http()
                     Dim success As Boolean = http.UnlockComponent("YOUR_CHILKAT_HTTP_UNLOCK_CODE")
                     http.EnableEvents = True
                     Dim req = New Chilkat.HttpRequest
@@ -144,8 +145,8 @@ Public Class HttpExporter
                                         ' The same request object is reused for every record, so
                                         ' each column is removed before it is re-added. Without
                                         ' that, a parameter would hold values from earlier rows.
-                                        ' Columns of an earlier table with names this table lacks
-                                        ' are not removed. PageUsername and PagePassword stay on
+                                        ' Columns of an earlier table are removed once that table
+                                        ' is done. PageUsername and PagePassword stay on
                                         ' every request.
                                         req.RemoveParam(col.ColumnName)
                                         ' Concatenating with "" turns DBNull into an empty string,
@@ -173,13 +174,13 @@ Public Class HttpExporter
                                             'fix ampersands
                                             If Not resp.BodyStr.StartsWith("<?xml version=""1.0"" standalone=""yes""?>", StringComparison.CurrentCultureIgnoreCase) Then Throw New System.Exception("Invalid XML")
                                             If resp.BodyStr.IndexOf("<ExportErrors", StringComparison.CurrentCultureIgnoreCase) = -1 Then Throw New System.Exception("Invalid XML")
-                                            ' Every "&" is escaped first, then any "&amp;amp;"
-                                            ' that produced is collapsed, so text already written
+                                            ' Only an "&" that does not already start an XML
+                                            ' entity is escaped, so text already written
                                             ' as "&amp;" survives once. For example, "A & B &amp;
                                             ' C" becomes "A &amp; B &amp; C". Other entities such
-                                            ' as "&lt;" become "&amp;lt;" and read back as literal
-                                            ' text.
-                                            Dim strXml = resp.BodyStr.Replace("&", "&amp;").Replace("&amp;amp;", "&amp;")
+                                            ' as "&lt;" are kept and read back as the characters
+                                            ' they stand for.
+                                            Dim strXml = System.Text.RegularExpressions.Regex.Replace(resp.BodyStr, "&(?!(?:amp|lt|gt|quot|apos|#[0-9]+|#x[0-9a-fA-F]+);)", "&amp;")
                                             Dim doc As New System.Xml.XmlDocument
                                             ' LoadXml throws on malformed XML, which routes the
                                             ' response to the catch before the DataSet read.
@@ -256,7 +257,7 @@ Public Class HttpExporter
                                                 'fix ampersands
                                                 If Not resp.BodyStr.StartsWith("<?xml version=""1.0"" standalone=""yes""?>", StringComparison.CurrentCultureIgnoreCase) Then Throw New System.Exception("Invalid XML")
                                                 If resp.BodyStr.IndexOf("<ExportErrors", StringComparison.CurrentCultureIgnoreCase) = -1 Then Throw New System.Exception("Invalid XML")
-                                                Dim strXml = resp.BodyStr.Replace("&", "&amp;").Replace("&amp;amp;", "&amp;")
+                                                Dim strXml = System.Text.RegularExpressions.Regex.Replace(resp.BodyStr, "&(?!(?:amp|lt|gt|quot|apos|#[0-9]+|#x[0-9a-fA-F]+);)", "&amp;")
                                                 Dim doc As New System.Xml.XmlDocument
                                                 doc.LoadXml(strXml)
                                                 Dim errorLogs = New ExportErrors
@@ -280,6 +281,9 @@ Public Class HttpExporter
                                             ProgressRow.Value = Math.Round(RecordsDone / TotalRecordCount * 100, 2)
                                         End SyncLock
                                         Application.DoEvents()
+                                    Next
+                                    For Each col As DataColumn In SageData.Tables(TableName).Columns
+                                        req.RemoveParam(col.ColumnName)
                                     Next
                                 Next
                             End If
@@ -341,7 +345,7 @@ Public Class HttpExporter
                                             'fix ampersands
                                             If Not resp.BodyStr.StartsWith("<?xml version=""1.0"" standalone=""yes""?>", StringComparison.CurrentCultureIgnoreCase) Then Throw New System.Exception("Invalid XML")
                                             If resp.BodyStr.IndexOf("<ExportErrors", StringComparison.CurrentCultureIgnoreCase) = -1 Then Throw New System.Exception("Invalid XML")
-                                            Dim strXml = resp.BodyStr.Replace("&", "&amp;").Replace("&amp;amp;", "&amp;")
+                                            Dim strXml = System.Text.RegularExpressions.Regex.Replace(resp.BodyStr, "&(?!(?:amp|lt|gt|quot|apos|#[0-9]+|#x[0-9a-fA-F]+);)", "&amp;")
                                             Dim doc As New System.Xml.XmlDocument
                                             doc.LoadXml(strXml)
                                             Dim errorLogs = New ExportErrors
@@ -416,7 +420,7 @@ Public Class HttpExporter
                                             'fix ampersands
                                             If Not resp.BodyStr.StartsWith("<?xml version=""1.0"" standalone=""yes""?>", StringComparison.CurrentCultureIgnoreCase) Then Throw New System.Exception("Invalid XML")
                                             If resp.BodyStr.IndexOf("<ExportErrors", StringComparison.CurrentCultureIgnoreCase) = -1 Then Throw New System.Exception("Invalid XML")
-                                            Dim strXml = resp.BodyStr.Replace("&", "&amp;").Replace("&amp;amp;", "&amp;")
+                                            Dim strXml = System.Text.RegularExpressions.Regex.Replace(resp.BodyStr, "&(?!(?:amp|lt|gt|quot|apos|#[0-9]+|#x[0-9a-fA-F]+);)", "&amp;")
                                             Dim doc As New System.Xml.XmlDocument
                                             doc.LoadXml(strXml)
                                             Dim errorLogs = New ExportErrors
@@ -471,7 +475,7 @@ Public Class HttpExporter
                                         'fix ampersands
                                         If Not resp.BodyStr.StartsWith("<?xml version=""1.0"" standalone=""yes""?>", StringComparison.CurrentCultureIgnoreCase) Then Throw New System.Exception("Invalid XML")
                                         If resp.BodyStr.IndexOf("<ExportErrors", StringComparison.CurrentCultureIgnoreCase) = -1 Then Throw New System.Exception("Invalid XML")
-                                        Dim strXml = resp.BodyStr.Replace("&", "&amp;").Replace("&amp;amp;", "&amp;")
+                                        Dim strXml = System.Text.RegularExpressions.Regex.Replace(resp.BodyStr, "&(?!(?:amp|lt|gt|quot|apos|#[0-9]+|#x[0-9a-fA-F]+);)", "&amp;")
                                         Dim doc As New System.Xml.XmlDocument
                                         doc.LoadXml(strXml)
                                         Dim errorLogs = New ExportErrors
@@ -538,7 +542,7 @@ Public Class HttpExporter
                                         'fix ampersands
                                         If Not resp.BodyStr.StartsWith("<?xml version=""1.0"" standalone=""yes""?>", StringComparison.CurrentCultureIgnoreCase) Then Throw New System.Exception("Invalid XML")
                                         If resp.BodyStr.IndexOf("<ExportErrors", StringComparison.CurrentCultureIgnoreCase) = -1 Then Throw New System.Exception("Invalid XML")
-                                        Dim strXml = resp.BodyStr.Replace("&", "&amp;").Replace("&amp;amp;", "&amp;")
+                                        Dim strXml = System.Text.RegularExpressions.Regex.Replace(resp.BodyStr, "&(?!(?:amp|lt|gt|quot|apos|#[0-9]+|#x[0-9a-fA-F]+);)", "&amp;")
                                         Dim doc As New System.Xml.XmlDocument
                                         doc.LoadXml(strXml)
                                         Dim errorLogs = New ExportErrors
@@ -604,7 +608,7 @@ Public Class HttpExporter
                                             'fix ampersands
                                             If Not resp.BodyStr.StartsWith("<?xml version=""1.0"" standalone=""yes""?>", StringComparison.CurrentCultureIgnoreCase) Then Throw New System.Exception("Invalid XML")
                                             If resp.BodyStr.IndexOf("<ExportErrors", StringComparison.CurrentCultureIgnoreCase) = -1 Then Throw New System.Exception("Invalid XML")
-                                            Dim strXml = resp.BodyStr.Replace("&", "&amp;").Replace("&amp;amp;", "&amp;")
+                                            Dim strXml = System.Text.RegularExpressions.Regex.Replace(resp.BodyStr, "&(?!(?:amp|lt|gt|quot|apos|#[0-9]+|#x[0-9a-fA-F]+);)", "&amp;")
                                             Dim doc As New System.Xml.XmlDocument
                                             doc.LoadXml(strXml)
                                             Dim errorLogs = New ExportErrors
@@ -633,6 +637,7 @@ Public Class HttpExporter
         End If
 ' Every path, including cancels through GoTo, ends here so CleanUp and WriteLog always run.
 FinishUp:
+        If http IsNot Nothing Then http.Dispose()
         CleanUp(True)
         WriteLog()
     End Sub
