@@ -94,7 +94,8 @@ Namespace Exporters
                     Dim XmlDoc As New XmlDocument
                     XmlDoc.LoadXml(SageData.GetXml)
                     Dim EmptyNodes As Xml.XmlNodeList = XmlDoc.SelectNodes("//*[not(node())]")
-                    For Each emo As XmlNode In EmptyNodes
+                    For i As Integer = EmptyNodes.Count - 1 To 0 Step -1
+                        Dim emo As XmlNode = EmptyNodes(i)
                         emo.ParentNode.RemoveChild(emo)
                     Next
                     XmlDoc.Save(FileName)
