@@ -208,8 +208,10 @@ Namespace Exporters
             Else
                 WordAppPtr.Quit()
             End If
+            WordAppPtr = Nothing
 
 FinalizeAndReturn:  'Finished
+            If WordAppPtr IsNot Nothing Then WordAppPtr.Quit()
             CleanUp(True)
             WriteLog()
         End Sub
