@@ -97,7 +97,13 @@ Namespace Exporters
                         proc.StartInfo.FileName = OutputFile
                         ' The file opens in its associated application on a separate thread, so
                         ' the export does not wait for it.
-                        Dim t As New System.Threading.Thread(Sub() proc.Start())
+                        Dim t As New System.Threading.Thread(Sub()
+                                                                  Try
+                                                                      proc.Start()
+                                                                  Finally
+                                                                      proc.Dispose()
+                                                                  End Try
+                                                              End Sub)
                         t.Start()
                     End If
                 Next
@@ -111,7 +117,12 @@ Namespace Exporters
 
                 Dim OutputFile As String = Path.Combine(Job.SaveIn, GetBaseFileName(Nothing) & ".xml")
                 ' The whole DataSet, with all its tables, goes into this one document.
-                SageData.WriteXml(OutputFile)
+                Try
+                    SageData.WriteXml(OutputFile)
+                Catch ex As Exception
+                    LogReportError(ex, "Writing XML File", Nothing, True)
+                    GoTo FinalizeAndReturn
+                End Try
 
                 If HasUI And Job.OpenFileAfterExport Then
                     Dim proc As New System.Diagnostics.Process
