@@ -416,7 +416,7 @@ Public Class FrmDataFilters
                     Dim Field As String
                     ' The column written is the alias when one is set, matching the AS name GetSQL
                     ' gives the column.
-                    If FieldMapping.ExportAlias <> "" Then
+                    If FieldMapping.ExportAlias <> "" AndAlso Job.ExportTo <> 5 Then
                         Field = FieldMapping.ExportAlias
                     Else
                         Field = FieldMapping.FieldName
@@ -426,7 +426,7 @@ Public Class FrmDataFilters
                             Case FixedValueMode.UseWhenNoExportValue
                                 For Each Row As DataRow In ResultTable.Rows
                                     ' OrElse keeps CStr from being called on DBNull.
-                                    If Row(FieldMapping.FieldName) Is DBNull.Value OrElse CStr(Row(FieldMapping.FieldName)) = "" Then
+                                    If Row(Field) Is DBNull.Value OrElse CStr(Row(Field)) = "" Then
                                         Row(Field) = FieldMapping.FixedValue
                                     End If
                                 Next

@@ -727,7 +727,7 @@ Public MustInherit Class BaseExporter
                 For Each FieldMapping As DataDataSet.FieldMappingRow In AppDataSet.FieldMapping.Select("TableMappingID=" & ExportTable.TableMappingID)
                     Dim ExportField As String
 
-                    If FieldMapping.ExportAlias <> "" Then
+                    If FieldMapping.ExportAlias <> "" AndAlso Job.ExportTo <> 5 Then
                         ExportField = FieldMapping.ExportAlias
                     Else
                         ExportField = FieldMapping.FieldName
