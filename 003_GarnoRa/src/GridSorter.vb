@@ -17,9 +17,16 @@ Public Class GridSorter
             Return _Grid
         End Get
         Set(ByVal value As Infragistics.Win.UltraWinGrid.UltraGrid)
+            If _Grid IsNot Nothing Then
+                RemoveHandler _Grid.AfterRowActivate, AddressOf Grid_AfterRowActivate
+                RemoveHandler _Grid.InitializeLayout, AddressOf Grid_InitializeLayout
+                RemoveHandler _Grid.AfterRowInsert, AddressOf Grid_AfterRowInsert
+                RemoveHandler _Grid.AfterRowsDeleted, AddressOf Grid_AfterRowsDeleted
+                RemoveHandler _Grid.AfterRowFilterChanged, AddressOf Grid_AfterRowFilterChanged
+            End If
             _Grid = value
             ' Skips hooking grid events while the control is hosted in the designer.
-            If Me.DesignMode = False Then
+            If Me.DesignMode = False AndAlso _Grid IsNot Nothing Then
                 AddHandler Grid.AfterRowActivate, AddressOf Grid_AfterRowActivate
                 AddHandler Grid.InitializeLayout, AddressOf Grid_InitializeLayout
                 AddHandler Grid.AfterRowInsert, AddressOf Grid_AfterRowInsert
@@ -103,7 +110,7 @@ Public Class GridSorter
 
     'handles the associated row being selected..
     Private Sub Grid_AfterRowActivate(ByVal sender As Object, ByVal e As System.EventArgs)
-        If Grid.ActiveRow.Index > -1 Then
+        If Grid.ActiveRow.Index > -1 AndAlso Grid.Rows.Count = Grid.Rows.VisibleRowCount Then
             'Set up the track bar
             'Stop listening for the value changed
             RemoveHandler UltraTrackBar1.ValueChanged, AddressOf UltraTrackBar1_ValueChanged
