@@ -158,6 +158,7 @@ Partial Public Class JobWizard
             For Each row As DataDataSet.FieldMappingRow In AppDataSet.FieldMapping.Select("TableMappingID=" & e.Cell.Row.Cells("TableMappingID").Value)
                 row.Delete()
             Next
+            If e.Cell.Row.Cells("TableID").Value IsNot System.DBNull.Value AndAlso e.Cell.Row.Cells("TableID").Value IsNot Nothing Then
             For Each FieldsRow As SageSchema.SageFieldsRow In SageSchema.SageFields.Select("TableID=" & e.Cell.Row.Cells("TableID").Value)
                 If FieldsRow.Common Then
                     Dim NewFieldMappingRow As DataDataSet.FieldMappingRow = AppDataSet.FieldMapping.NewFieldMappingRow()
@@ -166,6 +167,7 @@ Partial Public Class JobWizard
                     AppDataSet.FieldMapping.AddFieldMappingRow(NewFieldMappingRow)
                 End If
             Next
+            End If
         End If
     End Sub
     Private Sub GridSelectedSageFields_ClickCellButton(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles GridSelectedSageFields.ClickCellButton

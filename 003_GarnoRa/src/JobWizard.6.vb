@@ -356,7 +356,7 @@ Partial Public Class JobWizard
 
     Private Sub GridSelectedSageFields_AfterCellUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles GridSelectedSageFields.AfterCellUpdate
 
-        If e.Cell.Column.Key = "TableID" Then
+        If e.Cell.Column.Key = "TableID" AndAlso e.Cell.Value IsNot DBNull.Value Then
 
             ' Commits the new TableID to the bound data row so TableMapping.TableID below reads
             ' the value just chosen.
