@@ -273,7 +273,8 @@ Partial Public Class JobWizard
             If CurrentMappedTable IsNot Nothing Then
                 ' Hey it is mapped, now make sure it has been correctly put up in the normalise table
                 Dim CurrentTableMap As DataDataSet.TableMappingRow = (From M In AppDataSet.TableMapping
-                                                                      Where M.TableID = CurrentMappedTable.TableID).FirstOrDefault
+                                                                      Where M.RowState <> DataRowState.Deleted AndAlso
+                                                                          M.TableID = CurrentMappedTable.TableID).FirstOrDefault
 
                 ' The table mapping is added before any field rows, because those rows link to it
                 ' through TableMappingID.
@@ -295,7 +296,7 @@ Partial Public Class JobWizard
                     If CurrentMappedSageColumn IsNot Nothing Then
                         ' we are matching with a sage field
                         Dim CurrentMappedSageField As DataDataSet.FieldMappingRow = (From M In AppDataSet.FieldMapping
-                                Where M.TableMappingID = CurrentTableMap.TableMappingID AndAlso
+                                Where M.RowState <> DataRowState.Deleted AndAlso M.TableMappingID = CurrentTableMap.TableMappingID AndAlso
                                     M.FieldName = CurrentExtField.ColumnName).FirstOrDefault
 
                         If CurrentMappedSageField Is Nothing Then
@@ -307,7 +308,7 @@ Partial Public Class JobWizard
                     Else
                         ' ok it is a a custom field then
                         Dim CurrentMappedSageField As DataDataSet.CustomFieldsRow = (From M In AppDataSet.CustomFields
-                                Where M.TableMappingID = CurrentTableMap.TableMappingID AndAlso
+                                Where M.RowState <> DataRowState.Deleted AndAlso M.TableMappingID = CurrentTableMap.TableMappingID AndAlso
                                     M.FieldName = CurrentExtField.ColumnName).FirstOrDefault
 
                         If CurrentMappedSageField Is Nothing Then
