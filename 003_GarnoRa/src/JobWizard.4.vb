@@ -466,13 +466,13 @@ Partial Public Class JobWizard
                     If ValidateRelations Then
                         Dim RelationRows() As DataDataSet.TableRelationsRow
 
-                        RelationRows = AppDataSet.TableRelations.Where(Function(TR As DataDataSet.TableRelationsRow) (TR.ChildTable = TableInfo.TableID OrElse _
+                        RelationRows = AppDataSet.TableRelations.Select("JobID=" & Job.JobID).Cast(Of DataDataSet.TableRelationsRow)().Where(Function(TR As DataDataSet.TableRelationsRow) (TR.ChildTable = TableInfo.TableID OrElse _
                                                                                                     TR.ParentTable = TableInfo.TableID)).ToArray
 
                         If RelationRows.Length > 0 Then
                             For Each Relation As DataDataSet.TableRelationsRow In RelationRows
                                 If Relation.ParentTable = TableSchemaRow.TableID Then
-                                    If AppDataSet.FieldMapping.Where(Function(FM As DataDataSet.FieldMappingRow) _
+                                    If FieldMappingRows.Where(Function(FM As DataDataSet.FieldMappingRow) _
                                                                          (FM.TableMappingID = TableInfo.TableMappingID AndAlso _
                                                                          FM.FieldName = Relation.ParentColumn)).Count = 0 Then
                                         Row.Cells("TableID").Appearance.Image = My.Resources._Error
@@ -481,7 +481,7 @@ Partial Public Class JobWizard
                                         Exit For
                                     End If
                                 ElseIf Relation.ChildTable = TableSchemaRow.TableID Then
-                                    If AppDataSet.FieldMapping.Where(Function(FM As DataDataSet.FieldMappingRow) _
+                                    If FieldMappingRows.Where(Function(FM As DataDataSet.FieldMappingRow) _
                                                                          (FM.TableMappingID = TableInfo.TableMappingID AndAlso _
                                                                          FM.FieldName = Relation.ChildColumn)).Count = 0 Then
                                         Row.Cells("TableID").Appearance.Image = My.Resources._Error
