@@ -41,7 +41,7 @@ Partial Public Class JobWizard
                         row.Cells("DbTable").ToolTipText = "Required"
                         IsValid = False
                     Else
-                        If Tables.Select("TABLE_NAME='" & DbTable & "'").Length = 0 Then
+                        If Tables.Select("TABLE_NAME='" & DbTable.Replace("'", "''") & "'").Length = 0 Then
                             row.Cells("DbTable").Appearance.Image = My.Resources._Error
                             row.Cells("DbTable").ToolTipText = "Table not found in database."
                             IsValid = False
@@ -85,13 +85,13 @@ Partial Public Class JobWizard
                                         ' check is skipped. For example, a Sage field of 60
                                         ' against a column of 50 is flagged, but nothing is
                                         ' flagged if the column length is unknown.
+                                        Dim LengthFound As Boolean = False
                                         If DbColumnRow(0).Table.Columns.Contains("CHARACTER_MAXIMUM_LENGTH") Then
                                             Dim DbMaxLengthStr As String = "" & DbColumnRow(0)("CHARACTER_MAXIMUM_LENGTH")
-                                            If Not Integer.TryParse(DbMaxLengthStr, DbMaxLength) Then
-                                                If DbColumnRow(0).Table.Columns.Contains("COLUMN_SIZE") Then
-                                                    Integer.TryParse("" & DbColumnRow(0)("COLUMN_SIZE"), DbMaxLength)
-                                                End If
-                                            End If
+                                            LengthFound = Integer.TryParse(DbMaxLengthStr, DbMaxLength)
+                                        End If
+                                        If Not LengthFound AndAlso DbColumnRow(0).Table.Columns.Contains("COLUMN_SIZE") Then
+                                            Integer.TryParse("" & DbColumnRow(0)("COLUMN_SIZE"), DbMaxLength)
                                         End If
                                         'If Sage field is longer than the database column width
                                         If DbMaxLength > 0 AndAlso SageField.MaxLength > DbMaxLength Then
@@ -282,10 +282,13 @@ Partial Public Class JobWizard
                     ' Word is late bound through COM; an empty document is created, saved at the
                     ' chosen path, and Word is closed before the path is stored.
                     Dim WordApp As Object = CreateObject("Word.Application")
-                    WordApp.Documents.Add()
-                    WordApp.ActiveDocument.SaveAs(Filename:=Me.SaveFileDialog1.FileName)
-                    WordApp.Quit()
-                    WordApp = Nothing
+                    Try
+                        WordApp.Documents.Add()
+                        WordApp.ActiveDocument.SaveAs(Filename:=Me.SaveFileDialog1.FileName)
+                    Finally
+                        WordApp.Quit(False)
+                        WordApp = Nothing
+                    End Try
                     ' Job.UseJoins decides whether one document path is kept for the job or one
                     ' per grid row.
                     If Job.UseJoins Then

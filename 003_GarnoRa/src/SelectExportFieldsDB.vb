@@ -54,13 +54,11 @@ Public Class SelectExportFieldsDB
                     ok = False
                 Else 'check field size
                     Dim colsize As Integer = -1
-                    If col(0).Table.Columns.Contains("CHARACTER_MAXIMUM_LENGTH") Then
-                        ' Fall back to COLUMN_SIZE only when CHARACTER_MAXIMUM_LENGTH exists but
-                        ' does not parse as an integer.
-                        If Not Integer.TryParse("" & col(0)("CHARACTER_MAXIMUM_LENGTH"), colsize) Then
-                            If col(0).Table.Columns.Contains("COLUMN_SIZE") Then
-                                Integer.TryParse("" & col(0)("COLUMN_SIZE"), colsize)
-                            End If
+                    ' Fall back to COLUMN_SIZE when CHARACTER_MAXIMUM_LENGTH is missing or does not
+                    ' parse as an integer.
+                    If Not (col(0).Table.Columns.Contains("CHARACTER_MAXIMUM_LENGTH") AndAlso Integer.TryParse("" & col(0)("CHARACTER_MAXIMUM_LENGTH"), colsize)) Then
+                        If col(0).Table.Columns.Contains("COLUMN_SIZE") Then
+                            Integer.TryParse("" & col(0)("COLUMN_SIZE"), colsize)
                         End If
                     End If
                     ' TryParse sets colsize to 0 when it fails, so a size that cannot be read ends

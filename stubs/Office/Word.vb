@@ -34,8 +34,8 @@ Namespace Word
             End Get
         End Property
 
-        ''' <summary>Closes every document without saving.</summary>
-        Public Sub Quit()
+        ''' <summary>Closes every document without saving, whatever SaveChanges asks.</summary>
+        Public Sub Quit(Optional ByVal SaveChanges As Object = Nothing)
             _documents.Active = Nothing
         End Sub
 
