@@ -39,7 +39,10 @@ Public Class PreviewImage
     End Sub
     Public Sub SetImage(ByVal Cell As UltraGridCell, ByVal MaxWidth As Integer, ByVal MaxHeight As Integer, ByVal Commpression As Integer)
         Dim Stream As IO.MemoryStream = Exporters.BaseProductImageExporter.GetImage(SourcePath, MaxWidth, MaxHeight, Commpression)
-        Dim ReturnImage As Image = Image.FromStream(Stream)
+        Dim ReturnImage As Image
+        Using Loaded As Image = Image.FromStream(Stream)
+            ReturnImage = New Bitmap(Loaded)
+        End Using
 
         Cell.Value = ReturnImage
         ' Rows are never shorter than 60 pixels.
