@@ -91,6 +91,8 @@ Public Class Relations
         Select Case e.Cell.Column.Key
             Case "ParentTable", "ChildTable"
 
+                If "" & e.Cell.Value = "" Then Exit Sub
+
                 ' The cell must hold a TableID present in SageTables, or indexing the empty Select
                 ' result throws.
                 Dim Table As SageSchema.SageTablesRow = CType(Me.SageSchema.SageTables.Select("TableID=" & e.Cell.Value)(0), SageSchema.SageTablesRow)
