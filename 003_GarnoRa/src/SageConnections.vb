@@ -23,12 +23,12 @@ Public Class SageConnections
         BsSageConnections.EndEdit()
         Dim Valid As Boolean = True
         Me.Cursor = Cursors.WaitCursor
-        Dim SC As New SageSDOObjects.Sage.SageConnector
         ' Every row is checked, not stopping at the first failure, so each bad row gets its error
         ' icon and tooltip.
         For Each Row As Infragistics.Win.UltraWinGrid.UltraGridRow In Me.UltraGrid1.Rows
             If Row.Cells("SageAccDataPath").Value IsNot DBNull.Value Then
                 Row.Cells("SageVersion").Value = SageSDOObjects.Shared.GetDataVersion(CStr(Row.Cells("SageAccDataPath").Value))
+                Dim SC As New SageSDOObjects.Sage.SageConnector
                 ' Concatenating with "" turns DBNull cells into empty strings.
                 SC.CompanyPath = "" & Row.Cells("SageAccDataPath").Value
                 SC.UserName = "" & Row.Cells("UserName").Value
@@ -143,7 +143,7 @@ Public Class SageConnections
         GrpLogin.Enabled = UltraGrid1.Selected.Rows.Count > 0
         FillSageCompanyPaths()
         ' Refilling the list resets the combo, so the row's stored company name is put back.
-        If UltraGrid1.ActiveCell IsNot Nothing Then LstSageCompanys.Text = "" & UltraGrid1.ActiveRow.Cells("SageCompany").Value
+        If UltraGrid1.ActiveRow IsNot Nothing Then LstSageCompanys.Text = "" & UltraGrid1.ActiveRow.Cells("SageCompany").Value
         ShowNetworkPrompt = True
     End Sub
 
