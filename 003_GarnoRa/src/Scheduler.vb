@@ -8,6 +8,7 @@ Public Class Scheduler
     ''' once the handler that fetched it is done.
     ''' </summary>
     Dim Tasks As New Edanmo.TaskScheduler.TaskCollection
+    Dim bSelecting As Boolean
 
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -41,16 +42,18 @@ Public Class Scheduler
         Next
 
         ' Machine Name
-        TxtUser.Text = System.Environment.MachineName & "\" & System.Environment.UserName
+        If My.Settings.SchedulerUser = "" Then TxtUser.Text = System.Environment.MachineName & "\" & System.Environment.UserName
 
         UltraTree1.Nodes.Clear()
 
         For Each sTaskName As String In Tasks
             ' Only tasks that run this executable are listed, so other scheduled tasks on the
             ' machine are never shown or edited here. Paths are compared without regard to case.
-            If Tasks(sTaskName).ApplicationName.StartsWith(Application.ExecutablePath, StringComparison.OrdinalIgnoreCase) Then
+            Dim oListTask As Task = Tasks(sTaskName)
+            If oListTask.ApplicationName.StartsWith(Application.ExecutablePath, StringComparison.OrdinalIgnoreCase) Then
                 UltraTree1.Nodes.Add(sTaskName, sTaskName).Override.NodeAppearance.Image = My.Resources.SESchedule
             End If
+            oListTask.Dispose()
         Next
         TreeJobs.ExpandAll(Infragistics.Win.UltraWinTree.ExpandAllType.Always)
 
@@ -75,6 +78,7 @@ Public Class Scheduler
                 ' lookup as meaning the name is free.
                 Try
                     oTask = Tasks.Item(sTaskName)
+                    oTask.Dispose()
                     MsgBox("A task called """ & sTaskName & """ already exists, please choose a different name!", MsgBoxStyle.Exclamation, "Cannot Create Task")
                     Exit Sub
                 Catch ex As Exception
@@ -118,9 +122,10 @@ Public Class Scheduler
                     AddNode.Override.NodeAppearance.Image = My.Resources.SESchedule
                     AddNode.Selected = True
                     AddNode.BringIntoView()
-                    oTask.Dispose()
                 Catch exSave As Exception
                     MsgBox(exSave.Message, vbExclamation, "Error")
+                Finally
+                    If oTask IsNot Nothing Then oTask.Dispose()
                 End Try
 
             End If
@@ -257,13 +262,17 @@ Public Class Scheduler
 
             ' ALL jobs
             If JobCodes.Contains("ALL") Then
+                bSelecting = True
                 UltraOptionSet1.CheckedIndex = 0
+                bSelecting = False
                 TreeJobs.EventManager.SetEnabled(Infragistics.Win.UltraWinTree.EventGroups.AllEvents, False)
                 TreeJobs.Nodes(0).CheckedState = CheckState.Checked
                 ToggleNodes(TreeJobs.Nodes(0))
             Else
                 ' Tick to select nodes
+                bSelecting = (lTablesStartPos > -1)
                 UltraOptionSet1.CheckedIndex = 1
+                bSelecting = False
                 ' Only nodes two levels under the root are matched by Tag. Each of them must have
                 ' a Tag, because ToString is called on it.
                 Dim TableEnum As Infragistics.Win.UltraWinTree.NodeEnumerator = TreeJobs.Nodes(0).Nodes.GetEnumerator
@@ -386,7 +395,7 @@ Public Class Scheduler
     Private Sub UltraOptionSet1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraOptionSet1.ValueChanged
         TreeJobs.Enabled = (UltraTree1.SelectedNodes.Count > 0 AndAlso UltraOptionSet1.CheckedIndex = 1)
 
-        If UltraTree1.SelectedNodes.Count > 0 Then
+        If UltraTree1.SelectedNodes.Count > 0 AndAlso Not bSelecting AndAlso HasCredentials() Then
 
             TreeJobs.EventManager.SetEnabled(Infragistics.Win.UltraWinTree.EventGroups.AllEvents, False)
 
