@@ -44,11 +44,16 @@ Public Class SelectExportFieldsDB
                 ' valid.
                 .Cells("DbField").Appearance.Image = Nothing
                 .Cells("DbField").ToolTipText = ""
-                ' Every row must name a field of this Sage table, or indexing the empty Select
-                ' result throws.
-                Dim SageField As SageSchema.SageFieldsRow = CType(SageSchema.SageFields.Select("TableID=" & TableInfo.TableID & " AND NameOdbc='" & .Cells("FieldName").Value & "'")(0), SageSchema.SageFieldsRow)
+                ' A row that does not name a field of this Sage table is marked invalid.
+                Dim SageFieldRows() As DataRow = SageSchema.SageFields.Select("TableID=" & TableInfo.TableID & " AND NameOdbc='" & .Cells("FieldName").Value & "'")
+                Dim SageField As SageSchema.SageFieldsRow = Nothing
+                If SageFieldRows.Length > 0 Then SageField = CType(SageFieldRows(0), SageSchema.SageFieldsRow)
                 Dim col() As DataRow = Columns.Select("COLUMN_NAME='" & .Cells("DbField").Value & "'")
-                If col.Length = 0 Then
+                If SageField Is Nothing Then
+                    .Cells("DbField").Appearance.Image = My.Resources._Error
+                    .Cells("DbField").ToolTipText = "Invalid Sage Field Specified"
+                    ok = False
+                ElseIf col.Length = 0 Then
                     .Cells("DbField").Appearance.Image = My.Resources._Error
                     .Cells("DbField").ToolTipText = "Invalid Field Specified"
                     ok = False
