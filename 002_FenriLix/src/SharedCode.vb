@@ -170,9 +170,9 @@ Module SharedCode
         ' 24 checks "Sage\Accounts\2024\Demodata\Accdata". If no folder exists, the settings are
         ' left untouched.
         For i As Integer = 24 To 8 Step -1
-            AccDataPath = IO.Path.Combine(CommonDataDir, "Sage\Accounts\20" & i & "\Demodata\Accdata")
+            AccDataPath = IO.Path.Combine(CommonDataDir, "Sage\Accounts\20" & i.ToString("00") & "\Demodata\Accdata")
             If IO.Directory.Exists(AccDataPath) Then
-                SagePath = IO.Path.Combine(CommonDataDir, "Sage\Accounts\20" & i)
+                SagePath = IO.Path.Combine(CommonDataDir, "Sage\Accounts\20" & i.ToString("00"))
                 ConnectionSettings.SagePath = SagePath
                 ConnectionSettings.SageAccDataPath = AccDataPath
                 ' Sets the demo company's login and clears any saved password.
@@ -520,9 +520,9 @@ Module SharedCode
         Dim AccDataPath As String = ""
         ' Uses the same newest-first search as AutoSetSageSettings.
         For i As Integer = 24 To 8 Step -1
-            AccDataPath = IO.Path.Combine(CommonDataDir, "Sage\Accounts\20" & i & "\Demodata\Accdata")
+            AccDataPath = IO.Path.Combine(CommonDataDir, "Sage\Accounts\20" & i.ToString("00") & "\Demodata\Accdata")
             If IO.Directory.Exists(AccDataPath) Then
-                SagePath = IO.Path.Combine(CommonDataDir, "Sage\Accounts\20" & i)
+                SagePath = IO.Path.Combine(CommonDataDir, "Sage\Accounts\20" & i.ToString("00"))
                 DemoFound = True
                 Exit For
             End If

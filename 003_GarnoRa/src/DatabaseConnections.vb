@@ -125,7 +125,7 @@ Public Class DatabaseConnections
                         ocb.Provider = "Microsoft.ACE.OLEDB.12.0"
                 End Select
                 ocb.DataSource = DatabaseUltraTextEditor.Text
-                ocb.Add("Password", PasswordUltraTextEditor.Text)
+                ocb.Add("Jet OLEDB:Database Password", PasswordUltraTextEditor.Text)
                 ocb.PersistSecurityInfo = True
                 Dim ocn As New OleDbConnection(ocb.ConnectionString)
                 Try

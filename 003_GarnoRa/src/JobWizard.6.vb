@@ -44,7 +44,7 @@ Partial Public Class JobWizard
                 End Select
 
                 ConnectionString.DataSource = DbConnection.Database
-                ConnectionString.Add("Password", DbConnection.Password)
+                ConnectionString.Add("Jet OLEDB:Database Password", DbConnection.Password)
                 ' Keeps the password in the connection's ConnectionString after it has been
                 ' opened.
                 ConnectionString.PersistSecurityInfo = True

@@ -96,14 +96,17 @@ Module SharedCode
                 If DbConn.Password <> "" Then DbConn.Password = Crypt.EnCrypt(DbConn.Password, "CHANGE_ME_DATA_KEY")
             Next DbConn
 
-            Dim DataFile As New FileInfo(My.Settings.DataFilePath)
-            If Not Directory.Exists(DataFile.Directory.FullName) Then Directory.CreateDirectory(DataFile.Directory.FullName)
-            AppDataSet.WriteXml(My.Settings.DataFilePath)
+            Try
+                Dim DataFile As New FileInfo(My.Settings.DataFilePath)
+                If Not Directory.Exists(DataFile.Directory.FullName) Then Directory.CreateDirectory(DataFile.Directory.FullName)
+                AppDataSet.WriteXml(My.Settings.DataFilePath)
+            Finally
 
             ' Puts the plain-text passwords back in memory after the file has been written with
             ' encrypted ones. The in-memory rows stay decrypted between saves, and HasChanges is
             ' false again.
-            AppDataSet.RejectChanges()
+                AppDataSet.RejectChanges()
+            End Try
         End If
     End Sub
 
@@ -289,9 +292,9 @@ Module SharedCode
         ' ProgramData\Sage\Accounts\2024\Demodata\Accdata. If no folder exists, the row is left
         ' unchanged.
         For Ver As Integer = 24 To 8 Step -1
-            Dim SageDataPath As String = Path.Combine(ProgramData, "Sage\Accounts\20" & Ver & "\Demodata\Accdata")
+            Dim SageDataPath As String = Path.Combine(ProgramData, "Sage\Accounts\20" & Ver.ToString("00") & "\Demodata\Accdata")
             If Directory.Exists(SageDataPath) Then
-                SagePath = Path.Combine(ProgramData, "Sage\Accounts\20" & Ver)
+                SagePath = Path.Combine(ProgramData, "Sage\Accounts\20" & Ver.ToString("00"))
                 ConnectionSettings.SagePath = SagePath
                 ConnectionSettings.SageAccDataPath = SageDataPath
                 ' A detected demo data set gets the user name "manager" and an empty password.
@@ -418,6 +421,7 @@ Module SharedCode
             objRegKey = objRegKey.OpenSubKey("Software\Microsoft\Shared Tools\MSInfo")
             If Not (objRegKey Is Nothing) Then
                 objResult = objRegKey.GetValue("Path")
+                objRegKey.Close()
             End If
             ' The first key holds the full path to the program. The fallback key holds only a
             ' folder, so the executable name is appended to it.
@@ -425,6 +429,7 @@ Module SharedCode
                 objRegKey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Shared Tools Location")
                 If Not (objRegKey Is Nothing) Then
                     objResult = objRegKey.GetValue("MSInfo")
+                    objRegKey.Close()
                     If Not (objResult Is Nothing) Then
                         strPath = Path.Combine(objResult.ToString, "MSInfo32.exe")
                     End If
@@ -710,7 +715,7 @@ Module SharedCode
                         ConnStr.Provider = "Microsoft.ACE.OLEDB.12.0"
                 End Select
                 ConnStr.DataSource = DbConn.Database
-                ConnStr.Add("Password", DbConn.Password)
+                ConnStr.Add("Jet OLEDB:Database Password", DbConn.Password)
                 ConnStr.PersistSecurityInfo = True
                 Dim DbConnection As New OleDbConnection(ConnStr.ConnectionString)
                 Try
@@ -792,7 +797,7 @@ Module SharedCode
     Public Function GetImageEncoder(ByVal format As ImageFormat) As ImageCodecInfo
         Dim j As Integer
         Dim encoders() As ImageCodecInfo
-        encoders = ImageCodecInfo.GetImageDecoders()
+        encoders = ImageCodecInfo.GetImageEncoders()
 
         For j = 0 To encoders.Length - 1
             If encoders(j).FormatID = format.Guid Then

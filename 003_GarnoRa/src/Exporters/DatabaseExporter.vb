@@ -84,7 +84,7 @@ Public Class DatabaseExporter
                 End Select
 
                 ocsb.DataSource = ConnectionInfo.Database
-                ocsb.Add("Password", ConnectionInfo.Password)
+                ocsb.Add("Jet OLEDB:Database Password", ConnectionInfo.Password)
                 ocsb.PersistSecurityInfo = True
                 Return New OleDbConnection(ocsb.ConnectionString)
 
