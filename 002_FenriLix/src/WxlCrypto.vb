@@ -20,7 +20,7 @@ Public Class WxlCrypto
         Dim buff() As Byte = Convert.FromBase64String(SourceStr)
 
         'Run the decryptor on this and convert the array back to a string
-        Return ASCIIEncoding.ASCII.GetString(desdencrypt.TransformFinalBlock(buff, 0, buff.Length))
+        Return Encoding.UTF8.GetString(desdencrypt.TransformFinalBlock(buff, 0, buff.Length))
 
 
     End Function
@@ -36,7 +36,7 @@ Public Class WxlCrypto
         Dim desdencrypt As ICryptoTransform = des.CreateEncryptor
 
         'get a byte array using an ASCII Encoded string buffer
-        Dim buff() As Byte = UTF8Encoding.ASCII.GetBytes(SourceStr)
+        Dim buff() As Byte = Encoding.UTF8.GetBytes(SourceStr)
         'run the encryptor over this object and return the string
         Return Convert.ToBase64String(desdencrypt.TransformFinalBlock(buff, 0, buff.Length))
 

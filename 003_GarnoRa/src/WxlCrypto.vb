@@ -12,7 +12,7 @@ Public Class WxlCrypto
 
         Dim pwdDecryptor As ICryptoTransform = des.CreateDecryptor
         Dim pwdInputBytes() As Byte = Convert.FromBase64String(SourceStr)
-        Return Encoding.ASCII.GetString(pwdDecryptor.TransformFinalBlock(pwdInputBytes, 0, pwdInputBytes.Length))
+        Return Encoding.UTF8.GetString(pwdDecryptor.TransformFinalBlock(pwdInputBytes, 0, pwdInputBytes.Length))
 
     End Function
     Public Function EnCrypt(ByVal SourceStr As String, ByVal PrivateKey As String) As String
@@ -21,7 +21,7 @@ Public Class WxlCrypto
 
         Dim pwdEncryptor As ICryptoTransform = des.CreateEncryptor
         Dim utfEncoder As New ASCIIEncoding
-        Dim pwdInputBytes() As Byte = ASCIIEncoding.ASCII.GetBytes(SourceStr)
+        Dim pwdInputBytes() As Byte = Encoding.UTF8.GetBytes(SourceStr)
         Return Convert.ToBase64String(pwdEncryptor.TransformFinalBlock(pwdInputBytes, 0, pwdInputBytes.Length))
     End Function
 
