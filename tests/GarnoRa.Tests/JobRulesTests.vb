@@ -78,8 +78,8 @@ Public Class JobRulesTests
 
     ''' <summary>
     ''' Sage and database connection passwords are written to the data file encrypted and read back
-    ''' in plain text; the data in memory keeps them plain. A password written plainly (before it
-    ''' was encrypted) is still read.
+    ''' in plain text, accented letters too; the data in memory keeps them plain. A password written
+    ''' plainly (before it was encrypted) is still read.
     ''' </summary>
     <Fact>
     Public Sub PasswordsAreEncryptedInTheDataFile()
@@ -91,19 +91,19 @@ Public Class JobRulesTests
             SharedCode.LoadData()
             Dim Data As DataDataSet = SharedCode.AppDataSet
             Data.SageConnections.Single.Password = "sage-secret"
-            Data.DatabaseConnections.AddDatabaseConnectionsRow("Target", "exporttest", "exporter", "db-secret", "127.0.0.1", 0, 30, 3306)
+            Data.DatabaseConnections.AddDatabaseConnectionsRow("Target", "exporttest", "exporter", "db-s" & ChrW(233) & "cret", "127.0.0.1", 0, 30, 3306)
             SharedCode.SaveData()
 
             Dim Written As String = File.ReadAllText(DataFile)
             Assert.DoesNotContain("sage-secret", Written)
-            Assert.DoesNotContain("db-secret", Written)
+            Assert.DoesNotContain("db-s" & ChrW(233) & "cret", Written)
             Assert.Equal("sage-secret", Data.SageConnections.Single.Password)
             Assert.False(Data.HasChanges)
 
             SharedCode.AppDataSet = New DataDataSet
             SharedCode.LoadData()
             Assert.Equal("sage-secret", SharedCode.AppDataSet.SageConnections.Single.Password)
-            Assert.Equal("db-secret", SharedCode.AppDataSet.DatabaseConnections.Single.Password)
+            Assert.Equal("db-s" & ChrW(233) & "cret", SharedCode.AppDataSet.DatabaseConnections.Single.Password)
 
             File.WriteAllText(DataFile, File.ReadAllText(DataFile).Replace("<Password>" & SavedPassword(Written, "SageConnections") & "</Password>", "<Password>plain</Password>"))
             SharedCode.AppDataSet = New DataDataSet

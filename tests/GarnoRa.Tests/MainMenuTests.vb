@@ -26,14 +26,16 @@ Public Class MainMenuTests
 
     ''' <summary>
     ''' With "check for updates on start-up" set, the start checks the LiveUpdate stand-in and, as
-    ''' it offers a newer build, shows the Live Update prompt.
+    ''' it offers a newer build (one with fewer parts, too), shows the Live Update prompt.
     ''' </summary>
-    <Fact>
-    Public Sub AtStartANewerBuildIsToldInTheLiveUpdatePrompt()
+    <Theory>
+    <InlineData("99.0.0.0")>
+    <InlineData("2.0")>
+    Public Sub AtStartANewerBuildIsToldInTheLiveUpdatePrompt(ByVal LatestBuild As String)
         Dim Calls As List(Of String) = Nothing
         Dim ProgramFolder As String = CopyProgram()
         Try
-            Dim Messages() As String = RunWithLiveUpdate(ProgramFolder, {"--trial-license", "--setting=CheckForUpdatesOnStartUp=True", "--click=OK_Button", "--click=Exit"}, Calls)
+            Dim Messages() As String = RunWithLiveUpdate(ProgramFolder, {"--trial-license", "--setting=CheckForUpdatesOnStartUp=True", "--click=OK_Button", "--click=Exit"}, Calls, LatestBuild)
 
             Assert.Empty(Messages)
             Assert.Equal({"DownloadLiveUpdateFiles ", "GetLatestBuildNumber SE", "GetDownloadURL SE"}, Calls)
@@ -260,11 +262,11 @@ Public Class MainMenuTests
     ''' and an updater; fails when the program has not ended after two minutes (a window the clicks
     ''' wait for never showed). Returns the message box texts; Calls gets the server's operations.
     ''' </summary>
-    Private Function RunWithLiveUpdate(ByVal ProgramFolder As String, ByVal Options() As String, ByRef Calls As List(Of String)) As String()
+    Private Function RunWithLiveUpdate(ByVal ProgramFolder As String, ByVal Options() As String, ByRef Calls As List(Of String), Optional ByVal LatestBuild As String = "99.0.0.0") As String()
         Dim Built As String = AppDomain.CurrentDomain.BaseDirectory
         Dim ServerFolder As String = NewWorkFolder()
         File.WriteAllText(Path.Combine(ServerFolder, "GarviVik.exe"), "the updater")
-        File.WriteAllText(Path.Combine(ServerFolder, "SE.build"), "99.0.0.0")
+        File.WriteAllText(Path.Combine(ServerFolder, "SE.build"), LatestBuild)
         File.WriteAllText(Path.Combine(ServerFolder, "SE.url"), "exporter.exe")
         Dim Listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         Listener.Start()

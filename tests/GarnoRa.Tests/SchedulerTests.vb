@@ -6,7 +6,8 @@ Public Class SchedulerTests
     ''' Tools > Scheduler: the job tree shows the main window's categories and jobs under "Jobs" (the
     ''' main window keeps its own); New (account, name, the task's properties) makes a task that runs
     ''' this program; ticking a job writes /S:<JobID> to its command line, "All Jobs" /S:ALL; a
-    ''' double click on the task opens its properties; Remove deletes it.
+    ''' double click on the task opens its properties; Remove deletes it. Picking another task, which
+    ''' runs one job, after it shows that job ticked and keeps its command line and account.
     ''' </summary>
     <Fact>
     Public Sub ATaskMadeInTheSchedulerRunsTheTickedJobs()
@@ -15,6 +16,11 @@ Public Class SchedulerTests
         Dim JobID As Integer = UseDemoDataFile(Work).Jobs(0).JobID
         Dim TaskName As String = "Exports " & Guid.NewGuid.ToString("N")
         Dim Tasks As New Edanmo.TaskScheduler.TaskCollection
+        Dim OneJob As Edanmo.TaskScheduler.Task = Tasks.Add(TaskName & " one job", "")
+        OneJob.ApplicationName = Application.ExecutablePath
+        OneJob.CommandLine = "/S:" & JobID
+        OneJob.SetAccountInfo("OTHER\someone", "")
+        OneJob.Save()
         Dim JobTree As String = Nothing, CommandLines As New List(Of String), Properties As New List(Of String)
         Dim Main As GarnoRa.Form1 = NewMainWindow()
         Try
@@ -33,6 +39,9 @@ Public Class SchedulerTests
                     CommandLines.Add(Tasks(TaskName).CommandLine)
                     Sc.UltraOptionSet1.CheckedIndex = 0
                     CommandLines.Add(Tasks(TaskName).CommandLine)
+                    Sc.UltraTree1.GetNodeByKey(OneJob.Name).Selected = True
+                    CommandLines.Add(Sc.TreeJobs.GetNodeByKey("Job_" & JobID).CheckedState.ToString & " " & Tasks(OneJob.Name).CommandLine & " " & Tasks(OneJob.Name).GetAccountInfo)
+                    Sc.UltraTree1.GetNodeByKey(TaskName).Selected = True
                     UserActions.Raise(Sc.UltraTree1, "OnDoubleClick", EventArgs.Empty)
                     Sc.Button3.PerformClick()
                     Sc.OK_Button.PerformClick()
@@ -55,9 +64,10 @@ Public Class SchedulerTests
         Finally
             Main.Close()
             Main.Dispose()
+            Tasks.Remove(OneJob.Name)
         End Try
         Assert.Equal("Jobs(Demo Jobs(Customers to CSV))", JobTree)
-        Assert.Equal({Application.ExecutablePath, "/S:", "/S:" & JobID, "/S:ALL"}, CommandLines)
+        Assert.Equal({Application.ExecutablePath, "/S:", "/S:" & JobID, "/S:ALL", "Checked /S:" & JobID & " OTHER\someone"}, CommandLines)
         Assert.Equal({Application.ExecutablePath, "/S:ALL", "Sage Exporter Task"}, Properties)
         Assert.DoesNotContain(TaskName, Tasks.Cast(Of String))
         Directory.Delete(Work, True)

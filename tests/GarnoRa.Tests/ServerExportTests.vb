@@ -52,6 +52,20 @@ Public Class ServerExportTests
         Directory.Delete(Work, True)
     End Sub
 
+    ''' <summary>A field mapped to a column whose name holds a space is written like any other.</summary>
+    <Fact>
+    Public Sub ADatabaseJobWritesAColumnWhoseNameHoldsASpace()
+        Dim Work As String = NewWorkFolder()
+        Using Target As New TargetTable(GarnoRa.DatabaseType.MySql, Work)
+            Target.Run("ALTER TABLE " & Target.Name & " CHANGE CustomerName `Customer Name` VARCHAR(60)")
+            Dim Data = DatabaseJob(Work, Target, GarnoRa.DatabaseUpdateMode.InsertUpdate)
+            Data.FieldMapping(1).DbField = "Customer Name"
+            Assert.Empty(RunExportTool(Data))
+            Assert.Equal("HOL001=Holt Office Supplies|KEN001=Kendal Print Works|MAR001=Marsh Design Studio|QUI001=Quill & Co Booksellers", String.Join("|", Target.Rows("AccountRef, `Customer Name`")))
+        End Using
+        Directory.Delete(Work, True)
+    End Sub
+
     ''' <summary>
     ''' A row the database refuses (MAR001's name is already another key's, and names are
     ''' unique) is logged with the Sage record and skipped; the other rows are written and the
