@@ -126,7 +126,7 @@ Public Class DialogTests
 
     ''' <summary>
     ''' Update only needs no new-product defaults: Next goes from the start page straight to the
-    ''' finish page and Back straight back; Cancel drops the new job.
+    ''' finish page and Back straight back; Cancel drops the new job. An empty name holds Next.
     ''' </summary>
     <Fact>
     Public Sub JobWizardUpdateOnlySkipsTheDefaults()
@@ -136,10 +136,13 @@ Public Class DialogTests
             Session.Show()
             Session.WhenOpen(Of JobWizard)(
                 Sub(f)
-                    f.JobName.Text = "Prices"
+                    f.JobName.Text = ""
                     f.LstSageConnections.Value = Company.SageConnectionID
                     f.UltraComboEditor1.Value = AddUpdateRule.UpdateOnly
                     f.UltraComboEditor3.Value = "STOCK_CODE"
+                    ProgramSession.ClickOn(f, "BtnNext")
+                    Assert.Same(f.WizardStart, f.Wizard1.Page)
+                    f.JobName.Text = "Prices"
                     ProgramSession.ClickOn(f, "BtnNext")
                     Assert.Same(f.WizardFinish, f.Wizard1.Page)
                     ProgramSession.ClickOn(f, "BtnBack")
