@@ -97,9 +97,9 @@ Public Class FrmDataFilters
                             ValueL.ValueListItems.Add("{0}<>''", "Is Not Empty String")
                             ValueL.ValueListItems.Add("{0}='{1}'", "Equals")
                             ValueL.ValueListItems.Add("{0}<>'{1}'", "Not Equals")
-                            ' When ExportTo is 10, IN, NOT IN and raw SQL operators are not
+                            ' For OrderImporter jobs, IN, NOT IN and raw SQL operators are not
                             ' offered.
-                            If Job.ExportTo <> 10 Then
+                            If Job.ExportTo <> ExportTo.OrderImporter Then
                                 ValueL.ValueListItems.Add("{0} IN({1})", "In")
                                 ValueL.ValueListItems.Add("{0} NOT IN({1})", "Not In")
                             End If
@@ -109,7 +109,7 @@ Public Class FrmDataFilters
                             ValueL.ValueListItems.Add("{0} NOT LIKE '%{1}%'", "Does Not Contain")
                             ValueL.ValueListItems.Add("{0} LIKE '%{1}'", "Ends With")
                             ValueL.ValueListItems.Add("{0} NOT LIKE '%{1}'", "Does Not End With")
-                            If Job.ExportTo <> 10 Then
+                            If Job.ExportTo <> ExportTo.OrderImporter Then
                                 ' The "{1}" template ignores the field name and inserts the value
                                 ' as the whole condition.
                                 ValueL.ValueListItems.Add("{1}", "SQL")
@@ -129,7 +129,7 @@ Public Class FrmDataFilters
                                 ObjValueList.ValueListItems.Add(key, key)
                             Next
                             objRow.Cells("Value").ValueList = ObjValueList
-                            If Job.ExportTo <> 10 Then
+                            If Job.ExportTo <> ExportTo.OrderImporter Then
                                 ValueL.ValueListItems.Add("{1}", "SQL")
                             End If
                         Case SageDataType.DateTime
@@ -145,13 +145,13 @@ Public Class FrmDataFilters
                                 ObjValueList.ValueListItems.Add(key, key)
                             Next
                             objRow.Cells("Value").ValueList = ObjValueList
-                            If Job.ExportTo <> 10 Then
+                            If Job.ExportTo <> ExportTo.OrderImporter Then
                                 ValueL.ValueListItems.Add("{1}", "SQL")
                             End If
                         Case SageDataType.Boolean
                             ValueL.ValueListItems.Add("{0}={1}", "Equals")
                             ValueL.ValueListItems.Add("{0}<>{1}", "Not Equals")
-                            If Job.ExportTo <> 10 Then
+                            If Job.ExportTo <> ExportTo.OrderImporter Then
                                 ValueL.ValueListItems.Add("{1}", "SQL")
                             End If
                             objRow.Cells("Value").EditorControl = Nothing
@@ -173,7 +173,7 @@ Public Class FrmDataFilters
                             ValueL.ValueListItems.Add("{0}>{1}", "More Than")
                             ValueL.ValueListItems.Add("{0}<={1}", "Less Than Or Equals")
                             ValueL.ValueListItems.Add("{0}>={1}", "More Than Or Equals")
-                            If Job.ExportTo <> 10 Then
+                            If Job.ExportTo <> ExportTo.OrderImporter Then
                                 ValueL.ValueListItems.Add("{0} IN({1})", "In")
                                 ValueL.ValueListItems.Add("{0} NOT IN({1})", "Not In")
                                 ValueL.ValueListItems.Add("{1}", "SQL")
@@ -308,7 +308,7 @@ Public Class FrmDataFilters
         Dim Fields As New List(Of String)
         Dim FieldsMapping As DataDataSet.FieldMappingRow() = AppDataSet.FieldMapping.Select("TableMappingID=" & TableInfo.TableMappingID)
 
-        If Job.ExportTo = 5 Then
+        If Job.ExportTo = ExportTo.Database Then
             For Each ObjRow As DataDataSet.FieldMappingRow In FieldsMapping
                 If Not Fields.Contains(ObjRow.FieldName) Then
                     Fields.Add(ObjRow.FieldName)
@@ -316,7 +316,7 @@ Public Class FrmDataFilters
             Next
         Else
             For Each objRow As DataDataSet.FieldMappingRow In FieldsMapping
-                ' An alias produces "FIELD AS 'Alias'". When ExportTo is 5, bare field names are
+                ' An alias produces "FIELD AS 'Alias'". For Database jobs, bare field names are
                 ' used instead, so result columns then carry field names rather than aliases.
                 Dim FieldAlias As String = IIf(objRow.ExportAlias <> "", objRow.FieldName & " AS '" & objRow.ExportAlias & "'", objRow.FieldName)
                 If Not Fields.Contains(FieldAlias) Then
@@ -416,7 +416,7 @@ Public Class FrmDataFilters
                     Dim Field As String
                     ' The column written is the alias when one is set, matching the AS name GetSQL
                     ' gives the column.
-                    If FieldMapping.ExportAlias <> "" AndAlso Job.ExportTo <> 5 Then
+                    If FieldMapping.ExportAlias <> "" AndAlso Job.ExportTo <> ExportTo.Database Then
                         Field = FieldMapping.ExportAlias
                     Else
                         Field = FieldMapping.FieldName

@@ -93,9 +93,9 @@ Partial Public Class JobWizard
     End Sub
     Private Sub GridSelectedSageFields_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles GridSelectedSageFields.InitializeRow
 
-        ' For ExportTo 10, every row is forced to enabled, and below, IsEnabled and Delete are
+        ' For OrderImporter jobs, every row is forced to enabled, and below, IsEnabled and Delete are
         ' locked.
-        If Job.ExportTo = 10 Then
+        If Job.ExportTo = ExportTo.OrderImporter Then
             e.Row.Cells("IsEnabled").Value = True
         End If
 
@@ -122,7 +122,7 @@ Partial Public Class JobWizard
             e.Row.Cells("Filter").Activation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             e.Row.Cells("Options").Activation = Infragistics.Win.UltraWinGrid.Activation.Disabled
         End If
-        If Job.ExportTo = 10 Then
+        If Job.ExportTo = ExportTo.OrderImporter Then
             e.Row.Cells("IsEnabled").Activation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
             e.Row.Cells("Delete").Activation = Infragistics.Win.UltraWinGrid.Activation.Disabled
         Else

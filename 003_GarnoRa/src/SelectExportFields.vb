@@ -30,7 +30,7 @@ Public Class SelectExportFields
         Dim FieldMappings As DataDataSet.FieldMappingRow() = SharedCode.AppDataSet.FieldMapping.Select("TableMappingID=" & TableInfo.TableMappingID)
 
         ' The starter set only adds FieldMapping rows; the loop below then ticks them in the grid.
-        If (Job.ExportTo <> 10) AndAlso (FieldMappings.Length = 0) AndAlso MsgBox("As there are no fields selected yet would you like the most commonly used fields selected as a starting point", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Select Fields") = MsgBoxResult.Yes Then
+        If (Job.ExportTo <> ExportTo.OrderImporter) AndAlso (FieldMappings.Length = 0) AndAlso MsgBox("As there are no fields selected yet would you like the most commonly used fields selected as a starting point", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Select Fields") = MsgBoxResult.Yes Then
             For Each Row As UltraGridRow In UltraGrid1.Rows
                 If Convert.ToBoolean(Row.Cells("Common").Value) Then
                     Dim MyMapping As DataDataSet.FieldMappingRow = SharedCode.AppDataSet.FieldMapping.NewFieldMappingRow()

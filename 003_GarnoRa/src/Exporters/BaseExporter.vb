@@ -486,9 +486,9 @@ Public MustInherit Class BaseExporter
 
 
 
-            ' When ExportTo is 5, aliases are ignored: columns keep their ODBC names and the
+            ' For Database jobs, aliases are ignored: columns keep their ODBC names and the
             ' primary key isn't recorded in PrimaryKeys.
-            If Job.ExportTo = 5 Then
+            If Job.ExportTo = ExportTo.Database Then
                 For Each FieldMapping As DataDataSet.FieldMappingRow In AppDataSet.FieldMapping.Select("TableMappingID=" & ExportTable.TableMappingID)
                     If Not fieldsList.Contains(FieldMapping.FieldName) Then
                         fieldsList.Add(FieldMapping.FieldName)
@@ -727,7 +727,7 @@ Public MustInherit Class BaseExporter
                 For Each FieldMapping As DataDataSet.FieldMappingRow In AppDataSet.FieldMapping.Select("TableMappingID=" & ExportTable.TableMappingID)
                     Dim ExportField As String
 
-                    If FieldMapping.ExportAlias <> "" AndAlso Job.ExportTo <> 5 Then
+                    If FieldMapping.ExportAlias <> "" AndAlso Job.ExportTo <> ExportTo.Database Then
                         ExportField = FieldMapping.ExportAlias
                     Else
                         ExportField = FieldMapping.FieldName
@@ -1035,8 +1035,8 @@ CancelPending:
         For Each ExportTable As DataDataSet.TableMappingRow In ExportTables
             Dim TableSchema As SageSchema.SageTablesRow = SageSchema.SageTables.Select("TableID=" & ExportTable.TableID)(0)
             FromString &= TableSchema.NameOdbc & ","
-            ' When ExportTo is 5, bare field names are selected instead of Table.Field aliases.
-            If Job.ExportTo = 5 Then
+            ' For Database jobs, bare field names are selected instead of Table.Field aliases.
+            If Job.ExportTo = ExportTo.Database Then
                 For Each Field As DataDataSet.FieldMappingRow In AppDataSet.FieldMapping.Select("TableMappingID=" & ExportTable.TableMappingID)
                     Dim FieldName As String = TableSchema.NameOdbc & "." & Field.FieldName & " AS '" & TableSchema.NameOdbc & "." & Field.FieldName & "'"
 

@@ -14,7 +14,7 @@ Namespace Exporters
                 MsgBox("Cannot export from sage, product subscription has expired!", MsgBoxStyle.Exclamation, "Subscription Expired")
                 Return
             End If
-            If Job.ExportTo = 10 Then
+            If Job.ExportTo = ExportTo.OrderImporter Then
                 GetSageDataSOI()
             Else
                 GetSageData()
