@@ -20,7 +20,6 @@ Public Class WxlCrypto
         des.Mode = CipherMode.ECB
 
         Dim pwdEncryptor As ICryptoTransform = des.CreateEncryptor
-        Dim utfEncoder As New ASCIIEncoding
         Dim pwdInputBytes() As Byte = Encoding.UTF8.GetBytes(SourceStr)
         Return Convert.ToBase64String(pwdEncryptor.TransformFinalBlock(pwdInputBytes, 0, pwdInputBytes.Length))
     End Function
