@@ -180,7 +180,7 @@ Public Class HttpExporter
                                             ' C" becomes "A &amp; B &amp; C". Other entities such
                                             ' as "&lt;" are kept and read back as the characters
                                             ' they stand for.
-                                            Dim strXml = System.Text.RegularExpressions.Regex.Replace(resp.BodyStr, "&(?!(?:amp|lt|gt|quot|apos|#[0-9]+|#x[0-9a-fA-F]+);)", "&amp;")
+                                            Dim strXml = EscapeBareAmpersands(resp.BodyStr)
                                             Dim doc As New System.Xml.XmlDocument
                                             ' LoadXml throws on malformed XML, which routes the
                                             ' response to the catch before the DataSet read.
@@ -257,7 +257,7 @@ Public Class HttpExporter
                                                 'fix ampersands
                                                 If Not resp.BodyStr.StartsWith("<?xml version=""1.0"" standalone=""yes""?>", StringComparison.CurrentCultureIgnoreCase) Then Throw New System.Exception("Invalid XML")
                                                 If resp.BodyStr.IndexOf("<ExportErrors", StringComparison.CurrentCultureIgnoreCase) = -1 Then Throw New System.Exception("Invalid XML")
-                                                Dim strXml = System.Text.RegularExpressions.Regex.Replace(resp.BodyStr, "&(?!(?:amp|lt|gt|quot|apos|#[0-9]+|#x[0-9a-fA-F]+);)", "&amp;")
+                                                Dim strXml = EscapeBareAmpersands(resp.BodyStr)
                                                 Dim doc As New System.Xml.XmlDocument
                                                 doc.LoadXml(strXml)
                                                 Dim errorLogs = New ExportErrors
@@ -345,7 +345,7 @@ Public Class HttpExporter
                                             'fix ampersands
                                             If Not resp.BodyStr.StartsWith("<?xml version=""1.0"" standalone=""yes""?>", StringComparison.CurrentCultureIgnoreCase) Then Throw New System.Exception("Invalid XML")
                                             If resp.BodyStr.IndexOf("<ExportErrors", StringComparison.CurrentCultureIgnoreCase) = -1 Then Throw New System.Exception("Invalid XML")
-                                            Dim strXml = System.Text.RegularExpressions.Regex.Replace(resp.BodyStr, "&(?!(?:amp|lt|gt|quot|apos|#[0-9]+|#x[0-9a-fA-F]+);)", "&amp;")
+                                            Dim strXml = EscapeBareAmpersands(resp.BodyStr)
                                             Dim doc As New System.Xml.XmlDocument
                                             doc.LoadXml(strXml)
                                             Dim errorLogs = New ExportErrors
@@ -420,7 +420,7 @@ Public Class HttpExporter
                                             'fix ampersands
                                             If Not resp.BodyStr.StartsWith("<?xml version=""1.0"" standalone=""yes""?>", StringComparison.CurrentCultureIgnoreCase) Then Throw New System.Exception("Invalid XML")
                                             If resp.BodyStr.IndexOf("<ExportErrors", StringComparison.CurrentCultureIgnoreCase) = -1 Then Throw New System.Exception("Invalid XML")
-                                            Dim strXml = System.Text.RegularExpressions.Regex.Replace(resp.BodyStr, "&(?!(?:amp|lt|gt|quot|apos|#[0-9]+|#x[0-9a-fA-F]+);)", "&amp;")
+                                            Dim strXml = EscapeBareAmpersands(resp.BodyStr)
                                             Dim doc As New System.Xml.XmlDocument
                                             doc.LoadXml(strXml)
                                             Dim errorLogs = New ExportErrors
@@ -475,7 +475,7 @@ Public Class HttpExporter
                                         'fix ampersands
                                         If Not resp.BodyStr.StartsWith("<?xml version=""1.0"" standalone=""yes""?>", StringComparison.CurrentCultureIgnoreCase) Then Throw New System.Exception("Invalid XML")
                                         If resp.BodyStr.IndexOf("<ExportErrors", StringComparison.CurrentCultureIgnoreCase) = -1 Then Throw New System.Exception("Invalid XML")
-                                        Dim strXml = System.Text.RegularExpressions.Regex.Replace(resp.BodyStr, "&(?!(?:amp|lt|gt|quot|apos|#[0-9]+|#x[0-9a-fA-F]+);)", "&amp;")
+                                        Dim strXml = EscapeBareAmpersands(resp.BodyStr)
                                         Dim doc As New System.Xml.XmlDocument
                                         doc.LoadXml(strXml)
                                         Dim errorLogs = New ExportErrors
@@ -542,7 +542,7 @@ Public Class HttpExporter
                                         'fix ampersands
                                         If Not resp.BodyStr.StartsWith("<?xml version=""1.0"" standalone=""yes""?>", StringComparison.CurrentCultureIgnoreCase) Then Throw New System.Exception("Invalid XML")
                                         If resp.BodyStr.IndexOf("<ExportErrors", StringComparison.CurrentCultureIgnoreCase) = -1 Then Throw New System.Exception("Invalid XML")
-                                        Dim strXml = System.Text.RegularExpressions.Regex.Replace(resp.BodyStr, "&(?!(?:amp|lt|gt|quot|apos|#[0-9]+|#x[0-9a-fA-F]+);)", "&amp;")
+                                        Dim strXml = EscapeBareAmpersands(resp.BodyStr)
                                         Dim doc As New System.Xml.XmlDocument
                                         doc.LoadXml(strXml)
                                         Dim errorLogs = New ExportErrors
@@ -608,7 +608,7 @@ Public Class HttpExporter
                                             'fix ampersands
                                             If Not resp.BodyStr.StartsWith("<?xml version=""1.0"" standalone=""yes""?>", StringComparison.CurrentCultureIgnoreCase) Then Throw New System.Exception("Invalid XML")
                                             If resp.BodyStr.IndexOf("<ExportErrors", StringComparison.CurrentCultureIgnoreCase) = -1 Then Throw New System.Exception("Invalid XML")
-                                            Dim strXml = System.Text.RegularExpressions.Regex.Replace(resp.BodyStr, "&(?!(?:amp|lt|gt|quot|apos|#[0-9]+|#x[0-9a-fA-F]+);)", "&amp;")
+                                            Dim strXml = EscapeBareAmpersands(resp.BodyStr)
                                             Dim doc As New System.Xml.XmlDocument
                                             doc.LoadXml(strXml)
                                             Dim errorLogs = New ExportErrors
@@ -641,6 +641,11 @@ FinishUp:
         CleanUp(True)
         WriteLog()
     End Sub
+
+    ''' <summary>The server's response with each "&" that does not start an XML entity escaped.</summary>
+    Private Shared Function EscapeBareAmpersands(ByVal Text As String) As String
+        Return System.Text.RegularExpressions.Regex.Replace(Text, "&(?!(?:amp|lt|gt|quot|apos|#[0-9]+|#x[0-9a-fA-F]+);)", "&amp;")
+    End Function
 
     Private Sub UploadComplete(sender As Object, e As StatusEventArgs)
     End Sub
