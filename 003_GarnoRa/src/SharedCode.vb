@@ -101,10 +101,9 @@ Module SharedCode
                 If Not Directory.Exists(DataFile.Directory.FullName) Then Directory.CreateDirectory(DataFile.Directory.FullName)
                 AppDataSet.WriteXml(My.Settings.DataFilePath)
             Finally
-
-            ' Puts the plain-text passwords back in memory after the file has been written with
-            ' encrypted ones. The in-memory rows stay decrypted between saves, and HasChanges is
-            ' false again.
+                ' Puts the plain-text passwords back in memory after the file has been written with
+                ' encrypted ones. The in-memory rows stay decrypted between saves, and HasChanges
+                ' is false again.
                 AppDataSet.RejectChanges()
             End Try
         End If
