@@ -438,7 +438,7 @@ Public MustInherit Class BaseExporter
             End If
             '' create the query string
 
-
+            DataHasBeenFiltered = True
             Dim SelectQuery As String = ""
 
             For Each DataFilter As DataDataSet.DataFiltersRow In AppDataSet.DataFilters.Select("TableMappingID=" & ExportTable.TableMappingID)
@@ -1981,8 +1981,8 @@ CancelPending2:
                     SageFieldValue &= SageRecord.Fields(SageFieldInfo.NameSdo).Value
 
                     Select Case DataFilter._Operator
-                        Case "{0}=''" : If SageFieldValue = "" Then Return False
-                        Case "{0}<>''" : If SageFieldValue <> "" Then Return False
+                        Case "{0}=''" : If SageFieldValue <> "" Then Return False
+                        Case "{0}<>''" : If SageFieldValue = "" Then Return False
 
                         ' Equality is case-sensitive. The LIKE variants ignore case and support
                         ' only prefix, suffix and contains patterns.
