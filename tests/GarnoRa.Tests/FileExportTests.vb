@@ -583,7 +583,8 @@ Public Class FileExportTests
 
     ''' <summary>
     ''' A table exported updated-only leaves out the records not modified since the last export
-    ''' (by RECORD_MODIFY_DATE, which is read for it and not written), also in a joined export.
+    ''' (by RECORD_MODIFY_DATE, which is read for it and not written, unless that table maps it),
+    ''' also in a joined export.
     ''' </summary>
     <Fact>
     Public Sub UpdatedOnlyExportsLeaveOutRecordsUnchangedSinceTheLastExport()
@@ -597,6 +598,8 @@ Public Class FileExportTests
                                    Data.Jobs(0).UseJoins = True
                                    AddTable(Data, GarnoRa.SageTableIDs.Invoices, "INVOICE_NUMBER", "ACCOUNT_REF")
                                    Data.TableRelations.AddTableRelationsRow(Data.Jobs(0), GarnoRa.SageTableIDs.Customers, GarnoRa.SageTableIDs.Invoices, "ACCOUNT_REF", "ACCOUNT_REF")
+                               Else
+                                   AddTable(Data, GarnoRa.SageTableIDs.Invoices, "INVOICE_NUMBER", "RECORD_MODIFY_DATE").ExportUpdatedDataOnly = True
                                End If
                            End Sub)
             Assert.Empty(ExportFromMainWindow())
@@ -607,6 +610,9 @@ Public Class FileExportTests
                 Assert.Equal({"HOL001 1001", "HOL001 1003", "MAR001 1004"}, Lines.Skip(1).Select(Function(L) L(Account) & " " & L(Invoice)).OrderBy(Function(L) L))
             Else
                 Assert.Equal({"ACCOUNT_REF,NAME", "HOL001,Holt Office Supplies", "MAR001,Marsh Design Studio"}, File.ReadAllLines(Path.Combine(Work, "Demo Jobs-Customers to CSV-SALES_LEDGER.csv")))
+                Dim Invoices = File.ReadAllLines(Path.Combine(Work, "Demo Jobs-Customers to CSV-INVOICE.csv"))
+                Assert.Equal({"INVOICE_NUMBER", "RECORD_MODIFY_DATE"}, Invoices(0).Split(","c))
+                Assert.Equal({"1003", "1004"}, Invoices.Skip(1).Select(Function(L) L.Split(","c)(0)))
             End If
             Directory.Delete(Work, True)
         Next

@@ -722,6 +722,22 @@ Public Class ServerExportTests
         Directory.Delete(Work, True)
     End Sub
 
+    ''' <summary>An image that the server refuses is logged against its products, and the job ends with errors.</summary>
+    <Fact>
+    Public Sub ProductImagesThatTheServerRefusesAreLogged()
+        Dim Work As String = NewWorkFolder()
+        Using Server As New WebServer
+            Server.Status = 500
+            Dim Data = SendingJob(Work, GarnoRa.ExportTo.URL, "Images to web")
+            Data.Jobs(0).JobType = GarnoRa.JobType.PublishProductImages
+            Data.Jobs(0).HttpUrl = Server.Url
+            Assert.Equal({"Export Complete With Errors: Images to web"}, RunExportTool(Data))
+            Assert.Equal(3, Server.Received.Count)
+            Assert.Contains("500", ErrorLog(Data.Jobs(0).JobID).ErrorLogs.First.ErrorMessage)
+        End Using
+        Directory.Delete(Work, True)
+    End Sub
+
     ''' <summary>
     ''' Over FTP or SFTP, each web image goes to the job's folder as it is (no limit, full
     ''' quality) and, shrunk, to each thumbnail folder.

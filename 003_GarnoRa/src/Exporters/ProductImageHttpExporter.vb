@@ -95,16 +95,20 @@ Public Class ProductImageHttpExporter
                     objHttpReq.RemoveAllParams()
                     If Job.HttpUsername <> "" Then objHttpReq.AddParam("PageUsername", Job.HttpUsername) : objHttpReq.AddParam("PagePassword", Job.HttpPassword)
                     objHttpReq.AddBytesForUpload("ImageFile", IO.Path.GetFileName(sDestination), ms.ToArray())
-                    objHttp.SynchronousRequest(objUrl.Host, objUrl.Port, objUrl.Scheme.ToLower() = "https", objHttpReq)
+                    Dim resp As Chilkat.HttpResponse = objHttp.SynchronousRequest(objUrl.Host, objUrl.Port, objUrl.Scheme.ToLower() = "https", objHttpReq)
 
                     ms.Close()
                     ms.Dispose()
+                    If resp Is Nothing Then Throw New Exception(objHttp.LastErrorHtml)
+                    If resp.StatusCode >= 300 Then Throw New Exception(resp.StatusCode & ":" & resp.StatusLine)
 
                 Else
                     objHttpReq.RemoveAllParams()
                     If Job.HttpUsername <> "" Then objHttpReq.AddParam("PageUsername", Job.HttpUsername) : objHttpReq.AddParam("PagePassword", Job.HttpPassword)
                     objHttpReq.AddFileForUpload("ImageFile", sFileName)
-                    objHttp.SynchronousRequest(objUrl.Host, objUrl.Port, objUrl.Scheme.ToLower() = "https", objHttpReq)
+                    Dim resp As Chilkat.HttpResponse = objHttp.SynchronousRequest(objUrl.Host, objUrl.Port, objUrl.Scheme.ToLower() = "https", objHttpReq)
+                    If resp Is Nothing Then Throw New Exception(objHttp.LastErrorHtml)
+                    If resp.StatusCode >= 300 Then Throw New Exception(resp.StatusCode & ":" & resp.StatusLine)
                 End If
 
             Catch ex As Exception
