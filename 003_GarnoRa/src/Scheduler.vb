@@ -16,10 +16,16 @@ Public Class Scheduler
             TxtUser.Text = My.Settings.SchedulerUser
         End If
 
-        ' The stored password fills both boxes so that the match check in HasCredentials passes.
+        ' The stored password fills both boxes so that the match check in HasCredentials passes. It
+        ' is kept encrypted for this Windows user; one saved before that is read as it stands.
         If My.Settings.SchedulerPass <> "" Then
-            TxtPassword.Text = My.Settings.SchedulerPass
-            TxtConfirnPassword.Text = My.Settings.SchedulerPass
+            Dim Password As String = My.Settings.SchedulerPass
+            Try
+                Password = System.Text.Encoding.UTF8.GetString(System.Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(Password), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+            Catch ex As Exception
+            End Try
+            TxtPassword.Text = Password
+            TxtConfirnPassword.Text = Password
         End If
         ' Hard Coded
         Dim AllTableNode As Infragistics.Win.UltraWinTree.UltraTreeNode = TreeJobs.Nodes.Add("ALL", "Jobs")
@@ -216,7 +222,7 @@ Public Class Scheduler
         ' compared with the password here.
         If TxtUser.Text <> "" And TxtPassword.Text <> "" And TxtConfirnPassword.Text <> "" Then
             My.Settings.SchedulerUser = TxtUser.Text
-            My.Settings.SchedulerPass = TxtPassword.Text
+            My.Settings.SchedulerPass = Convert.ToBase64String(System.Security.Cryptography.ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(TxtPassword.Text), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
             My.Settings.Save()
         End If
 

@@ -7,7 +7,8 @@ Public Class SchedulerTests
     ''' main window keeps its own); New (account, name, the task's properties) makes a task that runs
     ''' this program; ticking a job writes /S:<JobID> to its command line, "All Jobs" /S:ALL; a
     ''' double click on the task opens its properties; Remove deletes it. Picking another task, which
-    ''' runs one job, after it shows that job ticked and keeps its command line and account.
+    ''' runs one job, after it shows that job ticked and keeps its command line and account. The
+    ''' password is saved encrypted and fills the box when the Scheduler opens again.
     ''' </summary>
     <Fact>
     Public Sub ATaskMadeInTheSchedulerRunsTheTickedJobs()
@@ -61,6 +62,13 @@ Public Class SchedulerTests
             User.Run(Sub() UserActions.ClickTool(Main, "Scheduler"))
             Assert.Equal({"Are you sure you want to remove """ & TaskName & """?"}, User.Messages)
             Assert.Equal("Demo Jobs(Customers to CSV)", TreeText(Main.TreeView1.Nodes))
+            Assert.NotEqual("secret", GarnoRa.My.MySettings.Default.SchedulerPass)
+            User.WhenOpen(Of GarnoRa.Scheduler)(
+                Sub(Sc)
+                    Properties.Add(Sc.TxtPassword.Text)
+                    Sc.OK_Button.PerformClick()
+                End Sub)
+            User.Run(Sub() UserActions.ClickTool(Main, "Scheduler"))
         Finally
             Main.Close()
             Main.Dispose()
@@ -68,7 +76,7 @@ Public Class SchedulerTests
         End Try
         Assert.Equal("Jobs(Demo Jobs(Customers to CSV))", JobTree)
         Assert.Equal({Application.ExecutablePath, "/S:", "/S:" & JobID, "/S:ALL", "Checked /S:" & JobID & " OTHER\someone"}, CommandLines)
-        Assert.Equal({Application.ExecutablePath, "/S:ALL", "Sage Exporter Task"}, Properties)
+        Assert.Equal({Application.ExecutablePath, "/S:ALL", "Sage Exporter Task", "secret"}, Properties)
         Assert.DoesNotContain(TaskName, Tasks.Cast(Of String))
         Directory.Delete(Work, True)
     End Sub
