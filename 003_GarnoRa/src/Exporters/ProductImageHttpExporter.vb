@@ -86,6 +86,7 @@ Public Class ProductImageHttpExporter
                 ' file "a.jpg" it becomes "web/img/a.jpg" and the upload is named "a.jpg".
                 Dim sDestination As String = System.IO.Path.Combine(Job.FtpDirectory, CType(ImgRow.Item("WEB_IMAGE_FILE"), String)).Replace("\", "/")
 
+                Dim resp As Chilkat.HttpResponse
                 ' The file is re-encoded only when a size limit or a quality below 100 is set.
                 If Job.MaxImageWidth > 0 Or Job.MaxImageHeight > 0 Or Job.ImgCompressionLevel < 100 Then
                     Dim ms As IO.MemoryStream = GetImage(sFileName, Job.MaxImageWidth, Job.MaxImageHeight, Job.ImgCompressionLevel)
@@ -95,21 +96,19 @@ Public Class ProductImageHttpExporter
                     objHttpReq.RemoveAllParams()
                     If Job.HttpUsername <> "" Then objHttpReq.AddParam("PageUsername", Job.HttpUsername) : objHttpReq.AddParam("PagePassword", Job.HttpPassword)
                     objHttpReq.AddBytesForUpload("ImageFile", IO.Path.GetFileName(sDestination), ms.ToArray())
-                    Dim resp As Chilkat.HttpResponse = objHttp.SynchronousRequest(objUrl.Host, objUrl.Port, objUrl.Scheme.ToLower() = "https", objHttpReq)
+                    resp = objHttp.SynchronousRequest(objUrl.Host, objUrl.Port, objUrl.Scheme.ToLower() = "https", objHttpReq)
 
                     ms.Close()
                     ms.Dispose()
-                    If resp Is Nothing Then Throw New Exception(objHttp.LastErrorHtml)
-                    If resp.StatusCode >= 300 Then Throw New Exception(resp.StatusCode & ":" & resp.StatusLine)
 
                 Else
                     objHttpReq.RemoveAllParams()
                     If Job.HttpUsername <> "" Then objHttpReq.AddParam("PageUsername", Job.HttpUsername) : objHttpReq.AddParam("PagePassword", Job.HttpPassword)
                     objHttpReq.AddFileForUpload("ImageFile", sFileName)
-                    Dim resp As Chilkat.HttpResponse = objHttp.SynchronousRequest(objUrl.Host, objUrl.Port, objUrl.Scheme.ToLower() = "https", objHttpReq)
-                    If resp Is Nothing Then Throw New Exception(objHttp.LastErrorHtml)
-                    If resp.StatusCode >= 300 Then Throw New Exception(resp.StatusCode & ":" & resp.StatusLine)
+                    resp = objHttp.SynchronousRequest(objUrl.Host, objUrl.Port, objUrl.Scheme.ToLower() = "https", objHttpReq)
                 End If
+                If resp Is Nothing Then Throw New Exception(objHttp.LastErrorHtml)
+                If resp.StatusCode >= 300 Then Throw New Exception(resp.StatusCode & ":" & resp.StatusLine)
 
             Catch ex As Exception
                 ' A failed image is logged against every product linked through ImageToProducts,
